@@ -1,0 +1,50 @@
+Partial Class frmOEStaff
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdUpdateFaculties As System.Windows.Forms.Button
+    Friend WithEvents cmdUpdatePositions As System.Windows.Forms.Button
+    Friend WithEvents cmdUpdateAreas As System.Windows.Forms.Button
+    Friend WithEvents cmbAreas As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEM1Address As System.Windows.Forms.TextBox
+    Friend WithEvents txtEM1Dphone As System.Windows.Forms.TextBox
+    Friend WithEvents txtEM1Ephone As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents txtEM1Name As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents cmbEM2Relationship As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEM2Address As System.Windows.Forms.TextBox
+    Friend WithEvents txtEM2Dphone As System.Windows.Forms.TextBox
+    Friend WithEvents txtEM2Ephone As System.Windows.Forms.TextBox
+    Friend WithEvents txtEM2Name As System.Windows.Forms.TextBox
+    Friend WithEvents cmbEM1Relationship As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEM2Cphone As System.Windows.Forms.TextBox
+    Friend WithEvents txtEM1Cphone As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents cmdUpdaterelationships1 As System.Windows.Forms.Button
+    Friend WithEvents cmdUpdaterelationships2 As System.Windows.Forms.Button
+    Friend WithEvents txtComCard As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtMedicalert As System.Windows.Forms.TextBox
+    Friend WithEvents txtTetdate As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents cmdUpdatedoctors As System.Windows.Forms.Button
+    Friend WithEvents cmbDoctors As System.Windows.Forms.ComboBox
+    Friend WithEvents lblDoctor As System.Windows.Forms.Label
+    Friend WithEvents grdmedical As FlexCell.Grid
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents cmdUpdateConditions As System.Windows.Forms.Button
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents grdAllergies As FlexCell.Grid
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents chkPanadol As System.Windows.Forms.CheckBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,62 @@
+Partial Class frmOEStaff
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtLSLapsedDate As System.Windows.Forms.TextBox
+    Friend WithEvents txtLSValidDate As System.Windows.Forms.TextBox
+    Friend WithEvents cmdUpdateLifeSaving As System.Windows.Forms.Button
+    Friend WithEvents cmbLSType As System.Windows.Forms.ComboBox
+    Friend WithEvents chkLSCurrent As System.Windows.Forms.CheckBox
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents chkTRCurrent As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFALapsedDate As System.Windows.Forms.TextBox
+    Friend WithEvents txtFAValidDate As System.Windows.Forms.TextBox
+    Friend WithEvents cmdUpdateFirstAid As System.Windows.Forms.Button
+    Friend WithEvents cmbFAType As System.Windows.Forms.ComboBox
+    Friend WithEvents txtLSComment As System.Windows.Forms.TextBox
+    Friend WithEvents txtTRComment As System.Windows.Forms.TextBox
+    Friend WithEvents txtFAComment As System.Windows.Forms.TextBox
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtMedications As System.Windows.Forms.TextBox
+    Friend WithEvents txtTime As System.Windows.Forms.TextBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents ofd1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtApplication As System.Windows.Forms.TextBox
+    Friend WithEvents txtApproval As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpiry As System.Windows.Forms.TextBox
+    Friend WithEvents chkVetted As System.Windows.Forms.CheckBox
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents cmdAllevents As System.Windows.Forms.Button
+    Friend WithEvents TabPage13 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents grdAll As FlexCell.Grid
+End Class

@@ -1,0 +1,62 @@
+Partial Class frmOEStaff
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents cmdPending As System.Windows.Forms.Button
+    Friend WithEvents cmdOthers As System.Windows.Forms.Button
+    Friend WithEvents cmdQuals As System.Windows.Forms.Button
+    Friend WithEvents cmdSkills As System.Windows.Forms.Button
+    Friend WithEvents cmdMedical As System.Windows.Forms.Button
+    Friend WithEvents cmdEmergency As System.Windows.Forms.Button
+    Friend WithEvents cmdEvents As System.Windows.Forms.Button
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents lblTop As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents cmdAddEvent As System.Windows.Forms.Button
+    Friend WithEvents lblEventlocation As System.Windows.Forms.Label
+    Friend WithEvents lblEventTIC As System.Windows.Forms.Label
+    Friend WithEvents lblEventdates As System.Windows.Forms.Label
+    Friend WithEvents lblEventtitle As System.Windows.Forms.Label
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents grdEvents As FlexCell.Grid
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents grdStaff As FlexCell.Grid
+    Friend WithEvents cmdSearch As System.Windows.Forms.Button
+    Friend WithEvents cmdImport As System.Windows.Forms.Button
+    Friend WithEvents cmdUpdateHouses As System.Windows.Forms.Button
+    Friend WithEvents cmdUpdateCategories As System.Windows.Forms.Button
+    Friend WithEvents cmdNext As System.Windows.Forms.Button
+    Friend WithEvents cmdBack As System.Windows.Forms.Button
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdMUSACUpdate As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents optMale As System.Windows.Forms.RadioButton
+    Friend WithEvents optFemale As System.Windows.Forms.RadioButton
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents cmbHouse As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbCategory As System.Windows.Forms.ComboBox
+    Friend WithEvents txtCphone As System.Windows.Forms.TextBox
+    Friend WithEvents txtHphone As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDOB As System.Windows.Forms.TextBox
+    Friend WithEvents txtHomeemail As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode As System.Windows.Forms.TextBox
+
+End Class
