@@ -128,8 +128,10 @@ Partial Public Class frmOEStudents
             txtCGComments.Text = "" & dtData.Rows(0)(38)
             txtGeneralNotes.Text = "" & dtData.Rows(0)(49)
             txtSensitive.Text = "" & dtData.Rows(0)(40)
-            ' Boxes are only ever checked here, never cleared, so a box keeps its prior state
-            ' whenever its column is not "True".
+            ' Every box is cleared first, so a box is ticked only when its column is "True".
+            For Each chk As CheckBox In New CheckBox() {chkSwim50, chkConfident, chkdeep, chkTread, chkSurvive, chkSea, chkSafety, chkPanadol, chkEmergency, chkMedcosts, chkPublicity, chkMedchanges, chkSendhome}
+                chk.Checked = False
+            Next
             If "" & dtData.Rows(0)(50) = "True" Then
                 chkSwim50.Checked = True
             End If
@@ -322,7 +324,7 @@ Partial Public Class frmOEStudents
                         ' directly in that folder.
                         sPhotograph = sFolderpath & "\" & sPhotograph
                         If Dir(sPhotograph) <> "" Then
-                            PictureBox3.Image = System.Drawing.Image.FromFile(sPhotograph)
+                            PicPhotograph.Image = System.Drawing.Image.FromFile(sPhotograph)
                             ' The found path is written back to the record, so the next load takes
                             ' the stored-path branch and skips the search.
                             sDetails(92) = sPhotograph

@@ -57,13 +57,13 @@ Partial Public Class frmOEStudents
     End Sub
 
    
-    Private Sub txtGeneralNotes_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtGeneralNotes_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtGeneralNotes.GotFocus
         ' Snapshot compared on LostFocus so unchanged text is not saved. txtSensitive shares this
         ' variable.
         sdatain = txtGeneralNotes.Text
     End Sub
 
-    Private Sub txtGeneralNotes_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtGeneralNotes_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtGeneralNotes.LostFocus
         ' A blank family name blocks the save, and sDetails(49) keeps its old value.
         If txtGeneralNotes.Text <> sdatain And txtFamilyname.Text <> "" Then
             sDetails(49) = txtGeneralNotes.Text
@@ -71,7 +71,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub cmdViewothers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdViewothers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdViewothers.Click
         Dim s, i As Integer
         Dim sOut As String
         'Display a list of all the sensitive issues of this user
@@ -83,11 +83,11 @@ Partial Public Class frmOEStudents
         MsgBox(sOut)
     End Sub
 
-    Private Sub txtSensitive_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSensitive_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSensitive.GotFocus
         sdatain = txtSensitive.Text
     End Sub
 
-    Private Sub txtSensitive_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSensitive_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSensitive.LostFocus
         Dim s, i As Integer
         Dim sOut As String = ""
         Dim dba As WDABase
@@ -112,7 +112,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkSwim50_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkSwim50_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSwim50.CheckedChanged
         ' Saves only for an existing record, outside loading, and with a family name. Otherwise
         ' the tick changes on screen alone. The flag is stored as "1" or "0".
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
@@ -127,7 +127,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkConfident_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkConfident_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkConfident.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkConfident.Checked = True Then
                 sDetails(51) = "1"
@@ -141,7 +141,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkdeep_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkdeep_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkdeep.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkdeep.Checked = True Then
                 sDetails(52) = "1"
@@ -154,7 +154,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkTread_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkTread_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTread.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkTread.Checked = True Then
                 sDetails(53) = "1"
@@ -167,7 +167,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkSurvive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkSurvive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSurvive.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkSurvive.Checked = True Then
                 ' Survive, sea and safety use sDetails 84 to 86, apart from the 50 to 53 run of
@@ -182,7 +182,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkSea_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkSea_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSea.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkSea.Checked = True Then
                 sDetails(85) = "1"
@@ -195,7 +195,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkSafety_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkSafety_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSafety.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkSafety.Checked = True Then
                 sDetails(86) = "1"
@@ -208,7 +208,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkPanadol_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkPanadol_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPanadol.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkPanadol.Checked = True Then
                 sDetails(54) = "1"
@@ -221,7 +221,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkEmergency_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkEmergency_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEmergency.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkEmergency.Checked = True Then
                 sDetails(55) = "1"
@@ -234,7 +234,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkMedcosts_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMedcosts_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMedcosts.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkMedcosts.Checked = True Then
                 sDetails(56) = "1"
@@ -247,7 +247,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkPublicity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkPublicity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPublicity.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkPublicity.Checked = True Then
                 sDetails(57) = "1"
@@ -260,7 +260,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkMedchanges_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMedchanges_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMedchanges.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkMedchanges.Checked = True Then
                 ' This flag and Sendhome use sDetails 79 and 80, not the 54 to 57 run of the other
@@ -275,7 +275,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub chkSendhome_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkSendhome_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSendhome.CheckedChanged
         If lStudentrec > 0 And Not bLoading And txtFamilyname.Text <> "" Then
             If chkSendhome.Checked = True Then
                 sDetails(80) = "1"
@@ -303,7 +303,7 @@ Partial Public Class frmOEStudents
         frmOESearch.Dispose()
     End Sub
 
-    Private Sub cmdDeletevent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDeletevent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeletevent.Click
         'Deletes the event from the students record (complicated really - usually just means don't offer this level!)
         Dim i As Integer
         i = MsgBox("Are you sure that you wish to remove this event from this student?", MsgBoxStyle.YesNo)
@@ -394,7 +394,7 @@ Partial Public Class frmOEStudents
     ''' <summary>
     ''' Toggles a tick in column 2 and saves all flags as one string.
     ''' </summary>
-    Private Sub grdStrengths_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grdStrengths_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdStrengths.MouseClick
         Dim i, j, r, c, s As Integer
         Dim sin As String
         'adjust the strengths when clicked
@@ -497,7 +497,7 @@ Partial Public Class frmOEStudents
         Next
     End Sub
 
-    Private Sub grdRoles_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grdRoles_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdRoles.MouseClick
         Dim i, j, r, c As Integer
         Dim sin As String
         'adjust the roles when clicked

@@ -234,7 +234,7 @@ Partial Public Class frmOEStudents
             .Images.Add(PictureBox4.Image, "Unchecked")
         End With
     End Sub
-    Private Sub grdIndividual_BeforeUserSort(ByVal Sender As Object, ByVal e As FlexCell.Grid.BeforeUserSortEventArgs)
+    Private Sub grdIndividual_BeforeUserSort(ByVal Sender As Object, ByVal e As FlexCell.Grid.BeforeUserSortEventArgs) Handles grdIndividual.BeforeUserSort
 
     End Sub
     ''' <summary>
@@ -242,7 +242,7 @@ Partial Public Class frmOEStudents
     ''' frmOEAddgoal to edit, delete or add goals and benchmarks. Each accepted change is saved
     ''' straight away.
     ''' </summary>
-    Private Sub grdIndividual_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grdIndividual_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdIndividual.MouseClick
         Dim currentrow As Integer
         Dim currentcol As Integer
         Dim bGo As Boolean
@@ -370,7 +370,7 @@ Partial Public Class frmOEStudents
     ''' <summary>
     ''' Same behaviour as grdIndividual_MouseClick, for the Within list.
     ''' </summary>
-    Private Sub grdWithin_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grdWithin_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdWithin.MouseClick
         Dim currentrow As Integer
         Dim currentcol As Integer
         Dim bGo As Boolean
@@ -473,7 +473,7 @@ Partial Public Class frmOEStudents
     ''' <summary>
     ''' Same behaviour as grdIndividual_MouseClick, for the Without list.
     ''' </summary>
-    Private Sub grdWithout_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grdWithout_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdWithout.MouseClick
         Dim currentrow As Integer
         Dim currentcol As Integer
         Dim bGo As Boolean
@@ -574,12 +574,12 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub txtNegatives_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNegatives_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNegatives.GotFocus
         ' Snapshot so that LostFocus saves only when the text actually changed.
         sdatain = txtNegatives.Text
     End Sub
 
-    Private Sub txtNegatives_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNegatives_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNegatives.LostFocus
         ' Saves only when the text changed, a family name is filled in and the record id is above
         ' 0.
         If sdatain <> txtNegatives.Text And txtFamilyname.Text <> "" And lStudentrec > 0 Then
@@ -596,7 +596,7 @@ Partial Public Class frmOEStudents
     ''' <summary>
     ''' Snapshot for the comment box. It overwrites the one taken for txtNegatives.
     ''' </summary>
-    Private Sub txtTcomment_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTcomment_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTcomment.GotFocus
         sdatain = txtTcomment.Text
     End Sub
 

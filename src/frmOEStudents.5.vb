@@ -18,7 +18,7 @@ Partial Public Class frmOEStudents
     ''' Switches the tab control between a large and a small layout. Panel7 and Panel8 are shown
     ''' only with the large one.
     ''' </summary>
-    Private Sub TabControl2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabControl2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl2.SelectedIndexChanged
         ' SelectedIndex is zero-based, so 2 is the third tab.
         If TabControl2.SelectedIndex = 2 Then
             ' The large layout spans 35 + 701 = 736 across and 19 + 562 = 581 down. The small one
@@ -135,7 +135,7 @@ Partial Public Class frmOEStudents
         WDA.Dispose()
     End Sub
 
-    Private Sub cmdReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReset.Click
         Dim ret As Integer, sgoal As String
         ' MsgBox returns 6 when Yes is chosen.
         ret = MsgBox("Are you sure that you wish to do this?", vbYesNo)

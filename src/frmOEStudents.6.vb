@@ -1,7 +1,7 @@
 Partial Public Class frmOEStudents
     Inherits System.Windows.Forms.Form
 
-    Private Sub txtHCPCopies_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtHCPCopies_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHCPCopies.LostFocus
         If txtHCPCopies.Text <> "" Then
             sDetails(74) = txtHCPCopies.Text
             If txtHCPCopies.Text <> sdatain Then ' update original
@@ -19,7 +19,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub cmdUpdateRelat1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdUpdateRelat1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdateRelat1.Click, cmdUpdateRelat2.Click
         frmOEPopup.sList = sRelats
         frmOEPopup.sPurpose = "Relationship"
         frmOEPopup.setup()
@@ -58,13 +58,13 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub txtDiet_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDiet_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDiet.GotFocus
         ' sdatain is shared by Diet, Medsapproved and Safety. It holds the text of whichever box
         ' last got focus.
         sdatain = txtDiet.Text
     End Sub
 
-    Private Sub txtDiet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtDiet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDiet.KeyDown
         ' Up and Down move between Diet, Medsapproved and Safety. Focus moves first, then
         ' SuppressKeyPress stops the key reaching the box.
         If e.KeyCode = Windows.Forms.Keys.Down Then ' moving down so set focus first and stop tune
@@ -72,7 +72,7 @@ Partial Public Class frmOEStudents
             e.SuppressKeyPress = True
         End If
     End Sub
-    Private Sub txtDiet_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDiet_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDiet.LostFocus
         If txtDiet.Text <> "" Then
             ' Saves only when the text differs from what GotFocus captured in sdatain, so tabbing
             ' through a box writes nothing. An emptied box is skipped entirely.
@@ -93,11 +93,11 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub txtMedsapproved_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedsapproved_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedsapproved.GotFocus
         sdatain = txtMedsapproved.Text
     End Sub
 
-    Private Sub txtMedsapproved_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMedsapproved_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMedsapproved.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Down Then ' moving down so set focus first and stop tune
             txtSafety.Focus()
             e.SuppressKeyPress = True
@@ -106,7 +106,7 @@ Partial Public Class frmOEStudents
             e.SuppressKeyPress = True
         End If
     End Sub
-    Private Sub txtMedsapproved_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedsapproved_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedsapproved.LostFocus
         If txtMedsapproved.Text <> "" Then
             If Trim(txtFamilyname.Text) <> "" And txtMedsapproved.Text <> sdatain Then ' update original
                 sDetails(82) = txtMedsapproved.Text ' add to details array
@@ -121,17 +121,17 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub txtSafety_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSafety_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSafety.GotFocus
         sdatain = txtSafety.Text
     End Sub
 
-    Private Sub txtSafety_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSafety_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSafety.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Up Then ' moving up so set focus first and stop tune
             txtMedsapproved.Focus()
             e.SuppressKeyPress = True
         End If
     End Sub
-    Private Sub txtSafety_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSafety_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSafety.LostFocus
         If txtSafety.Text <> "" Then
             If Trim(txtFamilyname.Text) <> "" And txtSafety.Text <> sdatain Then ' update original
                 sDetails(83) = txtSafety.Text ' add to details array
@@ -146,7 +146,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
         ' The panel is collapsed when its width equals the icon's width. A click either collapses
         ' it and hides the grid, or opens it to 280 and shows the grid.
         If Panel2.Width = PictureBox5.Width Then
@@ -162,7 +162,7 @@ Partial Public Class frmOEStudents
     Private Sub Panel2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel2.Paint
 
     End Sub
-    Private Sub cmdActionplan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdActionplan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdActionplan.Click
         ' Other buttons are reset first so only this one stays highlighted.
         clear_buttons()
         cmdActionplan.BackColor = Color.FromArgb(255, 0, 105, 255)
@@ -173,7 +173,7 @@ Partial Public Class frmOEStudents
 
     End Sub
 
-    Private Sub PicPhotograph_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PicPhotograph_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicPhotograph.MouseDown
         ' The left button picks a file. Any other button offers to remove the image.
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' With an existing path the dialog opens at that file. Otherwise the jpg filter and
@@ -217,7 +217,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub picSignature_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub picSignature_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picSignature.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If sSignature <> "" Then
                 ofd1.FileName = sSignature
@@ -252,7 +252,7 @@ Partial Public Class frmOEStudents
             End If
         End If
     End Sub
-    Private Sub picFootprint_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub picFootprint_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picFootprint.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If sFootprint <> "" Then
                 ofd1.FileName = sFootprint
@@ -302,7 +302,7 @@ Partial Public Class frmOEStudents
             MsgBox("No email address specified")
         End If
     End Sub
-    Private Sub cmdEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEmail.Click
         If txtEmail.Text <> "" Then
             frmOESendemail.cmbMailto.Text = txtEmail.Text
             frmOESendemail.txtSubject.Text = "Message from " & sSitename & " to " & txtPreferredname.Text & " " & txtFamilyname.Text
@@ -334,7 +334,7 @@ Partial Public Class frmOEStudents
     Private Sub txtEComment_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEComment.TextChanged
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' All six consent boxes are set together, and only when a family name is present.
         If txtFamilyname.Text <> "" Then
             chkPanadol.Checked = True
@@ -348,7 +348,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' All six consent boxes are cleared together, under the same family-name rule.
         If txtFamilyname.Text <> "" Then
             chkPanadol.Checked = False
@@ -367,7 +367,7 @@ Partial Public Class frmOEStudents
 
     End Sub
 
-    Private Sub txtMedical_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMedical_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMedical.TextChanged
 
     End Sub
 
