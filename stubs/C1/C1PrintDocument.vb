@@ -670,8 +670,6 @@ Namespace C1.C1PrintDocument
                 Sub(s, e)
                     If i < PageCount Then
                         Dim sz As SizeF = PageSize(i)
-                        e.Graphics.PageUnit = GraphicsUnit.Inch
-                        e.Graphics.PageScale = 0.01F
                         e.Graphics.DrawImage(PagePicture(i), New RectangleF(0, 0, sz.Width, sz.Height))
                     End If
                     i += 1
@@ -681,10 +679,30 @@ Namespace C1.C1PrintDocument
         End Function
 
         ''' <summary>Shows the pages in a print preview window, from which they print, or, given
-        ''' False, prints them on the default printer.</summary>
+        ''' False, prints them on the default printer. With no printer to lay the pages out for,
+        ''' WinForms' preview shows none, so they are shown in a C1PrintPreview window.</summary>
         Public Sub Print(ByVal showPreview As Boolean)
             Using pd As PrintDocument = NewPrintDocument()
-                If showPreview Then
+                If showPreview AndAlso Not pd.PrinterSettings.IsValid Then
+                    Using f As New Form(), cpp As New Win.C1PrintPreview.C1PrintPreview()
+                        f.Text = DocumentName
+                        f.Size = New Size(800, Math.Min(900, Screen.PrimaryScreen.WorkingArea.Height))
+                        cpp.Dock = DockStyle.Fill
+                        For Each a As Win.C1PrintPreview.ToolBarButtonActionEnum In New Win.C1PrintPreview.ToolBarButtonActionEnum() {
+                            Win.C1PrintPreview.ToolBarButtonActionEnum.Print, Win.C1PrintPreview.ToolBarButtonActionEnum.FileSave,
+                            Win.C1PrintPreview.ToolBarButtonActionEnum.GoFirst, Win.C1PrintPreview.ToolBarButtonActionEnum.GoPrev,
+                            Win.C1PrintPreview.ToolBarButtonActionEnum.GoNext, Win.C1PrintPreview.ToolBarButtonActionEnum.GoLast,
+                            Win.C1PrintPreview.ToolBarButtonActionEnum.ZoomIn, Win.C1PrintPreview.ToolBarButtonActionEnum.ZoomOut,
+                            Win.C1PrintPreview.ToolBarButtonActionEnum.ViewActualSize, Win.C1PrintPreview.ToolBarButtonActionEnum.ViewFullPage,
+                            Win.C1PrintPreview.ToolBarButtonActionEnum.ViewPageWidth}
+                            cpp.ToolBar.Buttons.Add(New Win.C1PrintPreview.PreviewToolBarButton() With {.Action = a})
+                        Next
+                        cpp.Document = Me
+                        f.Controls.Add(cpp)
+                        f.ShowDialog()
+                        cpp.Document = Nothing
+                    End Using
+                ElseIf showPreview Then
                     Using dlg As New PrintPreviewDialog()
                         dlg.Document = pd
                         dlg.ShowDialog()
