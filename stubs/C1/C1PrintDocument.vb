@@ -10,10 +10,13 @@ Imports PdfSharp.Pdf
 
 Namespace C1.C1PrintDocument
 
-    ''' <summary>Margins in the document's DefaultUnit.</summary>
+    ''' <summary>
+    ''' Margins and paper size are numbers read in the document's DefaultUnit when they are used,
+    ''' so a unit chosen after them applies to them; the settings text gives them in inches.
+    ''' </summary>
     Public Class DocumentMargins
         Private ReadOnly _doc As C1PrintDocument
-        Friend L As Double = 100, R As Double = 100, T As Double = 100, B As Double = 100
+        Friend L As Unit = "1in", R As Unit = "1in", T As Unit = "1in", B As Unit = "1in"
 
         Friend Sub New(ByVal doc As C1PrintDocument)
             _doc = doc
@@ -21,45 +24,45 @@ Namespace C1.C1PrintDocument
 
         Public Property Left As Double
             Get
-                Return _doc.FromH(L)
+                Return _doc.Plain(L)
             End Get
             Set(ByVal value As Double)
-                L = _doc.ToH(value)
+                L = value
             End Set
         End Property
 
         Public Property Right As Double
             Get
-                Return _doc.FromH(R)
+                Return _doc.Plain(R)
             End Get
             Set(ByVal value As Double)
-                R = _doc.ToH(value)
+                R = value
             End Set
         End Property
 
         Public Property Top As Double
             Get
-                Return _doc.FromH(T)
+                Return _doc.Plain(T)
             End Get
             Set(ByVal value As Double)
-                T = _doc.ToH(value)
+                T = value
             End Set
         End Property
 
         Public Property Bottom As Double
             Get
-                Return _doc.FromH(B)
+                Return _doc.Plain(B)
             End Get
             Set(ByVal value As Double)
-                B = _doc.ToH(value)
+                B = value
             End Set
         End Property
     End Class
 
-    ''' <summary>The paper upright, in the document's DefaultUnit (A4 unless set).</summary>
+    ''' <summary>The paper upright (A4 unless set).</summary>
     Public Class DocumentPaperSize
         Private ReadOnly _doc As C1PrintDocument
-        Friend W As Double = 827, H As Double = 1169
+        Friend W As Unit = "8.27in", H As Unit = "11.69in"
 
         Friend Sub New(ByVal doc As C1PrintDocument)
             _doc = doc
@@ -67,13 +70,13 @@ Namespace C1.C1PrintDocument
 
         Public ReadOnly Property Width As Double
             Get
-                Return _doc.FromH(W)
+                Return _doc.Plain(W)
             End Get
         End Property
 
         Public ReadOnly Property Height As Double
             Get
-                Return _doc.FromH(H)
+                Return _doc.Plain(H)
             End Get
         End Property
     End Class
@@ -92,7 +95,7 @@ Namespace C1.C1PrintDocument
     ''' <summary>Space kept at the top (header) or bottom (footer) of each page's flow.</summary>
     Public Class PageBand
         Private ReadOnly _doc As C1PrintDocument
-        Friend H As Double
+        Friend H As Unit = 0
 
         Friend Sub New(ByVal doc As C1PrintDocument)
             _doc = doc
@@ -100,10 +103,10 @@ Namespace C1.C1PrintDocument
 
         Public Property Height As Double
             Get
-                Return _doc.FromH(H)
+                Return _doc.Plain(H)
             End Get
             Set(ByVal value As Double)
-                H = _doc.ToH(value)
+                H = value
             End Set
         End Property
     End Class
@@ -177,13 +180,13 @@ Namespace C1.C1PrintDocument
                         Case "margins"
                             If n.Length >= 4 Then
                                 With PageSettings.Margins
-                                    .L = Val(n(0)) : .R = Val(n(1)) : .T = Val(n(2)) : .B = Val(n(3))
+                                    .L = Inches(n(0)) : .R = Inches(n(1)) : .T = Inches(n(2)) : .B = Inches(n(3))
                                 End With
                             End If
                         Case "papersize"
                             If n.Length >= 2 Then
-                                PageSettings.PaperSize.W = Val(n(0))
-                                PageSettings.PaperSize.H = Val(n(1))
+                                PageSettings.PaperSize.W = Inches(n(0))
+                                PageSettings.PaperSize.H = Inches(n(1))
                             End If
                     End Select
                 Next
@@ -191,17 +194,23 @@ Namespace C1.C1PrintDocument
         End Property
 
 #Region "Units and page geometry (hundredths of an inch inside)"
-        Friend Function ToH(ByVal value As Double) As Double
-            Return value * UnitBase.Factor(DefaultUnit)
-        End Function
-
-        Friend Function FromH(ByVal value As Double) As Double
+        Private Function FromH(ByVal value As Double) As Double
             Return value / UnitBase.Factor(DefaultUnit)
         End Function
 
         Private Function H(ByVal value As Unit) As Single
             If value Is Nothing Then Return 0
             Return CSng(value.Hundredths(DefaultUnit))
+        End Function
+
+        ''' <summary>The length as a number in the DefaultUnit.</summary>
+        Friend Function Plain(ByVal value As Unit) As Double
+            Return FromH(H(value))
+        End Function
+
+        ''' <summary>Hundredths of an inch, as the settings text gives them, as a length.</summary>
+        Private Shared Function Inches(ByVal hundredths As String) As Unit
+            Return (Val(hundredths) / 100).ToString(Globalization.CultureInfo.InvariantCulture) & "in"
         End Function
 
         Private Function Page() As DocPage
@@ -212,27 +221,27 @@ Namespace C1.C1PrintDocument
         Private Sub AddPage()
             Dim p As DocumentPaperSize = PageSettings.PaperSize
             If PageSettings.Landscape Then
-                _pages.Add(New DocPage(New SizeF(CSng(p.H), CSng(p.W))))
+                _pages.Add(New DocPage(New SizeF(H(p.H), H(p.W))))
             Else
-                _pages.Add(New DocPage(New SizeF(CSng(p.W), CSng(p.H))))
+                _pages.Add(New DocPage(New SizeF(H(p.W), H(p.H))))
             End If
             _flowY = FlowTop()
         End Sub
 
         Private Function FlowTop() As Double
-            Return PageSettings.Margins.T + PageHeader.H
+            Return H(PageSettings.Margins.T) + H(PageHeader.H)
         End Function
 
         Private Function FlowBottom() As Double
-            Return Page().Size.Height - PageSettings.Margins.B - PageFooter.H
+            Return Page().Size.Height - H(PageSettings.Margins.B) - H(PageFooter.H)
         End Function
 
         Private Function FlowLeft() As Single
-            Return CSng(PageSettings.Margins.L)
+            Return H(PageSettings.Margins.L)
         End Function
 
         Private Function FlowWidth() As Single
-            Return CSng(Page().Size.Width - PageSettings.Margins.L - PageSettings.Margins.R)
+            Return Page().Size.Width - H(PageSettings.Margins.L) - H(PageSettings.Margins.R)
         End Function
 
         Private Function AtTop() As Boolean
@@ -357,6 +366,7 @@ Namespace C1.C1PrintDocument
         Public Sub RenderDirectText(ByVal x As Unit, ByVal y As Unit, ByVal text As String, ByVal width As Unit, ByVal height As Unit, Optional ByVal style As C1DocStyle = Nothing)
             Dim st As C1DocStyle = If(style, New C1DocStyle(Me))
             Dim box As New RectangleF(H(x), H(y), H(width), H(height))
+            text = ("" & text).Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
             AddText(Page(), text, st, box)
             Dim used As Single = box.Height
             If st.TextAngle = 0 AndAlso text <> "" Then used = Math.Min(used, Measure(text, st, box.Width).Height)
