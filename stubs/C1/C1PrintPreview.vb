@@ -190,7 +190,7 @@ Namespace C1.Win.C1PrintPreview
         End Sub
 
         Private Sub PaintPage(ByVal sender As Object, ByVal e As PaintEventArgs)
-            If PageCount() = 0 Then Return
+            If _page >= PageCount() Then Return
             Dim sz As SizeF = _doc.PageSize(_page)
             Dim w As Integer = CInt(sz.Width * _zoom), h As Integer = CInt(sz.Height * _zoom)
             Dim r As New Rectangle(Math.Max(Gap, (_view.ClientSize.Width - w) \ 2) + _view.AutoScrollPosition.X, Gap + _view.AutoScrollPosition.Y, w, h)
