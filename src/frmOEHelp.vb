@@ -1,7 +1,7 @@
 Public Class frmOEHelp
 
     Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
-        Dim oManual = frmOEMain.manual
+        frmOEMain.get_manual()
     End Sub
 
     ''' <summary>
