@@ -37,7 +37,6 @@ Partial Module modOE
         oAdp.InitialiseCommand()
         oAdp.Command.Parameters.AddWithValue("?", sLogon)
         oAdp.FillDataTable(dtUser)
-        sUsername = sLogon
         If dtUser.Rows.Count > 0 Then
             sUsername = "" & dtUser.Rows(0)(0).ToString
             sUseremail = "" & dtUser.Rows(0)(1).ToString
