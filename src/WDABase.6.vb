@@ -310,6 +310,7 @@ Partial Public Class WDABase
                     Case "[Signposts]"
                         Command.Parameters.AddWithValue(selectedfield, "" & sEDetails(70))
                 End Select
+                commaposition = InStr(sFieldsin, ",")
             Loop
         Else
             ' Values wait in this list, in SET order, until the command has been initialised. They
@@ -553,6 +554,7 @@ Partial Public Class WDABase
                         sSQLcommand += selectedfield & " = ?,"
                         updateValues.Add("" & sEDetails(70))
                 End Select
+                commaposition = InStr(sFieldsin, ",")
             Loop
             ' Each SET item was written with a trailing comma, and the final one is removed here.
             ' If no name in sFieldsin was recognised, the SET list is empty and the statement has

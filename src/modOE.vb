@@ -2004,4 +2004,27 @@ Module modOE
 
     End Sub
 
+    ''' <summary>
+    ''' Makes a new year database at sFile from the schema that ships with the program (schema.sql).
+    ''' </summary>
+    Public Sub create_database(ByVal sFile As String)
+        Dim sStatement As String
+        Dim Command As OleDbCommand
+        Dim myConnection As OleDbConnection
+        Dim reader As New IO.StreamReader(Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("solvelix.schema.sql"))
+
+        IO.File.Create(Replace(sFile, "\", "/")).Close()
+        myConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFile & ";")
+        myConnection.Open()
+        For Each sStatement In Split(reader.ReadToEnd, ";")
+            Command = New OleDbCommand(sStatement, myConnection)
+            Command.ExecuteNonQuery()
+            Command.Dispose()
+        Next
+        reader.Close()
+        myConnection.Close()
+        myConnection.Dispose()
+
+    End Sub
+
 End Module

@@ -29,7 +29,14 @@ Namespace Global.System.Data.OleDb
             Do While i < s.Length
                 c = s(i)
                 j = i + 1
-                If c = "'"c Or c = """"c Then
+                If c = "-"c AndAlso j < s.Length AndAlso s(j) = "-"c Then
+                    ' a comment, to the end of the line, counts as a space
+                    j = s.IndexOf(vbLf, i)
+                    If j < 0 Then j = s.Length
+                    l.Add(" ")
+                    i = j
+                    Continue Do
+                ElseIf c = "'"c Or c = """"c Then
                     ' a quote doubled inside the text stands for itself
                     Do While j < s.Length AndAlso Not (s(j) = c AndAlso Not (j + 1 < s.Length AndAlso s(j + 1) = c))
                         If s(j) = c Then j += 1

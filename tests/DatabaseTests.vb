@@ -1,0 +1,130 @@
+Public Class DatabaseTests
+
+    ' Reads a table as the forms do, through WDABase.
+    Private Shared Function Table(ByVal sSql As String) As DataTable
+        Dim db As New WDABase
+        Dim dt As New DataTable
+        db.SQL = sSql
+        db.FillDataTable(dt)
+        db.Dispose()
+        Return dt
+    End Function
+
+    ' As on the forms, each save goes through a WDABase of its own.
+    <Fact>
+    Public Sub StudentIsAddedThenUpdatedBySmsNumber()
+        Dim lRec As Long = -999
+        NewDatabase()
+        ReDim sDetails(100)
+        sDetails(1) = "O'Neill" : sDetails(2) = "Aroha" : sDetails(4) = "1234"
+        Call New WDABase().save_student(lRec, "[Family name],[First names],[SMS Number],[Changed]")
+        Assert.True(lRec > 0)
+        sDetails(50) = "1" : sDetails(17) = "021 555"
+        Call New WDABase().save_student(lRec, "[Swim 50],[Cell phone]")
+        Assert.Equal("O'Neill", New WDABase().retrieve_student_data(lRec, 1))
+        Assert.Equal("021 555", New WDABase().retrieve_student_data(lRec, 17))
+        Assert.Equal("True", New WDABase().retrieve_student_data(lRec, 50))
+    End Sub
+
+    <Fact>
+    Public Sub StaffMemberIsAddedThenUpdated()
+        Dim lRec As Long = -999
+        NewDatabase()
+        ReDim sSDetails(iStafffields)
+        sSDetails(1) = "Smith" : sSDetails(2) = "Jo" : sSDetails(4) = "SMJ"
+        Call New WDABase().save_staff(lRec, "[Family name],[First names],[Code]")
+        Assert.True(lRec > 0)
+        ' The update writes its values into the SQL text between double quotes.
+        sSDetails(8) = "1 O'Brien Road" : sSDetails(38) = "-1"
+        Call New WDABase().save_staff(lRec, "[Address1],[Swim200]")
+        Assert.Equal("1 O'Brien Road", New WDABase().retrieve_staff_data(lRec, 8))
+        Assert.Equal("True", New WDABase().retrieve_staff_data(lRec, 38))
+    End Sub
+
+    <Fact>
+    Public Sub EventIsAddedThenUpdated()
+        Dim lRec As Long = -999
+        Dim r As DataRow
+        test_structure(NewDatabase())
+        ReDim sEDetails(100)
+        sEDetails(1) = "Camp" : sEDetails(7) = "12/03/2025" : sEDetails(13) = "12.50"
+        Call New WDABase().save_event(lRec, "")
+        Assert.True(lRec > 0)
+        sEDetails(70) = "Bring a raincoat"
+        Call New WDABase().save_event(lRec, "[Signposts]")
+        r = Table("Select * from [Events] where [ID] = " & lRec).Rows(0)
+        Assert.Equal("Camp", r(1))
+        Assert.Equal(12.5D, CDec(r(13)))
+        Assert.Equal("Bring a raincoat", r(70))
+    End Sub
+
+    <Fact>
+    Public Sub AppointmentIsAddedThenUpdated()
+        Dim lRec As Long = 0
+        Dim r As DataRow
+        NewDatabase()
+        ReDim sAppDetails(15)
+        sAppDetails(1) = "12/03/2025" : sAppDetails(2) = "09:30" : sAppDetails(3) = "Aroha O'Neill"
+        sAppDetails(4) = "7" : sAppDetails(5) = "01/03/2025" : sAppDetails(7) = "No"
+        sAppuser = "jo"
+        Call New WDABase().save_appointment(lRec, "")
+        Assert.True(lRec > 0)
+        sAppDetails(6) = "Careers" : sAppDetails(13) = "False"
+        Call New WDABase().save_appointment(lRec, "[Purpose],[After_complete]")
+        r = Table("Select * from [Appointments] where [ID] = " & lRec).Rows(0)
+        Assert.Equal("Careers", r(6))
+        Assert.Equal(True, r(9))
+        Assert.Equal(False, r(13))
+        Assert.Equal("jo", r(14))
+    End Sub
+
+    <Fact>
+    Public Sub IncidentIsAddedThenUpdated()
+        Dim lIrec As Long = -999
+        Dim r As DataRow
+        NewDatabase()
+        ReDim sIDetails(30)
+        sIDetails(1) = "3" : sIDetails(2) = "Tongariro" : sIDetails(3) = "12/03/2025" : sIDetails(16) = "Jo Smith"
+        sIDetails(17) = "15" : sIDetails(18) = "Female" : sIDetails(19) = "Student"
+        Call New WDABase().save_incident(lIrec, "[Event ID],[Location],[IDate],[In charge],[Age],[Gender],[Position]")
+        Assert.True(lIrec > 0)
+        sIDetails(6) = "Slip|Fall|"
+        Call New WDABase().save_incident(lIrec, "[Types]")
+        r = Table("Select * from [Incidents] where [ID] = " & lIrec).Rows(0)
+        Assert.Equal("Tongariro", r(2))
+        Assert.Equal("Slip|Fall|", r(6))
+        Assert.Equal(15L, CLng(r(17)))
+    End Sub
+
+    <Fact>
+    Public Sub DefaultIsSavedThenReplaced()
+        NewDatabase()
+        Assert.Equal("", get_default("Principal"))
+        save_default("Principal", "Mrs O'Brien")
+        save_default("Principal", "Mr Rangi")
+        Assert.Equal("Mr Rangi", get_default("Principal"))
+        Assert.Equal(1, Table("Select * from [Defaults]").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub StructureTestAddsColumnsAndDropsNamelessRows()
+        Dim lRec As Long = -999
+        Dim sFile As String = NewDatabase()
+        ReDim sDetails(100)
+        sDetails(4) = "1"
+        Call New WDABase().save_student(lRec, "[SMS Number]")
+        lRec = -999
+        sDetails(1) = "Rangi" : sDetails(4) = "2"
+        Call New WDABase().save_student(lRec, "[Family name],[SMS Number]")
+        test_structure(sFile)
+        ' A second run on the same file finds the columns there and leaves them.
+        test_structure(sFile)
+        Assert.Equal("Special Ed Needs", Table("Select * from [Students]").Columns(95).ColumnName)
+        Assert.Equal("Timing", Table("Select * from [Events]").Columns(71).ColumnName)
+        Assert.Equal(72, Table("Select * from [Events]").Columns.Count)
+        Assert.True(Table("Select * from [Users]").Columns.Contains("Email"))
+        Assert.Equal(1, Table("Select * from [Students]").Rows.Count)
+        Assert.Equal("2", Table("Select [SMS Number] from [Students]").Rows(0)(0))
+    End Sub
+
+End Class
