@@ -50,12 +50,14 @@ Public Class DatabaseTests
         sEDetails(1) = "Camp" : sEDetails(7) = "12/03/2025" : sEDetails(13) = "12.50"
         Call New WDABase().save_event(lRec, "")
         Assert.True(lRec > 0)
-        sEDetails(70) = "Bring a raincoat"
-        Call New WDABase().save_event(lRec, "[Signposts]")
+        ' A flag goes back as the text it was read as, "True".
+        sEDetails(70) = "Bring a raincoat" : sEDetails(39) = "True"
+        Call New WDABase().save_event(lRec, "[Signposts],[Principal Approval]")
         r = Table("Select * from [Events] where [ID] = " & lRec).Rows(0)
         Assert.Equal("Camp", r(1))
         Assert.Equal(12.5D, CDec(r(13)))
         Assert.Equal("Bring a raincoat", r(70))
+        Assert.Equal(True, r(39))
     End Sub
 
     <Fact>

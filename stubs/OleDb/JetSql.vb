@@ -144,6 +144,64 @@ Namespace Global.System.Data.OleDb
             Return sb.ToString
         End Function
 
+        ''' <summary>
+        ''' For each "?" of an INSERT or UPDATE, whether it stands for a Yes/No column of the table:
+        ''' Jet stores the text True or False given there as the flag, where SQLite would keep the text.
+        ''' </summary>
+        Friend Shared Function YesNoMarks(ByVal cn As SqliteConnection, ByVal sSql As String) As List(Of Boolean)
+            Dim l As List(Of String) = Tokens(sSql)
+            Dim marks As New List(Of Boolean)
+            Dim cols As New List(Of String)
+            Dim flags As New List(Of String)
+            Dim sTable As String = ""
+            Dim bInsert, bValues As Boolean
+            Dim i, k, iDepth, iItem As Integer
+            Dim t As String
+
+            k = NextWord(l, -1, 1)
+            If k < l.Count Then
+                bInsert = l(k).ToUpperInvariant = "INSERT"
+                If bInsert Then k = NextWord(l, k, 1)
+                If bInsert Or l(k).ToUpperInvariant = "UPDATE" Then sTable = l(NextWord(l, k, 1)).Trim("["c, "]"c)
+            End If
+            If sTable <> "" Then
+                Using cmd As SqliteCommand = cn.CreateCommand()
+                    cmd.CommandText = "PRAGMA table_info([" & sTable & "])"
+                    Using r As SqliteDataReader = cmd.ExecuteReader()
+                        Do While r.Read()
+                            t = r("type").ToString.ToUpperInvariant
+                            If t.StartsWith("YESNO") Or t.StartsWith("BIT") Or t.StartsWith("LOGICAL") Then flags.Add(r("name").ToString.ToUpperInvariant)
+                        Loop
+                    End Using
+                End Using
+            End If
+            For i = 0 To l.Count - 1
+                t = l(i)
+                If t = "(" Then
+                    iDepth += 1
+                    iItem = 0
+                ElseIf t = ")" Then
+                    iDepth -= 1
+                ElseIf t = "," And iDepth = 1 Then
+                    iItem += 1
+                ElseIf t.ToUpperInvariant = "VALUES" Then
+                    bValues = True
+                ElseIf bInsert And Not bValues And iDepth = 1 And t.StartsWith("[") Then
+                    cols.Add(t)
+                ElseIf t = "?" Then
+                    ' an INSERT's value by its place in the list, an UPDATE's by the name before "="
+                    If bValues Then
+                        t = If(iItem < cols.Count, cols(iItem), "")
+                    Else
+                        k = NextWord(l, i, -1)
+                        t = If(k > 0 AndAlso l(k) = "=", l(NextWord(l, k, -1)), "")
+                    End If
+                    marks.Add(flags.Contains(t.Trim("["c, "]"c).ToUpperInvariant))
+                End If
+            Next
+            Return marks
+        End Function
+
     End Class
 
     ''' <summary>VBA's Left(text, n).</summary>

@@ -37,6 +37,8 @@ Namespace Global.System.Data.OleDb
             Dim iMarks As Integer
             Dim cmd As SqliteCommand
             Dim p As OleDbParameter
+            Dim vValue As Object
+            Dim marks As List(Of Boolean) = Nothing
             If Connection Is Nothing OrElse Connection.State = ConnectionState.Closed Then
                 Throw New InvalidOperationException("The command requires an open and available Connection. The connection's current state is closed.")
             End If
@@ -46,7 +48,12 @@ Namespace Global.System.Data.OleDb
                 Throw New OleDbException("No value given for one or more required parameters.", Nothing)
             End If
             For Each p In Parameters.Items
-                cmd.Parameters.Add(New SqliteParameter With {.Value = If(p.Value, DBNull.Value)})
+                vValue = If(p.Value, DBNull.Value)
+                If TypeOf vValue Is String AndAlso (String.Equals(vValue, "True", StringComparison.OrdinalIgnoreCase) Or String.Equals(vValue, "False", StringComparison.OrdinalIgnoreCase)) Then
+                    If marks Is Nothing Then marks = JetSql.YesNoMarks(Connection.Sqlite, CommandText)
+                    If cmd.Parameters.Count < marks.Count AndAlso marks(cmd.Parameters.Count) Then vValue = String.Equals(vValue, "True", StringComparison.OrdinalIgnoreCase)
+                End If
+                cmd.Parameters.Add(New SqliteParameter With {.Value = vValue})
             Next
             Return cmd
         End Function
