@@ -257,6 +257,12 @@ Partial Public Class WDABase
                         Command.Parameters.AddWithValue(sj, "" & sDetails(77))
                     Case "[Allergies]"
                         Command.Parameters.AddWithValue(sj, "" & sDetails(78))
+                    Case "[Diet]"
+                        Command.Parameters.AddWithValue(sj, "" & sDetails(81))
+                    Case "[Medsapproved]"
+                        Command.Parameters.AddWithValue(sj, "" & sDetails(82))
+                    Case "[Safety]"
+                        Command.Parameters.AddWithValue(sj, "" & sDetails(83))
                     Case "[Changed]"
                         ' Always stored as 1 on insert, whatever sDetails holds. The parameter
                         ' name is only a label, since binding is positional.

@@ -16,13 +16,14 @@ Public Class DatabaseTests
         Dim lRec As Long = -999
         NewDatabase()
         ReDim sDetails(100)
-        sDetails(1) = "O'Neill" : sDetails(2) = "Aroha" : sDetails(4) = "1234"
-        Call New WDABase().save_student(lRec, "[Family name],[First names],[SMS Number],[Changed]")
+        ' A new student is first written from a box of the medical page, as frmOEStudents does.
+        sDetails(81) = "No nuts" : sDetails(4) = "1234"
+        Call New WDABase().save_student(lRec, "[Diet],[SMS Number]")
         Assert.True(lRec > 0)
-        sDetails(50) = "1" : sDetails(17) = "021 555"
-        Call New WDABase().save_student(lRec, "[Swim 50],[Cell phone]")
+        sDetails(1) = "O'Neill" : sDetails(50) = "1"
+        Call New WDABase().save_student(lRec, "[Family name],[Swim 50]")
         Assert.Equal("O'Neill", New WDABase().retrieve_student_data(lRec, 1))
-        Assert.Equal("021 555", New WDABase().retrieve_student_data(lRec, 17))
+        Assert.Equal("No nuts", New WDABase().retrieve_student_data(lRec, 81))
         Assert.Equal("True", New WDABase().retrieve_student_data(lRec, 50))
     End Sub
 
