@@ -8,6 +8,8 @@ Imports solvelix.modOE
 Public Class frmOEStaffSearch
     Public lRecid As Long
     Public sStaffname, sKeyin As String
+    ''' <summary>Searches [Staff]; frmOESearch clears it to search [Students].</summary>
+    Public bStaff As Boolean = True
     Dim iShown As Integer
     ''' <summary>
     ''' KeyPreview is on, so this also sees keys typed into txtlook. A digit 1-9 picks the row with
@@ -96,7 +98,7 @@ Public Class frmOEStaffSearch
             KWrapper.OpenConnection()
             ' Matches the prefix case-insensitively. With "SMI", iLen is 3, giving
             ' left(ucase([Family name]),3) = 'SMI'.
-            KWrapper.SQL = "Select [ID], [Family name], [First names] from [Staff] where left(ucase([Family name])," & iLen & ") = '" & twinapostrophes(sSearch) & "' ORDER BY [Family name], [First names]"
+            KWrapper.SQL = "Select [ID], [Family name], [First names] from " & IIf(bStaff, "[Staff]", "[Students]") & " where left(ucase([Family name])," & iLen & ") = '" & twinapostrophes(sSearch) & "' ORDER BY [Family name], [First names]"
             KWrapper.InitialiseCommand()
             KWrapper.InitialiseDataAdapter()
 
