@@ -30,13 +30,13 @@ Partial Class frmOESeverity
         '
         Me.lblHelp.Location = New System.Drawing.Point(12, 12)
         Me.lblHelp.Name = "lblHelp"
-        Me.lblHelp.Size = New System.Drawing.Size(360, 130)
+        Me.lblHelp.Size = New System.Drawing.Size(360, 64)
         Me.lblHelp.TabIndex = 0
         Me.lblHelp.Text = "Severity rank 1 to Severity rank 10 say how serious an incident was: Severity rank 1 is the least serious, Severity rank 10 the most serious. Choose the rank that best fits what happened and what came of it, and use the same ranks for every incident so that they can be compared."
         '
         'cmdClose
         '
-        Me.cmdClose.Location = New System.Drawing.Point(297, 150)
+        Me.cmdClose.Location = New System.Drawing.Point(297, 84)
         Me.cmdClose.Name = "cmdClose"
         Me.cmdClose.Size = New System.Drawing.Size(75, 23)
         Me.cmdClose.TabIndex = 1
@@ -47,7 +47,7 @@ Partial Class frmOESeverity
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 185)
+        Me.ClientSize = New System.Drawing.Size(384, 119)
         Me.Controls.Add(Me.cmdClose)
         Me.Controls.Add(Me.lblHelp)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
