@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Lists the events; a click on a row picks it or lets it go again (its column 1 turns Gold).
 ''' "Add" sets bSome when any row is picked; the caller reads the Gold rows of grdEvents: column 0
-''' the event's ID, 1 its start date, 2 its end date, 3 its title, 4 its cost. It hides rather
-''' than closes, so the caller can still read the grid.
+''' the event's ID, 1 its start date, 2 its end date, 3 its title, 4 its cost. It ends by its
+''' DialogResult, which hides it and keeps the grid readable.
 ''' </summary>
 Public Class frmOEAddevent
     Public sWho As String
@@ -54,11 +54,11 @@ Public Class frmOEAddevent
         For r As Integer = 1 To grdEvents.Rows - 1
             If grdEvents.Cell(r, 1).BackColor = Color.Gold Then bSome = True
         Next
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         bSome = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

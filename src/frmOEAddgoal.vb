@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Opened on a student's goal or benchmark (sText, bBenchmark says which). The user deletes it
 ''' (bDelete), adds a new goal with up to three benchmarks (txtNewgoal, txtNewbenchmark1-3), or adds
-''' a benchmark to this goal (txtNewbenchmark); Cancel sets bCancelled. It hides rather than
-''' closes, so the caller can still read its answer.
+''' a benchmark to this goal (txtNewbenchmark); Cancel sets bCancelled. It ends by its
+''' DialogResult, which hides it and keeps its answer readable.
 ''' </summary>
 Public Class frmOEAddgoal
     Public sText As String
@@ -25,15 +25,15 @@ Public Class frmOEAddgoal
 
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         bDelete = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         bCancelled = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -20,11 +20,11 @@ Public Class frmOEDocselect
         For Each s As String In clbDocs.CheckedItems
             sDocselected = sDocselected & sLeft(s, 4) & "|"
         Next
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         sDocselected = "Cancel"
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Edits a pick list held as one pipe-terminated string, e.g. "Teacher|Parent|". Save stores the
 ''' edited list under the default named by sPurpose and leaves it in sList; Cancel leaves both as
-''' they were. It hides rather than closes, so the caller can still read sList.
+''' they were. It ends by its DialogResult, which hides it and keeps sList readable.
 ''' </summary>
 Public Class frmOEPopup
     Public sList, sPurpose As String
@@ -38,10 +38,10 @@ Public Class frmOEPopup
             sList = sList & s & "|"
         Next
         save_default(sPurpose, sList)
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -2,7 +2,7 @@
 ''' Edits a list of doctors or dentists held as one string of "Name~Phone~Address|" entries. The
 ''' list shows the names; picking one shows its details. Save stores the list under the default
 ''' named by sPurpose and leaves it in sList; Cancel leaves both as they were. sItem names one entry
-''' ("Doctor"). It hides rather than closes, so the caller can still read sList.
+''' ("Doctor"). It ends by its DialogResult, which hides it and keeps sList readable.
 ''' </summary>
 Public Class frmOEPopupdocs
     Public sList, sPurpose, sItem As String
@@ -83,10 +83,10 @@ Public Class frmOEPopupdocs
             sList = sList & d.sText & "|"
         Next
         save_default(sPurpose, sList)
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -4,6 +4,6 @@
 Public Class frmOESeverity
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -2,8 +2,9 @@ Imports System.Windows.Forms.KeyEventArgs
 Imports solvelix.modOE
 
 ''' <summary>
-''' Returns its choice through lRecid and sStaffname. It hides rather than closes, so the caller can
-''' still read them, and Cancel leaves 0 and "".
+''' Returns its choice through lRecid and sStaffname. It ends by its DialogResult, which hides it (Hide
+''' would leave the caller's screen disabled under Mono) and keeps them readable; Cancel leaves 0
+''' and "".
 ''' </summary>
 Public Class frmOEStaffSearch
     Public lRecid As Long
@@ -24,14 +25,14 @@ Public Class frmOEStaffSearch
             sStaffname = vsfFound.Cell(0, 1).Text
             ' Drops everything up to the first space, so "3 Smith, Ann" becomes "Smith, Ann".
             sStaffname = sRight(sStaffname, Len(sStaffname) - InStr(sStaffname, " "))
-            Me.Hide()
+            Me.DialogResult = DialogResult.OK
         Else
             iLoop = InStr("123456789", e.KeyChar)
             If iLoop < vsfFound.Rows And iLoop > 0 Then
                 lRecid = Val(vsfFound.Cell(iLoop, 0).Text)
                 sStaffname = vsfFound.Cell(iLoop, 1).Text
                 sStaffname = sRight(sStaffname, Len(sStaffname) - InStr(sStaffname, " "))
-                Me.Hide()
+                Me.DialogResult = DialogResult.OK
             End If
         End If
      
@@ -71,7 +72,7 @@ Public Class frmOEStaffSearch
             If InStr("0123456789", sStaff) > 0 Then
                 sStaffname = sRight(sStaffname, Len(sStaffname) - InStr(sStaffname, " "))
             End If
-            Me.Hide()
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 
@@ -132,7 +133,7 @@ Public Class frmOEStaffSearch
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         lRecid = 0
         sStaffname = ""
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
 
@@ -148,7 +149,7 @@ Public Class frmOEStaffSearch
                 If InStr("0123456789", sLeft(sStaffname, 1)) > 0 Then
                     sStaffname = sRight(sStaffname, Len(sStaffname) - InStr(sStaffname, " "))
                 End If
-                Me.Hide()
+                Me.DialogResult = DialogResult.OK
             End If
         End If
 

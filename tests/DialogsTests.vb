@@ -12,22 +12,31 @@ Public Class DialogsTests
         w.Dispose()
     End Sub
 
-    ' The pick list is edited as its callers open it, and saved under the default they reload from.
+    ' The pick list is edited as its callers open it, modally over their screen, and saved under the
+    ' default they reload from; their screen is usable again afterwards.
     <Fact>
     Public Sub PopupSavesTheEditedListUnderItsDefault()
         NewDatabase()
-        Using f As New frmOEPopup
+        Using fScreen As New Form, f As New frmOEPopup
+            fScreen.Show()
             f.sList = " |Spouse|Partner"
             f.sPurpose = "Relationships"
             f.setup()
-            f.Show()
-            f.lstItems.SelectedItem = "Partner"
-            f.cmdDelete.PerformClick()
-            f.txtItem.Text = "Friend"
-            f.cmdAdd.PerformClick()
-            f.cmdSave.PerformClick()
+            Dim tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     If Not f.Visible Then Exit Sub
+                                     tmr.Stop()
+                                     f.lstItems.SelectedItem = "Partner"
+                                     f.cmdDelete.PerformClick()
+                                     f.txtItem.Text = "Friend"
+                                     f.cmdAdd.PerformClick()
+                                     f.cmdSave.PerformClick()
+                                 End Sub
+            tmr.Start()
+            f.ShowDialog()
             Assert.Equal(" |Spouse|Friend|", get_default("Relationships"))
             Assert.Equal(" |Spouse|Friend|", f.sList)
+            Assert.True(fScreen.Enabled)
         End Using
     End Sub
 
