@@ -1,7 +1,7 @@
 Partial Public Class frmOEStaff
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmOEStaff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmOEStaff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.SplitContainer2.SplitterDistance = 158
         Me.Panel5.Height = 25
         Me.lblTop.Text = ""
@@ -56,7 +56,7 @@ Partial Public Class frmOEStaff
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Arrow
     End Sub
 
-    Private Sub frmOEStaff_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmOEStaff_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Every resize puts the form back at the origin with the stored main size, so it cannot be
         ' moved or resized. The splitter position and panel height are reapplied as well.
         Me.Left = 0 : Me.Top = 0

@@ -442,7 +442,7 @@ Partial Public Class frmOEStaff
         ' There is no sDatain or bLoading check here, so every change of selection writes
         ' [Doctor], including one made in code.
         If txtFamilyname.Text <> "" Then
-            sDetails(28) = cmbDoctors.Text
+            sSDetails(28) = cmbDoctors.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[Doctor]")
             WDAS.Dispose()
