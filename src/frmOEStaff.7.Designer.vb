@@ -592,11 +592,12 @@ Partial Class frmOEStaff
         Me.cmdPending.TabIndex = 8
         Me.cmdPending.Text = "Pending events"
         Me.cmdPending.UseVisualStyleBackColor = True
+        Me.cmdPending.Visible = False
         '
         'Label55
         '
         Me.Label55.AutoSize = True
-        Me.Label55.Location = New System.Drawing.Point(4, 297)
+        Me.Label55.Location = New System.Drawing.Point(4, 269)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(40, 13)
         Me.Label55.TabIndex = 9
@@ -605,14 +606,14 @@ Partial Class frmOEStaff
         'cmbDisplay
         '
         Me.cmbDisplay.FormattingEnabled = True
-        Me.cmbDisplay.Location = New System.Drawing.Point(46, 294)
+        Me.cmbDisplay.Location = New System.Drawing.Point(46, 266)
         Me.cmbDisplay.Name = "cmbDisplay"
         Me.cmbDisplay.Size = New System.Drawing.Size(108, 21)
         Me.cmbDisplay.TabIndex = 10
         '
         'cmdAdd
         '
-        Me.cmdAdd.Location = New System.Drawing.Point(4, 324)
+        Me.cmdAdd.Location = New System.Drawing.Point(4, 296)
         Me.cmdAdd.Name = "cmdAdd"
         Me.cmdAdd.Size = New System.Drawing.Size(150, 24)
         Me.cmdAdd.TabIndex = 11
@@ -621,7 +622,7 @@ Partial Class frmOEStaff
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(4, 352)
+        Me.Button1.Location = New System.Drawing.Point(4, 324)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(150, 24)
         Me.Button1.TabIndex = 12
@@ -630,7 +631,7 @@ Partial Class frmOEStaff
         '
         'cmdBack
         '
-        Me.cmdBack.Location = New System.Drawing.Point(4, 380)
+        Me.cmdBack.Location = New System.Drawing.Point(4, 352)
         Me.cmdBack.Name = "cmdBack"
         Me.cmdBack.Size = New System.Drawing.Size(150, 24)
         Me.cmdBack.TabIndex = 13
@@ -639,7 +640,7 @@ Partial Class frmOEStaff
         '
         'cmdNext
         '
-        Me.cmdNext.Location = New System.Drawing.Point(4, 408)
+        Me.cmdNext.Location = New System.Drawing.Point(4, 380)
         Me.cmdNext.Name = "cmdNext"
         Me.cmdNext.Size = New System.Drawing.Size(150, 24)
         Me.cmdNext.TabIndex = 14
@@ -648,7 +649,7 @@ Partial Class frmOEStaff
         '
         'cmdDelete
         '
-        Me.cmdDelete.Location = New System.Drawing.Point(4, 436)
+        Me.cmdDelete.Location = New System.Drawing.Point(4, 408)
         Me.cmdDelete.Name = "cmdDelete"
         Me.cmdDelete.Size = New System.Drawing.Size(150, 24)
         Me.cmdDelete.TabIndex = 15
@@ -657,7 +658,7 @@ Partial Class frmOEStaff
         '
         'cmdImport
         '
-        Me.cmdImport.Location = New System.Drawing.Point(4, 464)
+        Me.cmdImport.Location = New System.Drawing.Point(4, 436)
         Me.cmdImport.Name = "cmdImport"
         Me.cmdImport.Size = New System.Drawing.Size(150, 24)
         Me.cmdImport.TabIndex = 16
@@ -666,7 +667,7 @@ Partial Class frmOEStaff
         '
         'cmdMUSACUpdate
         '
-        Me.cmdMUSACUpdate.Location = New System.Drawing.Point(4, 492)
+        Me.cmdMUSACUpdate.Location = New System.Drawing.Point(4, 464)
         Me.cmdMUSACUpdate.Name = "cmdMUSACUpdate"
         Me.cmdMUSACUpdate.Size = New System.Drawing.Size(150, 24)
         Me.cmdMUSACUpdate.TabIndex = 17
