@@ -120,7 +120,8 @@ Namespace Global.System.Data.OleDb
                                 k = l.IndexOf(")", k)
                                 l(k) = ") COLLATE NOCASE"
                             Else
-                                l(i) = t & " COLLATE NOCASE"
+                                ' MEMO names no type SQLite knows, which would keep "0010" as a number
+                                l(i) = If(t.ToUpperInvariant = "MEMO", "TEXT", t) & " COLLATE NOCASE"
                             End If
                     End Select
                 ElseIf NextWord(l, i, 1) < l.Count AndAlso l(NextWord(l, i, 1)) = "(" Then
