@@ -258,6 +258,7 @@ Partial Public Class frmOEConfig
     ''' </summary>
     Private Sub save_docs()
         Dim docs As String
+        Dim i As Integer
         docs = ""
         For i = 1 To grdUserdocs.Rows - 1
             docs = docs + grdUserdocs.Cell(i, 0).Text + "^" + grdUserdocs.Cell(i, 1).Text + "|"
@@ -302,6 +303,7 @@ Partial Public Class frmOEConfig
 
     Private Sub save_signposts()
         Dim docs As String
+        Dim i As Integer
         docs = ""
         For i = 1 To grdSignposts.Rows - 1
             ' Rows with an empty column 1 are left out of the saved value, while column 2 is saved

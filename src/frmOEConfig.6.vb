@@ -365,7 +365,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button477_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button477_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button477.Click
 		
         If Button477.BackColor = System.Drawing.Color.OrangeRed Then
             Button477.BackColor = System.Drawing.Color.LawnGreen
@@ -425,7 +425,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button444_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button444_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button444.Click
 		
         If Button444.BackColor = System.Drawing.Color.OrangeRed Then
             Button444.BackColor = System.Drawing.Color.LawnGreen
@@ -438,7 +438,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button400_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button400_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button400.Click
 		
         If Button400.BackColor = System.Drawing.Color.OrangeRed Then
             Button400.BackColor = System.Drawing.Color.LawnGreen
@@ -450,7 +450,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button411_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button411_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button411.Click
 		
         If Button411.BackColor = System.Drawing.Color.OrangeRed Then
             Button411.BackColor = System.Drawing.Color.LawnGreen
@@ -463,7 +463,7 @@ Partial Public Class frmOEConfig
 	End Sub
 	
 	
-	Private Sub Button422_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button422_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button422.Click
 		
         If Button422.BackColor = System.Drawing.Color.OrangeRed Then
             Button422.BackColor = System.Drawing.Color.LawnGreen
@@ -520,7 +520,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button366_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button366_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button366.Click
 		
         If Button366.BackColor = System.Drawing.Color.OrangeRed Then
             Button366.BackColor = System.Drawing.Color.LawnGreen
@@ -531,7 +531,7 @@ Partial Public Class frmOEConfig
 		save_chosen()
 		
 	End Sub
-	Private Sub Button377_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button377_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button377.Click
 		
         If Button377.BackColor = System.Drawing.Color.OrangeRed Then
             Button377.BackColor = System.Drawing.Color.LawnGreen
@@ -542,7 +542,7 @@ Partial Public Class frmOEConfig
 		save_chosen()
 		
 	End Sub
-	Private Sub Button388_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button388_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button388.Click
 		
         If Button388.BackColor = System.Drawing.Color.OrangeRed Then
             Button388.BackColor = System.Drawing.Color.LawnGreen
@@ -554,7 +554,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button399_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button399_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button399.Click
 		
         If Button399.BackColor = System.Drawing.Color.OrangeRed Then
             Button399.BackColor = System.Drawing.Color.LawnGreen
@@ -566,7 +566,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button433_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button433_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button433.Click
 		
         If Button433.BackColor = System.Drawing.Color.OrangeRed Then
             Button433.BackColor = System.Drawing.Color.LawnGreen
@@ -602,7 +602,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button511_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button511_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button511.Click
 		
         If Button511.BackColor = System.Drawing.Color.OrangeRed Then
             Button511.BackColor = System.Drawing.Color.LawnGreen
@@ -762,7 +762,7 @@ Partial Public Class frmOEConfig
 		
 	End Sub
 	
-	Private Sub Button303_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button303_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button303.Click
 		
         If Button303.BackColor = System.Drawing.Color.OrangeRed Then
             Button303.BackColor = System.Drawing.Color.LawnGreen
