@@ -151,7 +151,6 @@ Partial Public Class frmOEConfig
         For i = 0 To lstStrategies.Items.Count - 1
             sStrats = sStrats & lstStrategies.Items.Item(i).ToString & "|"
         Next
-        MsgBox("Saving " & sStrats & " icorrow " & iCurrow.ToString)
         grdpeople.Cell(iCurrow, 2).Text = sStrats
         Dim wda As New WDABase
         If iCat = 1 Then

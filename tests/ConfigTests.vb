@@ -1,0 +1,135 @@
+Imports System.Reflection
+
+''' <summary>
+''' The configuration screen (frmOEConfig), driven as a user does: its buttons are clicked, its
+''' boxes and grids filled and left, then the stored settings are read and the screen opened again.
+''' </summary>
+Public Class ConfigTests
+
+    ' Raises a control's event through its protected On... method, as Windows Forms does.
+    Private Shared Sub Raise(ByVal ctl As Control, ByVal sEvent As String, ByVal args As EventArgs)
+        ctl.GetType().GetMethod("On" & sEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {args})
+    End Sub
+
+    Private Shared Sub Click(ByVal ctl As Control)
+        Raise(ctl, "Click", EventArgs.Empty)
+    End Sub
+
+    ' Clicks data row iRow of a grid (header and rows are 20 pixels high) in its first shown column.
+    Private Shared Sub ClickRow(ByVal grd As FlexCell.Grid, ByVal iRow As Integer)
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, 40, iRow * 20 + 10, 0)
+        Raise(grd, "MouseMove", m)
+        Raise(grd, "MouseDown", m)
+        Raise(grd, "Click", m)
+    End Sub
+
+    ' Types into a box as a user does: it gets the focus, takes the text and loses the focus.
+    Private Shared Sub TypeInto(ByVal t As TextBox, ByVal sText As String)
+        Raise(t, "GotFocus", EventArgs.Empty)
+        t.Text = sText
+        Raise(t, "LostFocus", EventArgs.Empty)
+    End Sub
+
+    Private Shared Function Opened() As frmOEConfig
+        Dim f As New frmOEConfig
+        f.Show()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub HazardAddedIsStoredAndShownAgain()
+        NewDatabase()
+        Dim f = Opened()
+        Click(f.cmdHazards)
+        f.grdHazards.Cell(1, 1).Text = "Fall"
+        f.grdHazards.Cell(1, 2).Text = "Loose rock"
+        f.grdHazards.Cell(1, 3).Text = "Helmets"
+        Raise(f.grdHazards, "Leave", EventArgs.Empty)
+        f.Dispose()
+        Assert.Equal("Fall|Loose rock|Helmets~", get_default("Hazards"))
+
+        f = Opened()
+        Click(f.cmdHazards)
+        Assert.Equal(12, f.TabConfig.SelectedIndex)
+        Assert.Equal("Loose rock", f.grdHazards.Cell(1, 2).Text)
+        Assert.Equal("", f.grdHazards.Cell(2, 1).Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RamsFactorWithStrategiesIsSavedAndReloaded()
+        NewDatabase()
+        Dim f = Opened()
+        Click(f.cmdRams)
+        Click(f.Button2)
+        TypeInto(f.txtFactor, "Weather")
+        ClickRow(f.grdpeople, 1)
+        Click(f.Button3)
+        TypeInto(f.txtStrategy, "Check the forecast")
+        f.Dispose()
+
+        Dim db As New WDABase
+        Dim dt As New DataTable
+        db.SQL = "SELECT [Factor],[Strategies] FROM [Rams_people]"
+        db.FillDataTable(dt)
+        db.Dispose()
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal("Weather", dt.Rows(0).Item(0))
+        Assert.Equal("Check the forecast|", dt.Rows(0).Item(1))
+
+        f = Opened()
+        Click(f.cmdRams)
+        Assert.Equal("Weather", f.grdpeople.Cell(1, 1).Text)
+        ClickRow(f.grdpeople, 1)
+        Assert.Equal("Weather", f.txtFactor.Text)
+        Assert.Equal(1, f.lstStrategies.Items.Count)
+        Assert.Equal("Check the forecast", f.lstStrategies.Items(0))
+        ' The equipment factors are kept apart.
+        f.TabControl1.SelectedIndex = 1
+        Assert.Equal(1, f.grdpeople.Rows)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CriticalIncidentIsSavedAndShownAgain()
+        NewDatabase()
+        Dim f = Opened()
+        Click(f.cmdCriticals)
+        TypeInto(f.txtRisk1, "Fire")
+        TypeInto(f.txtGear1, "Extinguisher")
+        f.Dispose()
+        Assert.Equal("Fire||Extinguisher", get_default("Critical 1"))
+
+        f = Opened()
+        Click(f.cmdCriticals)
+        Assert.Equal("Fire", f.txtRisk1.Text)
+        Assert.Equal("Extinguisher", f.txtGear1.Text)
+        Assert.Equal("", f.txtRisk2.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RiskSetAndLevelDocumentsAreStored()
+        NewDatabase()
+        Dim f = Opened()
+        Click(f.cmdRisks)
+        f.optSet3.Checked = True
+        ClickRow(f.grdRisklevels, 3)
+        f.grdDocsattached.Cell(1, 2).Text = "1"
+        f.grdDocsattached.Cell(7, 2).Text = "1"
+        Raise(f.grdDocsattached, "Leave", EventArgs.Empty)
+        f.Dispose()
+        Assert.Equal("3", get_default("Risk Set"))
+        Assert.Equal("|01.0|05.1|", get_default("Risk level docs 3"))
+
+        f = Opened()
+        Click(f.cmdRisks)
+        Assert.True(f.optSet3.Checked)
+        Assert.Equal(2, f.TabControl2.SelectedIndex)
+        ClickRow(f.grdRisklevels, 3)
+        Assert.Equal("1", f.grdDocsattached.Cell(7, 2).Text)
+        Assert.Equal("0", f.grdDocsattached.Cell(2, 2).Text)
+        f.Dispose()
+    End Sub
+
+End Class
