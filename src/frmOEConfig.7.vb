@@ -270,9 +270,9 @@ Partial Public Class frmOEConfig
             .Range(0, 0, .Rows - 1, .Cols - 1).ClearAll()
             .Cols = 3
             .Rows = sDocs.Length + 1
-            .Column(0).Width = 180
-            .Column(1).Width = 40
-            .Column(2).Width = 40
+            .Column(0).Width = 140
+            .Column(1).Width = 30
+            .Column(2).Width = 30
             .Column(2).CellType = CellTypeEnum.CheckBox
             .Cell(0, 0).Text = "Document"
             .Cell(0, 2).Text = "Required"
