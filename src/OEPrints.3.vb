@@ -13,6 +13,8 @@ Partial Module OEPrints
         ' Driver assurance form
 
         Dim ic As Integer = iCopies
+        Dim ctr As Integer
+        Dim i As Integer
         ' Zero copies still prints one. A negative count isn't raised to one; the loop below then
         ' runs no times, and an empty document is started and ended.
         If ic = 0 Then ic = 1
@@ -178,6 +180,7 @@ Partial Module OEPrints
         ' parents permission slip
 
         Dim ic As Integer = iCopies
+        Dim ctr As Integer
         If ic = 0 Then ic = 1
 
         ' set up the printer
@@ -308,6 +311,7 @@ Partial Module OEPrints
     Public Sub print_23Transport4(ByRef cpd As C1.C1PrintDocument.C1PrintDocument, ByVal lEventrec As Long, ByVal sDocument As String, ByVal iCopies As Integer)
 
         Dim ic As Integer = iCopies
+        Dim ctr As Integer
         If ic = 0 Then ic = 1
 
         ' set up the printer

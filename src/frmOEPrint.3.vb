@@ -460,7 +460,7 @@ Partial Public Class frmOEPrint
         TabControl4.SelectedIndex = 0
     End Sub
 
-    Private Sub lstDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstDocs.Click
+    Private Sub lstDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstDocs.Click, lstDocs.SelectedIndexChanged
         Dim dt As DataTable
         If lstDocs.SelectedIndex > -1 Then
             sDocument = lstDocs.SelectedItem

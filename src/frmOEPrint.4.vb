@@ -398,7 +398,7 @@ Partial Public Class frmOEPrint
         TabControl2.SelectedIndex = 0
     End Sub
 
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim newfontstyle As FontStyle
         If rtbDoc.SelectionFont.Bold = True Then
             ' FontStyle is a flag set with Bold = 1, so subtracting or adding 1 clears or sets
@@ -419,7 +419,7 @@ Partial Public Class frmOEPrint
 
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim newfontstyle As FontStyle
         If rtbDoc.SelectionFont.Italic = True Then
             ' Italic is flag value 2, toggled the same way as Bold.
@@ -435,7 +435,7 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Dim newfontstyle As FontStyle
         If rtbDoc.SelectionFont.Underline = True Then
             ' Underline is flag value 4, toggled the same way as Bold.
@@ -451,7 +451,7 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub cmbFontName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbFontName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFontName.SelectedIndexChanged
         Dim sFontName As String
         Dim sSize As Single
         Dim newfontstyle As FontStyle
@@ -473,7 +473,7 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub cmbFontsize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbFontsize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFontsize.SelectedIndexChanged
         Dim sFontName As String
         Dim sSize As Single
         Dim newfontstyle As FontStyle
@@ -491,17 +491,17 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         TabControl5.SelectedIndex = 0
         TabControl2.SelectedIndex = 0
     End Sub
 
-    Private Sub Button9_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         TabControl5.SelectedIndex = 0
         TabControl2.SelectedIndex = 0
     End Sub
 
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         TabControl5.SelectedIndex = 0
         TabControl2.SelectedIndex = 0
         c1pBtnFilePrint1.Enabled = True
@@ -510,7 +510,7 @@ Partial Public Class frmOEPrint
         c1pBtnFileSave2.Enabled = True
     End Sub
 
-    Private Sub Panel12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Panel12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Panel12.Click
         cdl1.Color = Panel12.BackColor
         ' The dialog's result is not checked. Cancelling leaves cdl1.Color at the panel's colour,
         ' which is then reapplied to the selection.
@@ -519,7 +519,7 @@ Partial Public Class frmOEPrint
         rtbDoc.SelectionColor = cdl1.Color
     End Sub
 
-    Private Sub cmdCalendar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCalendar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalendar.Click
         clear_buttons()
         ' Alpha 255 makes the highlight fully opaque.
         cmdCalendar.BackColor = Color.FromArgb(255, 0, 105, 255)

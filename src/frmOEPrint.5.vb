@@ -25,7 +25,7 @@ Partial Public Class frmOEPrint
 
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         sfd1.FileName = ".pdf"
         sfd1.Filter = "pdf|*.pdf"
         sfd1.ShowDialog()
@@ -42,7 +42,7 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub optOfficial_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optOfficial_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optOfficial.CheckedChanged
         ' This handler runs when the button is cleared as well as when it is checked, so the
         ' default is written either way. Only the block below depends on the new state.
         If bSetting = False Then
@@ -76,7 +76,7 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub optOfficial1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optOfficial1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optOfficial1.CheckedChanged
         If bSetting = False Then
             ' Print choices are stored under "Doc print", separate from the design default "Doc
             ' start". "0" means official and "1" means unofficial.
@@ -100,7 +100,7 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub optUnofficial_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optUnofficial_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optUnofficial.CheckedChanged
         If bSetting = False Then
             save_default("Doc start", "1")
         End If
@@ -126,7 +126,7 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub optUnofficial1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optUnofficial1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optUnofficial1.CheckedChanged
         If bSetting = False Then
             save_default("Doc print", "1")
         End If

@@ -547,7 +547,7 @@ Partial Public Class frmOEPrint
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Button4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button4.MouseDown
         bHright = True
         iLogowidth = iLogowidth + 3
         If iLogowidth > 900 Then
@@ -560,7 +560,7 @@ Partial Public Class frmOEPrint
         checktimer()
     End Sub
 
-    Private Sub Button4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button4.MouseUp
         bHright = False
         Label4.Text = Format$(iLogowidth, "###")
         grdDocs.Cell(iDocrow, 5).Text = iLogowidth.ToString
@@ -571,7 +571,7 @@ Partial Public Class frmOEPrint
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Button2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseDown
         bVUp = True
         iLogoheight = iLogoheight + 2
         If iLogoheight > 500 Then
@@ -584,7 +584,7 @@ Partial Public Class frmOEPrint
         checktimer()
     End Sub
 
-    Private Sub Button2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseUp
         bVUp = False
         Label8.Text = Format$(iLogoheight, "###")
         grdDocs.Cell(iDocrow, 7).Text = iLogoheight.ToString
@@ -595,7 +595,7 @@ Partial Public Class frmOEPrint
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Button3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button3.MouseDown
         bVDown = True
         iLogoheight = iLogoheight - 2
         If iLogoheight < 1 Then
@@ -608,7 +608,7 @@ Partial Public Class frmOEPrint
         checktimer()
     End Sub
 
-    Private Sub Button3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button3.MouseUp
         bVDown = False
         Label8.Text = Format$(iLogoheight, "###")
         grdDocs.Cell(iDocrow, 7).Text = iLogoheight.ToString
@@ -639,7 +639,7 @@ Partial Public Class frmOEPrint
 
     End Sub
 
-    Private Sub optLogoleft_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optLogoleft_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLogoleft.CheckedChanged
         If bLoading = False And optLogoleft.Checked = True Then
             iLogopos = 0
             grdDocs.Cell(iDocrow, 5).Text = "0"
@@ -652,7 +652,7 @@ Partial Public Class frmOEPrint
         End If
     End Sub
 
-    Private Sub optLogocentre_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optLogocentre_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLogocentre.CheckedChanged
         If bLoading = False And optLogocentre.Checked = True Then
             iLogopos = 1
             grdDocs.Cell(iDocrow, 5).Text = "1"
@@ -666,7 +666,7 @@ Partial Public Class frmOEPrint
 
     End Sub
 
-    Private Sub optLogoright_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optLogoright_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLogoright.CheckedChanged
         If bLoading = False And optLogoright.Checked = True Then
             iLogopos = 2
             grdDocs.Cell(iDocrow, 5).Text = "2"

@@ -181,6 +181,7 @@ Public Class frmOEWeblinks
             bEdit = False
         End If
         Dim sData As String
+        Dim iCount As Integer
         For iCount = 1 To 14
             ' Each slot is looked up under its own key, "Weblink 1" through "Weblink 14".
             sData = get_default("Weblink " & iCount.ToString)
