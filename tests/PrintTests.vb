@@ -1,0 +1,143 @@
+Imports System.Reflection
+
+''' <summary>
+''' What the tests of the print and schedule screens do as a user would: raise a control's event,
+''' click a grid cell, and read what a print document drew.
+''' </summary>
+Module ScreenDriver
+    Private Const Anything As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+
+    ''' <summary>Raises one of a control's events through its On... method, e.g. "OnLostFocus".</summary>
+    Public Sub Raise(ByVal c As Control, ByVal sOnEvent As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(sOnEvent, Anything, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
+    End Sub
+
+    ''' <summary>Presses and releases the mouse on a grid cell, then clicks it.</summary>
+    Public Sub ClickCell(ByVal g As FlexCell.Grid, ByVal iRow As Integer, ByVal iCol As Integer)
+        Dim r As Drawing.Rectangle = CType(GetType(FlexCell.Grid).GetMethod("CellRectangle", Anything).Invoke(g, New Object() {iRow, iCol}), Drawing.Rectangle)
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)
+        Raise(g, "OnMouseDown", m)
+        Raise(g, "OnMouseUp", m)
+        Raise(g, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>The texts a print document drew: its pages keep each drawing step, and a step
+    ''' that draws text holds it.</summary>
+    Public Function RenderedText(ByVal cpd As C1.C1PrintDocument.C1PrintDocument) As String
+        Dim s As New Text.StringBuilder
+        For Each p As Object In CType(GetType(C1.C1PrintDocument.C1PrintDocument).GetField("_pages", Anything).GetValue(cpd), IEnumerable)
+            For Each a As [Delegate] In CType(p.GetType().GetField("Items", Anything).GetValue(p), IEnumerable)
+                If a.Target Is Nothing Then Continue For
+                For Each f As FieldInfo In a.Target.GetType().GetFields(Anything)
+                    If f.FieldType Is GetType(String) Then s.AppendLine(CStr(f.GetValue(a.Target)))
+                Next
+            Next
+        Next
+        Return s.ToString
+    End Function
+
+    Public Sub run_sql(ByVal sSQL As String, ByVal ParamArray aValues() As Object)
+        Dim w As New WDABase
+        w.OpenConnection()
+        w.SQL = sSQL
+        w.InitialiseCommand()
+        For Each v As Object In aValues
+            w.Command.Parameters.AddWithValue("?", v)
+        Next
+        w.Command.ExecuteNonQuery()
+        w.Dispose()
+    End Sub
+
+    Public Function read_sql(ByVal sSQL As String) As DataTable
+        Dim w As New WDABase
+        Dim dt As New DataTable
+        w.SQL = sSQL
+        w.FillDataTable(dt)
+        w.Dispose()
+        Return dt
+    End Function
+End Module
+
+Public Class PrintTests
+
+    ' Stores an unofficial event template whose text is sText, as the designer keeps it.
+    Private Sub add_template(ByVal sTitle As String, ByVal sText As String)
+        Using r As New RichTextBox
+            r.Text = sText
+            run_sql("Insert Into [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) Values (?,?,?,?,?,?)", sTitle, "Event", r.Rtf, "", False, 0)
+        End Using
+    End Sub
+
+    ' Chooses the template on the printing screen, selects every event it lists and prints.
+    Private Function print_for_events(ByVal sTitle As String) As String
+        save_default("Doc print", "1")
+        Using f As New frmOEPrint
+            f.Show()
+            f.cmdPrint.PerformClick()
+            f.lstDocs.SelectedItem = sTitle
+            Assert.Equal(2, f.grdStudents.Rows)
+            f.cmdSelect.PerformClick()
+            f.cmdProcPrint.PerformClick()
+            Return RenderedText(f.cpd2)
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub TemplateMadeInTheDesignerIsSavedAndListedAgain()
+        NewDatabase()
+        Using f As New frmOEPrint
+            f.Show()
+            f.cmdDocuments.PerformClick()
+            f.optUnofficial.Checked = True
+            f.cmdNewdoc.PerformClick()
+            Raise(f.txtTitle, "OnGotFocus", EventArgs.Empty)
+            f.txtTitle.Text = "Camp letter"
+            Raise(f.txtTitle, "OnLostFocus", EventArgs.Empty)
+            f.rtbDoc.Text = "Dear parents of {Spec.col(101)}, welcome"
+            Raise(f.rtbDoc, "OnLeave", EventArgs.Empty)
+        End Using
+        Dim dt As DataTable = read_sql("Select [Title],[Type],[Contents],[Official] from [Documents]")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal("Camp letter", dt.Rows(0)(0).ToString)
+        Assert.Equal("Event", dt.Rows(0)(1).ToString)
+        Assert.Contains("Spec.col(101)", dt.Rows(0)(2).ToString)
+        Assert.Equal("False", dt.Rows(0)(3).ToString)
+        Using f As New frmOEPrint
+            f.Show()
+            f.cmdDocuments.PerformClick()
+            Assert.True(f.optUnofficial.Checked)
+            Assert.Equal(2, f.grdDocs.Rows)
+            Assert.Equal("Camp letter", f.grdDocs.Cell(1, 1).Text)
+            ClickCell(f.grdDocs, 1, 1)
+            Assert.Equal("Camp letter", f.txtTitle.Text)
+            Assert.Equal("Dear parents of {Spec.col(101)}, welcome", f.rtbDoc.Text.TrimEnd())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TemplatePrintedForAnEventMergesTheEventsField()
+        NewDatabase()
+        run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
+        add_template("Camp letter", "Dear parents of {Spec.col(101)}, welcome")
+        Dim sPrinted As String = print_for_events("Camp letter")
+        Assert.Contains("Tongariro crossing, welcome", sPrinted)
+        Assert.DoesNotContain("Spec.col", sPrinted)
+    End Sub
+
+    <Fact>
+    Public Sub RosterPrintedForAnEventListsItsStudents()
+        NewDatabase()
+        run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
+        Dim lEvent As Long = CLng(read_sql("Select [ID] from [Events]").Rows(0)(0))
+        run_sql("Insert Into [Students] ([Family name],[First names],[SMS Number]) Values (?,?,?)", "Ngata", "Aroha", "1001")
+        run_sql("Insert Into [Students] ([Family name],[First names],[SMS Number]) Values (?,?,?)", "Brown", "Sam", "1002")
+        run_sql("Insert Into [Students] ([Family name],[First names],[SMS Number]) Values (?,?,?)", "Absent", "Kim", "1003")
+        run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID]) Values (?,?)", "1001", lEvent)
+        run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID]) Values (?,?)", "1002", lEvent)
+        add_template("Roster", "Participants {Spec.table(204)} listed")
+        Dim sPrinted As String = print_for_events("Roster")
+        Assert.Contains("Ngata", sPrinted)
+        Assert.Contains("Brown", sPrinted)
+        Assert.DoesNotContain("Absent", sPrinted)
+    End Sub
+End Class
