@@ -8,17 +8,6 @@ Public Class ScheduleTests
 
     <Fact>
     Public Sub MeetingMadeShowsOnItsDayAndInTheAlarms()
-        ' The screen keeps dates as dd/MM/yyyy text, as the school's own settings write them.
-        Dim oCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-NZ")
-        Try
-            meeting_made_shows_on_its_day_and_in_the_alarms()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = oCulture
-        End Try
-    End Sub
-
-    Private Sub meeting_made_shows_on_its_day_and_in_the_alarms()
         NewDatabase()
         sUsername = "Jo Teacher"
         sRights = ""
