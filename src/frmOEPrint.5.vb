@@ -10,7 +10,7 @@ Partial Public Class frmOEPrint
         Dim expDes As New WDABase
         ' Quotes in the title are doubled so it stays inside the SQL literal, e.g. Year 9's camp
         ' becomes Year 9''s camp. Every row with that title is removed.
-        expDes.SQL = "Delete * from [Documents] where [Title] = '" & Replace(sDetails(1), "'", "''") & "'"
+        expDes.SQL = "Delete * from [Documents] where [Title] = '" & Replace(txtTitle.Text, "'", "''") & "'"
         expDes.InitialiseCommand()
         expDes.ExecuteStoredProcedure()
         expDes.Dispose()

@@ -83,7 +83,7 @@ Public Class PrintTests
     End Function
 
     <Fact>
-    Public Sub TemplateMadeInTheDesignerIsSavedAndListedAgain()
+    Public Sub TemplateMadeInTheDesignerIsSavedListedAgainAndDeleted()
         NewDatabase()
         Using f As New frmOEPrint
             f.Show()
@@ -111,7 +111,10 @@ Public Class PrintTests
             ClickCell(f.grdDocs, 1, 1)
             Assert.Equal("Camp letter", f.txtTitle.Text)
             Assert.Equal("Dear parents of {Spec.col(101)}, welcome", f.rtbDoc.Text.TrimEnd())
+            f.cmdDeldoc.PerformClick()
+            Assert.Equal(1, f.grdDocs.Rows)
         End Using
+        Assert.Equal(0, read_sql("Select [ID] from [Documents]").Rows.Count)
     End Sub
 
     <Fact>
