@@ -98,6 +98,74 @@ Partial Public Class frmOEPrint
         Label1.Text = "Lists"
     End Sub
 
+    ''' <summary>
+    ''' Builds in cpd2, and shows on the printing page, the events that start in the months chosen
+    ''' in lstMonths, month by month in date order, each with its teacher in charge and, when
+    ''' chkIncludeStaff is ticked, the staff booked on it. grdHold keeps the events while they are
+    ''' put in date order: 0 the start as yyyyMMdd, 1 the event ID, 2 dates and title, 3 TIC.
+    ''' </summary>
+    Private Sub cmdGenerateCalendar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGenerateCalendar.Click
+        Dim i, j As Integer
+        Dim s, sMonth As String
+        Dim dt As New DataTable
+        If lstMonths.SelectedIndices.Count = 0 Then
+            MsgBox("Please select the month(s) to be included")
+            Exit Sub
+        End If
+        Dim wb As New WDABase
+        wb.SQL = "Select [ID],[Title],[Startdate],[Enddate],[TIC] from [Events]"
+        wb.FillDataTable(dt)
+        wb.Dispose()
+        With grdHold
+            .Rows = 1
+            .Cols = 4
+            For i = 0 To dt.Rows.Count - 1
+                s = "" & dt.Rows(i).Item(2).ToString
+                If IsDate(s) AndAlso lstMonths.GetSelected(Month(CDate(s)) - 1) Then
+                    .Rows = .Rows + 1
+                    .Cell(.Rows - 1, 0).Text = Format(CDate(s), "yyyyMMdd")
+                    .Cell(.Rows - 1, 1).Text = dt.Rows(i).Item(0).ToString
+                    If "" & dt.Rows(i).Item(3).ToString <> "" And "" & dt.Rows(i).Item(3).ToString <> s Then s = s & " - " & dt.Rows(i).Item(3).ToString
+                    .Cell(.Rows - 1, 2).Text = s & "   " & dt.Rows(i).Item(1).ToString
+                    .Cell(.Rows - 1, 3).Text = "" & dt.Rows(i).Item(4).ToString
+                End If
+            Next i
+            .Column(0).Sort(FlexCell.SortEnum.Ascending)
+        End With
+        dt.Dispose()
+
+        setup_doc2()
+        cpd2.StartDoc()
+        cpd2.RenderBlockText(sSitename & " : calendar of events" & vbCrLf)
+        sMonth = ""
+        For i = 1 To grdHold.Rows - 1
+            s = MonthName(Val(Mid(grdHold.Cell(i, 0).Text, 5, 2))) & " " & sLeft(grdHold.Cell(i, 0).Text, 4)
+            If s <> sMonth Then
+                cpd2.RenderBlockText(vbCrLf & s & vbCrLf)
+                sMonth = s
+            End If
+            s = grdHold.Cell(i, 2).Text
+            If grdHold.Cell(i, 3).Text <> "" Then s = s & "   (" & grdHold.Cell(i, 3).Text & ")"
+            cpd2.RenderBlockText(s & vbCrLf)
+            If chkIncludeStaff.Checked Then
+                dt = New DataTable
+                wb = New WDABase
+                wb.SQL = "Select [Family name],[First names] from [Staff] where [ID] in (Select [Staff ID] from [Staff Events] where [Event ID] = ?) order by [Family name]"
+                wb.InitialiseCommand()
+                wb.Command.Parameters.AddWithValue("[Event ID]", Val(grdHold.Cell(i, 1).Text))
+                wb.FillDataTable(dt)
+                wb.Dispose()
+                For j = 0 To dt.Rows.Count - 1
+                    cpd2.RenderBlockText("        " & dt.Rows(j).Item(0).ToString & ", " & dt.Rows(j).Item(1).ToString & vbCrLf)
+                Next j
+                dt.Dispose()
+            End If
+        Next i
+        cpd2.EndDoc()
+        TabControl1.SelectedIndex = 3
+        TabControl4.SelectedIndex = 1
+    End Sub
+
     Private Sub grdData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grdData.Load
 
     End Sub

@@ -143,4 +143,27 @@ Public Class PrintTests
         Assert.Contains("Brown", sPrinted)
         Assert.DoesNotContain("Absent", sPrinted)
     End Sub
+
+    <Fact>
+    Public Sub CalendarListsTheChosenMonthsEventsInDateOrderWithTheirStaff()
+        NewDatabase()
+        run_sql("Insert Into [Events] ([Title],[Startdate],[TIC]) Values (?,?,?)", "Ski trip", "20/07/2026", "Smith, Jo")
+        run_sql("Insert Into [Events] ([Title],[Startdate]) Values (?,?)", "Tramp", "03/07/2026")
+        run_sql("Insert Into [Events] ([Title],[Startdate]) Values (?,?)", "Camp", "10/08/2026")
+        run_sql("Insert Into [Staff] ([Family name],[First names]) Values (?,?)", "Ropata", "Wiremu")
+        run_sql("Insert Into [Staff Events] ([Staff ID],[Event ID]) Values (?,?)", 1, 1)
+        Using f As New frmOEPrint
+            f.Show()
+            f.cmdCalendar.PerformClick()
+            f.lstMonths.SetSelected(6, True)
+            f.chkIncludeStaff.Checked = True
+            f.cmdGenerateCalendar.PerformClick()
+            Dim sPrinted As String = RenderedText(f.cpd2)
+            Assert.Contains("July 2026", sPrinted)
+            Assert.InRange(sPrinted.IndexOf("Tramp"), 0, sPrinted.IndexOf("Ski trip"))
+            Assert.Contains("(Smith, Jo)", sPrinted)
+            Assert.Contains("Ropata, Wiremu", sPrinted)
+            Assert.DoesNotContain("Camp", sPrinted)
+        End Using
+    End Sub
 End Class
