@@ -264,8 +264,8 @@ Public Class frmOEMain
                     lblYear.Text = ""
                     lblYear.Visible = False
                 Else
-                    ' Characters 5 to 8 are the four that follow "solvelix" in the file name.
-                    lblYear.Text = "Archive for year : " & Mid(Sarchivename, 5, 4)
+                    ' Characters 9 to 12 are the four that follow "solvelix" in the file name.
+                    lblYear.Text = "Archive for year : " & Mid(Sarchivename, 9, 4)
                     lblYear.Visible = True
                 End If
             End If
