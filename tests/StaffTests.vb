@@ -1,0 +1,91 @@
+Public Class StaffTests
+
+    ' The form's controls are Friend to the program, so the tests find them by name.
+    Private Shared Function Ctl(ByVal f As Form, ByVal sName As String) As Control
+        Return f.Controls.Find(sName, True)(0)
+    End Function
+
+    ' Types into a field the way a user does: it takes the focus, gets its text and loses the focus.
+    Private Shared Sub Enter(ByVal f As Form, ByVal sName As String, ByVal sText As String)
+        Dim c As Control = Ctl(f, sName)
+        Raise(c, "OnGotFocus", EventArgs.Empty)
+        c.Text = sText
+        Raise(c, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    ' Picks an entry from a list the screen filled when it opened.
+    Private Shared Sub Pick(ByVal f As Form, ByVal sName As String, ByVal sItem As String)
+        Dim c As ComboBox = CType(Ctl(f, sName), ComboBox)
+        Raise(c, "OnGotFocus", EventArgs.Empty)
+        c.SelectedItem = sItem
+        Raise(c, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    Private Shared Function Staff() As DataTable
+        Return read_sql("Select * from [Staff]")
+    End Function
+
+    ' Opens the staff screen on a new database, as the main screen does.
+    Private Shared Function OpenStaff(Optional ByVal sOrgCategory As String = "") As Form
+        NewDatabase()
+        lMainsizex = 1200 : lMainsizey = 800
+        Dim f As Form = New frmOEStaff()
+        f.Show()
+        CType(Ctl(f, "cmdAdd"), Button).PerformClick()
+        Enter(f, "txtFamilyname", "Tane")
+        Enter(f, "txtFirstnames", "Mere")
+        If sOrgCategory = "" Then Pick(f, "cmbCategory", "Teacher") Else Enter(f, "cmbCategory", sOrgCategory)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub StaffMemberIsAddedFoundAndShownAgain()
+        Using f As Form = OpenStaff()
+            Dim r As DataRow = Staff().Rows(0)
+            Assert.Equal("Tane", r("Family name").ToString)
+            Assert.Equal("Mere", r("First names").ToString)
+            Assert.Equal("Teacher", r("Category").ToString)
+
+            CType(Ctl(f, "cmdAdd"), Button).PerformClick()
+            Assert.Equal("", Ctl(f, "txtFamilyname").Text)
+            ' The search dialog is modal: once it shows, type the start of the name and press Enter.
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each s As Form In Application.OpenForms
+                                       If s.Name = "frmOEStaffSearch" AndAlso s.Visible Then
+                                           t.Stop()
+                                           Ctl(s, "txtlook").Text = "ta"
+                                           Raise(Ctl(s, "txtlook"), "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            CType(Ctl(f, "cmdSearch"), Button).PerformClick()
+            t.Dispose()
+            Assert.Equal("Tane", Ctl(f, "txtFamilyname").Text)
+            Assert.Equal("Mere", Ctl(f, "txtFirstnames").Text)
+            Assert.Equal("Teacher", Ctl(f, "cmbCategory").Text)
+            Assert.Equal(0, CType(Ctl(f, "TabControl1"), TabControl).SelectedIndex)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LicenceEnteredIsSaved()
+        Using f As Form = OpenStaff()
+            Enter(f, "txtLicenseNo", "DL1234")
+            Assert.Equal("DL1234", Staff().Rows(0)("License No").ToString)
+        End Using
+    End Sub
+
+    ' A contractor is kept on the organisation page, index 7, which shows the same name.
+    <Fact>
+    Public Sub ContractorMovesToTheOrganisationPage()
+        Using f As Form = OpenStaff("Contractor")
+            Assert.Equal(7, CType(Ctl(f, "TabControl1"), TabControl).SelectedIndex)
+            Assert.Equal("Tane", Ctl(f, "txtOrgName").Text)
+            Assert.Equal("Contractor", Staff().Rows(0)("Category").ToString)
+        End Using
+    End Sub
+
+End Class
