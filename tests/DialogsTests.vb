@@ -1,62 +1,57 @@
 Public Class DialogsTests
 
-    Private Sub run_sql(ByVal sSQL As String, ByVal ParamArray aValues() As Object)
-        Dim w As New WDABase
-        w.OpenConnection()
-        w.SQL = sSQL
-        w.InitialiseCommand()
-        For Each v As Object In aValues
-            w.Command.Parameters.AddWithValue("?", v)
-        Next
-        w.Command.ExecuteNonQuery()
-        w.Dispose()
+    ' Answers the next modal dialog of type T, once it shows, as the user would.
+    Private Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If TypeOf f Is T AndAlso f.Visible Then
+                                         tmr.Stop()
+                                         act(CType(f, T))
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
     End Sub
 
-    ' The pick list is edited as its callers open it, modally over their screen, and saved under the
-    ' default they reload from; their screen is usable again afterwards.
+    ' The staff screen's categories are edited in the pick list, which saves them under the default
+    ' the screen reloads them from; the screen is usable again afterwards.
     <Fact>
-    Public Sub PopupSavesTheEditedListUnderItsDefault()
-        NewDatabase()
-        Using fScreen As New Form, f As New frmOEPopup
-            fScreen.Show()
-            f.sList = " |Spouse|Partner"
-            f.sPurpose = "Relationships"
-            f.setup()
-            Dim tmr As New Timer With {.Interval = 50}
-            AddHandler tmr.Tick, Sub()
-                                     If Not f.Visible Then Exit Sub
-                                     tmr.Stop()
-                                     f.lstItems.SelectedItem = "Partner"
-                                     f.cmdDelete.PerformClick()
-                                     f.txtItem.Text = "Friend"
-                                     f.cmdAdd.PerformClick()
-                                     f.cmdSave.PerformClick()
-                                 End Sub
-            tmr.Start()
-            f.ShowDialog()
-            Assert.Equal(" |Spouse|Friend|", get_default("Relationships"))
-            Assert.Equal(" |Spouse|Friend|", f.sList)
-            Assert.True(fScreen.Enabled)
+    Public Sub StaffCategoryAddedInThePickListIsOffered()
+        Using f As frmOEStaff = StaffTests.OpenStaff()
+            Answer(Of frmOEPopup)(Sub(d)
+                                      d.lstItems.SelectedItem = "Parent"
+                                      d.cmdDelete.PerformClick()
+                                      d.txtItem.Text = "Ranger"
+                                      d.cmdAdd.PerformClick()
+                                      d.cmdSave.PerformClick()
+                                  End Sub)
+            f.cmdUpdateCategories.PerformClick()
+            Assert.Contains("|Ranger|", get_default("Categories"))
+            Assert.DoesNotContain("|Parent|", get_default("Categories"))
+            Assert.True(f.cmbCategory.Items.Contains("Ranger"))
+            Assert.True(f.Enabled)
         End Using
     End Sub
 
-    ' An entry is Name~Phone~Address; adding one of the same name changes it.
+    ' Doctors are entered as Name~Phone~Address; one entered again by name is changed. The list
+    ' comes back to the staff screen, saved.
     <Fact>
-    Public Sub PopupdocsChangesAnEntryByNameAndSavesTheList()
-        NewDatabase()
-        Using f As New frmOEPopupdocs
-            f.sList = "Dr Lee~555 1234~Clinic Rd|Dr Ng~555 9876~Main St|"
-            f.sPurpose = "Doctors"
-            f.sItem = "Doctor"
-            f.setup()
-            f.Show()
-            f.lstItems.SelectedIndex = 0
-            Assert.Equal("555 1234", f.txtPhone.Text)
-            f.txtPhone.Text = "555 0000"
-            f.cmdAdd.PerformClick()
-            f.cmdSave.PerformClick()
-            Assert.Equal("Dr Lee~555 0000~Clinic Rd|Dr Ng~555 9876~Main St|", f.sList)
-            Assert.Equal(f.sList, get_default("Doctors"))
+    Public Sub StaffDoctorsEnteredInTheListAreSavedAndOffered()
+        Using f As frmOEStaff = StaffTests.OpenStaff()
+            Answer(Of frmOEPopupdocs)(Sub(d)
+                                          For Each a() As String In New String()() {New String() {"Dr Lee", "555 1234", "Clinic Rd"}, New String() {"Dr Ng", "555 9876", "Main St"}, New String() {"Dr Lee", "555 0000", "Clinic Rd"}}
+                                              d.txtName.Text = a(0) : d.txtPhone.Text = a(1) : d.txtAddress.Text = a(2)
+                                              d.cmdAdd.PerformClick()
+                                          Next
+                                          d.cmdSave.PerformClick()
+                                      End Sub)
+            CType(f.TabPage5.Parent, TabControl).SelectedTab = f.TabPage5
+            f.cmdUpdatedoctors.PerformClick()
+            Assert.Equal("Dr Lee~555 0000~Clinic Rd|Dr Ng~555 9876~Main St|", get_default("Doctors"))
+            Assert.Equal(2, f.cmbDoctors.Items.Count)
+            Assert.Equal("Dr Ng", f.cmbDoctors.Items(1))
         End Using
     End Sub
 
@@ -98,29 +93,24 @@ Public Class DialogsTests
         End Using
     End Sub
 
-    ' A click on an event's row picks it (column 1 Gold) and a second lets it go; Add tells whether
-    ' any is picked.
+    ' The events clicked in the list (a second click lets one go again) are added to the staff
+    ' member.
     <Fact>
-    Public Sub AddeventPicksTheClickedEvents()
-        NewDatabase()
-        run_sql("Insert Into [Events] ([Title], [Startdate]) Values (?, ?)", "Camp", "1/3/2026")
-        run_sql("Insert Into [Events] ([Title], [Startdate]) Values (?, ?)", "Tramp", "9/4/2026")
-        Using f As New frmOEAddevent
-            f.sWho = "Ann Smith"
-            f.setup()
-            Dim g As FlexCell.Grid = f.grdEvents
-            Dim y As Integer = g.Row(0).Height + g.Row(1).Height + g.Row(2).Height \ 2
-            For Each iClicks As Integer In New Integer() {2, 1}
-                f.Show()
-                For i As Integer = 1 To iClicks
-                    GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.None, 0, 200, y, 0)})
-                    GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, New Object() {EventArgs.Empty})
-                Next
-                f.cmdAdd.PerformClick()
-                Assert.Equal(iClicks = 1, f.bSome)
-            Next
-            Assert.Equal("Tramp", g.Cell(2, 3).Text)
-            Assert.Equal(Drawing.Color.Gold, g.Cell(2, 1).BackColor)
+    Public Sub StaffMemberGetsTheEventsPicked()
+        Using f As frmOEStaff = StaffTests.OpenStaff()
+            run_sql("Insert Into [Events] ([Title], [Startdate]) Values (?, ?)", "Camp", "1/3/2026")
+            run_sql("Insert Into [Events] ([Title], [Startdate]) Values (?, ?)", "Tramp", "9/4/2026")
+            Answer(Of frmOEAddevent)(Sub(d)
+                                         ClickCell(d.grdEvents, 1, 3)
+                                         ClickCell(d.grdEvents, 2, 3)
+                                         ClickCell(d.grdEvents, 1, 3)
+                                         d.cmdAdd.PerformClick()
+                                     End Sub)
+            CType(f.TabPage3.Parent, TabControl).SelectedTab = f.TabPage3
+            f.cmdAddEvent.PerformClick()
+            Dim dt As DataTable = read_sql("Select [Event ID], [Event Title] from [Staff Events]")
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal("Tramp", dt.Rows(0)(1).ToString)
         End Using
     End Sub
 

@@ -26,7 +26,7 @@ Public Class StaffTests
     End Function
 
     ' Opens the staff screen on a new database, as the main screen does.
-    Private Shared Function OpenStaff(Optional ByVal sOrgCategory As String = "") As Form
+    Friend Shared Function OpenStaff(Optional ByVal sOrgCategory As String = "") As Form
         NewDatabase()
         lMainsizex = 1200 : lMainsizey = 800
         Dim f As Form = New frmOEStaff()
