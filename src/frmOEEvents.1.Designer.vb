@@ -909,6 +909,8 @@ Partial Class frmOEEvents
         Me.InitializeComponentPart6()
         Me.InitializeComponentPart7()
         Me.InitializeComponentPart8()
+        'The list of events stands beside the page buttons, not over them.
+        Me.SplitContainer1.BringToFront()
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> _
