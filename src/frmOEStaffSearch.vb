@@ -2,12 +2,15 @@ Imports System.Windows.Forms.KeyEventArgs
 Imports solvelix.modOE
 
 ''' <summary>
-''' Returns its choice through lRecid and sStaffname. It hides rather than closes, so the caller can
-''' still read them, and Cancel leaves 0 and "".
+''' Returns its choice through lRecid and sStaffname. It ends by its DialogResult, which hides it (Hide
+''' would leave the caller's screen disabled under Mono) and keeps them readable; Cancel leaves 0
+''' and "".
 ''' </summary>
 Public Class frmOEStaffSearch
     Public lRecid As Long
     Public sStaffname, sKeyin As String
+    ''' <summary>Searches [Staff]; frmOESearch clears it to search [Students].</summary>
+    Public bStaff As Boolean = True
     Dim iShown As Integer
     ''' <summary>
     ''' KeyPreview is on, so this also sees keys typed into txtlook. A digit 1-9 picks the row with
@@ -22,14 +25,14 @@ Public Class frmOEStaffSearch
             sStaffname = vsfFound.Cell(0, 1).Text
             ' Drops everything up to the first space, so "3 Smith, Ann" becomes "Smith, Ann".
             sStaffname = sRight(sStaffname, Len(sStaffname) - InStr(sStaffname, " "))
-            Me.Hide()
+            Me.DialogResult = DialogResult.OK
         Else
             iLoop = InStr("123456789", e.KeyChar)
             If iLoop < vsfFound.Rows And iLoop > 0 Then
                 lRecid = Val(vsfFound.Cell(iLoop, 0).Text)
                 sStaffname = vsfFound.Cell(iLoop, 1).Text
                 sStaffname = sRight(sStaffname, Len(sStaffname) - InStr(sStaffname, " "))
-                Me.Hide()
+                Me.DialogResult = DialogResult.OK
             End If
         End If
      
@@ -69,7 +72,7 @@ Public Class frmOEStaffSearch
             If InStr("0123456789", sStaff) > 0 Then
                 sStaffname = sRight(sStaffname, Len(sStaffname) - InStr(sStaffname, " "))
             End If
-            Me.Hide()
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 
@@ -96,7 +99,7 @@ Public Class frmOEStaffSearch
             KWrapper.OpenConnection()
             ' Matches the prefix case-insensitively. With "SMI", iLen is 3, giving
             ' left(ucase([Family name]),3) = 'SMI'.
-            KWrapper.SQL = "Select [ID], [Family name], [First names] from [Staff] where left(ucase([Family name])," & iLen & ") = '" & twinapostrophes(sSearch) & "' ORDER BY [Family name], [First names]"
+            KWrapper.SQL = "Select [ID], [Family name], [First names] from " & IIf(bStaff, "[Staff]", "[Students]") & " where left(ucase([Family name])," & iLen & ") = '" & twinapostrophes(sSearch) & "' ORDER BY [Family name], [First names]"
             KWrapper.InitialiseCommand()
             KWrapper.InitialiseDataAdapter()
 
@@ -130,7 +133,7 @@ Public Class frmOEStaffSearch
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         lRecid = 0
         sStaffname = ""
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
 
@@ -146,7 +149,7 @@ Public Class frmOEStaffSearch
                 If InStr("0123456789", sLeft(sStaffname, 1)) > 0 Then
                     sStaffname = sRight(sStaffname, Len(sStaffname) - InStr(sStaffname, " "))
                 End If
-                Me.Hide()
+                Me.DialogResult = DialogResult.OK
             End If
         End If
 
