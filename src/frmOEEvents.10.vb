@@ -395,7 +395,7 @@ Partial Public Class frmOEEvents
                         If Val(sTemp) < 0 Then
                             If sSdate <> "" Then
                                 If IsDate(sSdate) Then
-                                    dDateholder = DateAdd(Microsoft.VisualBasic.DateInterval.Day, Val(sTemp), sSdate).ToString
+                                    dDateholder = DateAdd(Microsoft.VisualBasic.DateInterval.Day, Val(sTemp), CDate(sSdate)).ToString
                                     dDateholder = Format(dDateholder, "dd/MM/yyyy")
                                     grdSignposts.Cell(q, 2).Text = dDateholder
                                     grdSignposts.Cell(q, 3).Text = "No"
@@ -406,7 +406,7 @@ Partial Public Class frmOEEvents
                         Else
                             If sEdate <> "" Then
                                 If IsDate(sEdate) Then
-                                    dDateholder = DateAdd(Microsoft.VisualBasic.DateInterval.Day, Val(sTemp), sEdate).ToString
+                                    dDateholder = DateAdd(Microsoft.VisualBasic.DateInterval.Day, Val(sTemp), CDate(sEdate)).ToString
                                     dDateholder = Format(dDateholder, "dd/MM/yyyy")
                                     grdSignposts.Cell(q, 2).Text = dDateholder
                                     grdSignposts.Cell(q, 3).Text = "No"
