@@ -227,8 +227,11 @@ Partial Public Class frmOEEvents
     End Sub
 
     Private Sub TabControl4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl4.SelectedIndexChanged
-        ' The approval pages show the same details as the pre-approval page in other boxes.
-        If lEventrec > 0 Then show_basic()
+        ' The approval pages show the title, person in charge and dates of the pre-approval page.
+        txtTitle2.Text = txtTitle.Text
+        txtPIC.Text = cmbTIC.Text
+        txtStartdate.Text = txtStart3.Text
+        txtEnddate.Text = txtEnd3.Text
     End Sub
 
     ''' <summary>
@@ -855,8 +858,6 @@ Partial Public Class frmOEEvents
         Dim oDB As New WDABase
         oDB.save_event(lEventrec, sField)
         oDB.Dispose()
-        ' The contractor's contact and role are shown from [Staff].
-        If iSlot = 37 Then show_basic()
     End Sub
 
     Private Sub chkPrincipalApproval_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPrincipalApproval.CheckedChanged
