@@ -349,7 +349,7 @@ Partial Public Class frmOEEvents
                         ' DateDiff with DateInterval.Year counts calendar-year boundaries, not
                         ' birthdays. Someone born in December and checked the following January
                         ' shows age 1, though only weeks have passed.
-                        iAge = DateDiff(DateInterval.Year, sTemp1, Today())
+                        iAge = DateDiff(DateInterval.Year, CDate(sTemp1), Today())
                         sTemp1 = "Age : " & iAge.ToString
                     End If
                     sTemp1 = sTemp1 & "  Gender : " & oTab1.Rows(0)(5)
@@ -402,7 +402,7 @@ Partial Public Class frmOEEvents
 
                     sTemp1 = "" & oTab2.Rows(0)(9)
                     If IsDate(sTemp1) Then
-                        iAge = DateDiff(DateInterval.Year, sTemp1, Today())
+                        iAge = DateDiff(DateInterval.Year, CDate(sTemp1), Today())
                         sTemp1 = "Age : " & iAge.ToString
                     End If
                     sTemp1 = sTemp1 & "  Gender : " & oTab2.Rows(0)(8)
