@@ -1,0 +1,140 @@
+Imports System.Reflection
+
+''' <summary>
+''' The events screen on a database made from the schema: its controls are set, and their events
+''' raised as Windows Forms raises them (through the controls' On... methods), then the database is
+''' read.
+''' </summary>
+Public Class EventsTests
+    ' The school's dates are written day first, as the screen reads and reckons them.
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-NZ")
+    End Sub
+
+    Private Shared Function Ctl(ByVal f As Form, ByVal sName As String) As Object
+        Return f.Controls.Find(sName, True)(0)
+    End Function
+
+    Private Shared Sub Raise(ByVal c As Object, ByVal sOn As String)
+        GetType(Control).GetMethod(sOn, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Types into a box as a user does: it gets the focus, takes the text, loses the focus.</summary>
+    Private Shared Sub TypeInto(ByVal c As Object, ByVal sText As String)
+        Raise(c, "OnGotFocus")
+        c.Text = sText
+        Raise(c, "OnLostFocus")
+    End Sub
+
+    Private Shared Function EventField(ByVal sField As String) As String
+        Dim db As New WDABase
+        Dim dt As New DataTable
+        db.OpenConnection()
+        db.SQL = "Select " & sField & " from [Events]"
+        db.FillDataTable(dt)
+        db.Dispose()
+        Return "" & dt.Rows(0).Item(0)
+    End Function
+
+    ''' <summary>Opens the screen and adds an event "Camp" from the pre-approval page.</summary>
+    Private Shared Function OpenWithEvent() As frmOEEvents
+        Dim f As New frmOEEvents()
+        f.Show()
+        Ctl(f, "txtTitle").Text = "Camp"
+        Ctl(f, "txtStart3").Text = "01/03/2027"
+        Ctl(f, "txtEnd3").Text = "03/03/2027"
+        Raise(Ctl(f, "cmdAdd"), "OnClick")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub EventAddedIsShownWhenReopened()
+        TestDb.NewDatabase()
+        OpenWithEvent().Dispose()
+        Using f As New frmOEEvents()
+            f.Show()
+            Dim grdEvents As Object = Ctl(f, "grdEvents")
+            Assert.Equal("Camp", grdEvents.Cell(1, 1).Text)
+            Raise(Ctl(f, "cmdNext"), "OnClick")
+            Assert.Equal("Camp", Ctl(f, "txtTitle2").Text)
+            Assert.Equal("01/03/2027", Ctl(f, "txtStartdate").Text)
+            Assert.Equal("03/03/2027", Ctl(f, "txtEnddate").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DetailsLeftAreSaved()
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            TypeInto(Ctl(f, "txtLocation"), "Mt Ruapehu")
+            TypeInto(Ctl(f, "txtMaxkids"), "24")
+            TypeInto(Ctl(f, "cmbTerm"), "Term 2")
+            Assert.Equal("Mt Ruapehu", EventField("[Location]"))
+            Assert.Equal("24", EventField("[Maxkids]"))
+            Assert.Equal("Term 2", EventField("[Term]"))
+            ' Leaving a box unchanged saves nothing over what is stored.
+            Raise(Ctl(f, "txtLocation"), "OnGotFocus")
+            Raise(Ctl(f, "txtLocation"), "OnLostFocus")
+            Assert.Equal("Mt Ruapehu", EventField("[Location]"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TicksAndRiskBoxesAreSaved()
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            Dim grdTimes As Object = Ctl(f, "grdTimes")
+            grdTimes.Cell(3, 2).Text = "1"
+            Raise(grdTimes, "OnLostFocus")
+            Assert.Equal("001000000", EventField("[Time Period]"))
+            Dim grdTransport As Object = Ctl(f, "grdTransport2")
+            grdTransport.Cell(6, 2).Text = "1"
+            Raise(grdTransport, "OnLostFocus")
+            Assert.Equal("By bus|", EventField("[Transport items]"))
+            Raise(Ctl(f, "chkRisk3"), "OnClick")
+            Assert.Equal("0010000000", EventField("[Criticals]"))
+            Raise(Ctl(f, "chkPrincipalApproval"), "OnClick")
+            Assert.Equal("True", EventField("[Principal Approval]"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RamsFactorsAndHazardsAreSavedAndReadBack()
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            Dim grdPeople As Object = Ctl(f, "grdPeopleselected")
+            grdPeople.Rows = 2
+            grdPeople.Cell(1, 1).Text = "Fatigue"
+            grdPeople.Cell(1, 2).Text = "Rest stops"
+            Raise(grdPeople, "OnLeave")
+            Assert.Equal("Fatigue|Rest stops~", EventField("[Rams_people]"))
+            Dim grdChosen As Object = Ctl(f, "grdChosen")
+            grdChosen.Rows = 2
+            grdChosen.Cell(1, 1).Text = "Fall"
+            grdChosen.Cell(1, 2).Text = "Loose rock"
+            grdChosen.Cell(1, 3).Text = "1"
+            grdChosen.Cell(1, 4).Text = "Helmets"
+            Raise(grdChosen, "OnLeave")
+            Assert.Equal("Fall|Loose rock|1|Helmets~", EventField("[Hazards]"))
+            ' Opening the RAMS page reads them back.
+            Raise(Ctl(f, "cmdRAMS"), "OnClick")
+            Assert.Equal("Rest stops", grdPeople.Cell(1, 2).Text)
+            Assert.Equal("1", grdChosen.Cell(1, 3).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StrengthsAndRolesAreSavedAsDefaults()
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            Raise(Ctl(f, "cmdStrengths"), "OnClick")
+            Dim grdStrengths As Object = Ctl(f, "grdStrengths")
+            grdStrengths.Cell(2, 1).Text = "Patience"
+            Raise(Ctl(f, "CmdSavestrengths"), "OnClick")
+            Assert.StartsWith("Patience|Creativity|", get_default("Strengths"))
+            Raise(Ctl(f, "cmdRoles"), "OnClick")
+            Raise(Ctl(f, "cmdSaveRoles"), "OnClick")
+            Assert.StartsWith("*Task Roles|Initiator contributor|", get_default("Roles"))
+        End Using
+    End Sub
+End Class
