@@ -6,11 +6,6 @@ Imports System.Reflection
 ''' read.
 ''' </summary>
 Public Class EventsTests
-    ' The school's dates are written day first, as the screen reads and reckons them.
-    Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-NZ")
-    End Sub
-
     Private Shared Function Ctl(ByVal f As Form, ByVal sName As String) As Object
         Return f.Controls.Find(sName, True)(0)
     End Function
