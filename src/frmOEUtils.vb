@@ -204,10 +204,10 @@ Public Class frmOEUtils
         If s > 0 Then
             sCurfile = sRight(dbname, Len(dbname) - s)
 
-            ' Expects a four-character prefix and a four-digit year, as in "solvelix1234.mdb". That
+            ' Expects the prefix "solvelix" and a four-digit year, as in "solvelix1234.mdb". That
             ' name gives "1234", and the new file becomes "solvelix1235.mdb". A name that does not
             ' follow this pattern makes Val return 0 and the new file "solvelix1.mdb".
-            sYear = Mid(sCurfile, 5, 4)
+            sYear = Mid(sCurfile, 9, 4)
             Label4.Text = "This process will make a copy of the " & sYear & " database for use in the year " & (Val(sYear) + 1).ToString
             snewfile = "solvelix" & (Val(sYear) + 1).ToString & ".mdb"
 
