@@ -64,10 +64,14 @@ Partial Public Class frmOEEvents
     Private Sub frmOEEvents_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' On every resize the form is pinned to the top-left corner at the main window size. The
         ' splitter and top panel are then set back to their fixed sizes.
-        Me.Left = 0
-        Me.Top = 0
-        Me.Width = lMainsizex
-        Me.Height = lMainsizey
+        ' A maximized window keeps its bounds, as on Windows; under Mono setting them would resize
+        ' it back and forth without end.
+        If Me.WindowState <> FormWindowState.Maximized Then
+            Me.Left = 0
+            Me.Top = 0
+            Me.Width = lMainsizex
+            Me.Height = lMainsizey
+        End If
         SplitContainer1.SplitterDistance = 158
         Panel2.Height = 25
     End Sub

@@ -99,10 +99,14 @@ Partial Public Class frmOESchedule
     ''' strip.
     ''' </summary>
     Private Sub frmOESchedule_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        Me.Left = 0
-        Me.Top = 0
-        Me.Width = frmOEMain.Width - 10
-        Me.Height = frmOEMain.Height - frmOEMain.Panel1.Height - frmOEMain.MenuStrip1.Height - 40
+        ' A maximized window keeps its bounds, as on Windows; under Mono setting them would resize
+        ' it back and forth without end.
+        If Me.WindowState <> FormWindowState.Maximized Then
+            Me.Left = 0
+            Me.Top = 0
+            Me.Width = frmOEMain.Width - 10
+            Me.Height = frmOEMain.Height - frmOEMain.Panel1.Height - frmOEMain.MenuStrip1.Height - 40
+        End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

@@ -59,8 +59,12 @@ Partial Public Class frmOEStaff
     Private Sub frmOEStaff_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Every resize puts the form back at the origin with the stored main size, so it cannot be
         ' moved or resized. The splitter position and panel height are reapplied as well.
-        Me.Left = 0 : Me.Top = 0
-        Me.Width = CInt(lMainsizex) : Me.Height = CInt(lMainsizey)
+        ' A maximized window keeps its bounds, as on Windows; under Mono setting them would resize
+        ' it back and forth without end.
+        If Me.WindowState <> FormWindowState.Maximized Then
+            Me.Left = 0 : Me.Top = 0
+            Me.Width = CInt(lMainsizex) : Me.Height = CInt(lMainsizey)
+        End If
         Me.SplitContainer2.SplitterDistance = 158
         Me.Panel5.Height = 25
     End Sub

@@ -504,10 +504,14 @@ Public Class frmOEWeblinks
     ''' already match.
     ''' </summary>
     Private Sub frmOEWeblinks_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
-        Me.Left = 0
-        Me.Top = 0
-        Me.Width = lMainsizex
-        Me.Height = lMainsizey
+        ' A maximized window keeps its bounds, as on Windows; under Mono setting them would resize
+        ' it back and forth without end.
+        If Me.WindowState <> FormWindowState.Maximized Then
+            Me.Left = 0
+            Me.Top = 0
+            Me.Width = lMainsizex
+            Me.Height = lMainsizey
+        End If
     End Sub
 
     Private Sub cmdChange1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChange1.Click
