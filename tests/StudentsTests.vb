@@ -178,6 +178,7 @@ Public Class StudentsTests
         Assert.Equal(If(bUpdate, "Joanne", "Jo"), dt.Rows(0)(1).ToString)
         Assert.Equal("Mere", dt.Rows(1)(1).ToString)
         Assert.Equal(3, f.vsfStudents.Rows)
+        Assert.True(f.Enabled)
         f.Dispose()
     End Sub
 
