@@ -23,13 +23,6 @@ Public Class ConfigTests
         Raise(grd, "Click", m)
     End Sub
 
-    ' Types into a box as a user does: it gets the focus, takes the text and loses the focus.
-    Private Shared Sub TypeInto(ByVal t As TextBox, ByVal sText As String)
-        Raise(t, "GotFocus", EventArgs.Empty)
-        t.Text = sText
-        Raise(t, "LostFocus", EventArgs.Empty)
-    End Sub
-
     Private Shared Function Opened() As frmOEConfig
         Dim f As New frmOEConfig
         f.Show()

@@ -1,15 +1,5 @@
 Public Class DatabaseTests
 
-    ' Reads a table as the forms do, through WDABase.
-    Private Shared Function Table(ByVal sSql As String) As DataTable
-        Dim db As New WDABase
-        Dim dt As New DataTable
-        db.SQL = sSql
-        db.FillDataTable(dt)
-        db.Dispose()
-        Return dt
-    End Function
-
     ' As on the forms, each save goes through a WDABase of its own.
     <Fact>
     Public Sub StudentIsAddedThenUpdatedBySmsNumber()
@@ -54,7 +44,7 @@ Public Class DatabaseTests
         ' A flag goes back as the text it was read as, "True".
         sEDetails(70) = "Bring a raincoat" : sEDetails(39) = "True"
         Call New WDABase().save_event(lRec, "[Signposts],[Principal Approval]")
-        r = Table("Select * from [Events] where [ID] = " & lRec).Rows(0)
+        r = read_sql("Select * from [Events] where [ID] = " & lRec).Rows(0)
         Assert.Equal("Camp", r(1))
         Assert.Equal(12.5D, CDec(r(13)))
         Assert.Equal("Bring a raincoat", r(70))
@@ -74,7 +64,7 @@ Public Class DatabaseTests
         Assert.True(lRec > 0)
         sAppDetails(6) = "Careers" : sAppDetails(13) = "False"
         Call New WDABase().save_appointment(lRec, "[Purpose],[After_complete]")
-        r = Table("Select * from [Appointments] where [ID] = " & lRec).Rows(0)
+        r = read_sql("Select * from [Appointments] where [ID] = " & lRec).Rows(0)
         Assert.Equal("Careers", r(6))
         Assert.Equal(True, r(9))
         Assert.Equal(False, r(13))
@@ -93,7 +83,7 @@ Public Class DatabaseTests
         Assert.True(lIrec > 0)
         sIDetails(6) = "Slip|Fall|"
         Call New WDABase().save_incident(lIrec, "[Types]")
-        r = Table("Select * from [Incidents] where [ID] = " & lIrec).Rows(0)
+        r = read_sql("Select * from [Incidents] where [ID] = " & lIrec).Rows(0)
         Assert.Equal("Tongariro", r(2))
         Assert.Equal("Slip|Fall|", r(6))
         Assert.Equal(15L, CLng(r(17)))
@@ -106,7 +96,7 @@ Public Class DatabaseTests
         save_default("Principal", "Mrs O'Brien")
         save_default("Principal", "Mr Rangi")
         Assert.Equal("Mr Rangi", get_default("Principal"))
-        Assert.Equal(1, Table("Select * from [Defaults]").Rows.Count)
+        Assert.Equal(1, read_sql("Select * from [Defaults]").Rows.Count)
     End Sub
 
     <Fact>
@@ -122,12 +112,12 @@ Public Class DatabaseTests
         test_structure(sFile)
         ' A second run on the same file finds the columns there and leaves them.
         test_structure(sFile)
-        Assert.Equal("Special Ed Needs", Table("Select * from [Students]").Columns(95).ColumnName)
-        Assert.Equal("Timing", Table("Select * from [Events]").Columns(71).ColumnName)
-        Assert.Equal(72, Table("Select * from [Events]").Columns.Count)
-        Assert.True(Table("Select * from [Users]").Columns.Contains("Email"))
-        Assert.Equal(1, Table("Select * from [Students]").Rows.Count)
-        Assert.Equal("2", Table("Select [SMS Number] from [Students]").Rows(0)(0))
+        Assert.Equal("Special Ed Needs", read_sql("Select * from [Students]").Columns(95).ColumnName)
+        Assert.Equal("Timing", read_sql("Select * from [Events]").Columns(71).ColumnName)
+        Assert.Equal(72, read_sql("Select * from [Events]").Columns.Count)
+        Assert.True(read_sql("Select * from [Users]").Columns.Contains("Email"))
+        Assert.Equal(1, read_sql("Select * from [Students]").Rows.Count)
+        Assert.Equal("2", read_sql("Select [SMS Number] from [Students]").Rows(0)(0))
     End Sub
 
 End Class

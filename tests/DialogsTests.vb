@@ -1,20 +1,5 @@
 Public Class DialogsTests
 
-    ' Answers the next modal dialog of type T, once it shows, as the user would.
-    Private Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is T AndAlso f.Visible Then
-                                         tmr.Stop()
-                                         act(CType(f, T))
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
-
     ' The staff screen's categories are edited in the pick list, which saves them under the default
     ' the screen reloads them from; the screen is usable again afterwards.
     <Fact>

@@ -14,13 +14,6 @@ Public Class EventsTests
         GetType(Control).GetMethod(sOn, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Types into a box as a user does: it gets the focus, takes the text, loses the focus.</summary>
-    Private Shared Sub TypeInto(ByVal c As Object, ByVal sText As String)
-        Raise(c, "OnGotFocus")
-        c.Text = sText
-        Raise(c, "OnLostFocus")
-    End Sub
-
     Private Shared Function EventField(ByVal sField As String) As String
         Dim db As New WDABase
         Dim dt As New DataTable

@@ -1,14 +1,5 @@
 Public Class MainScreensTests
 
-    Private Shared Function Table(ByVal sSql As String) As DataTable
-        Dim db As New WDABase
-        Dim dt As New DataTable
-        db.SQL = sSql
-        db.FillDataTable(dt)
-        db.Dispose()
-        Return dt
-    End Function
-
     <Fact>
     Public Sub SentEmailReachesTheMailServerAndIsListed()
         NewDatabase()
@@ -29,7 +20,7 @@ Public Class MainScreensTests
             oServer.Kill()
         End Try
         Assert.Contains("Subject: Camp next week", oServer.StandardOutput.ReadToEnd)
-        Dim r As DataRow = Table("Select * from [Emails]").Rows(0)
+        Dim r As DataRow = read_sql("Select * from [Emails]").Rows(0)
         Assert.Equal("office@school.example", r(2))
         Assert.Equal("parent@home.example", r(3))
         Assert.Equal("Camp next week", r(4))

@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' What the tests of the print and schedule screens do as a user would: raise a control's event,
-''' click a grid cell, and read what a print document drew.
+''' What the tests do as a user would: raise a control's event, type into a box, answer a dialog,
+''' click a grid cell, and read what a print document drew or the database holds.
 ''' </summary>
 Module ScreenDriver
     Private Const Anything As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
@@ -35,6 +35,28 @@ Module ScreenDriver
         Next
         Return s.ToString
     End Function
+
+    ''' <summary>Types into a box as a user does: it gets the focus, takes the text and loses the focus.</summary>
+    Public Sub TypeInto(ByVal c As Control, ByVal sText As String)
+        Raise(c, "OnGotFocus", EventArgs.Empty)
+        c.Text = sText
+        Raise(c, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Answers the next modal dialog of type T, once it shows, as the user would.</summary>
+    Public Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If TypeOf f Is T AndAlso f.Visible Then
+                                         tmr.Stop()
+                                         act(CType(f, T))
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+    End Sub
 
     Public Sub run_sql(ByVal sSQL As String, ByVal ParamArray aValues() As Object)
         Dim w As New WDABase

@@ -20,28 +20,6 @@ Public Class StudentsTests
         Raise(grd, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 
-    ' Types into a box as a user does: it gets the focus, takes the text and loses the focus.
-    Private Shared Sub TypeInto(ByVal t As TextBox, ByVal sText As String)
-        Raise(t, "OnGotFocus", EventArgs.Empty)
-        t.Text = sText
-        Raise(t, "OnLostFocus", EventArgs.Empty)
-    End Sub
-
-    ' Answers the next modal dialog of type T with the given action, once it is shown.
-    Private Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is T AndAlso f.Visible Then
-                                         tmr.Stop()
-                                         act(CType(f, T))
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
-
     Private Shared Function OpenWith(ByVal lRec As Long) As frmOEStudents
         Dim f As New frmOEStudents
         f.Show()
