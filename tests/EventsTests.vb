@@ -25,7 +25,7 @@ Public Class EventsTests
     End Function
 
     ''' <summary>Opens the screen and adds an event "Camp" from the pre-approval page.</summary>
-    Private Shared Function OpenWithEvent() As frmOEEvents
+    Friend Shared Function OpenWithEvent() As frmOEEvents
         Dim f As New frmOEEvents()
         f.Show()
         Ctl(f, "txtTitle").Text = "Camp"

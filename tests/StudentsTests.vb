@@ -20,7 +20,7 @@ Public Class StudentsTests
         Raise(grd, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 
-    Private Shared Function OpenWith(ByVal lRec As Long) As frmOEStudents
+    Friend Shared Function OpenWith(ByVal lRec As Long) As frmOEStudents
         Dim f As New frmOEStudents
         f.Show()
         For r As Integer = 1 To f.vsfStudents.Rows - 1
