@@ -125,4 +125,47 @@ Public Class ConfigTests
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SchoolEmailAddressIsStoredAndShownAgain()
+        NewDatabase()
+        Dim f = Opened()
+        Click(f.cmdEmails)
+        Assert.Equal(0, f.TabConfig.SelectedIndex)
+        TypeInto(f.txtEmail, "office@school.nz")
+        f.Dispose()
+        Assert.Equal("office@school.nz", get_default("School email address"))
+
+        f = Opened()
+        Click(f.cmdEmails)
+        Assert.Equal("office@school.nz", f.txtEmail.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub UserAddedIsStoredWithEmailAndReadBack()
+        test_structure(NewDatabase())
+        Dim f = Opened()
+        Click(f.cmdUsers)
+        Assert.Equal(2, f.TabConfig.SelectedIndex)
+        Click(f.cmdAdd)
+        TypeInto(f.txtEntrycode, "jsmith")
+        TypeInto(f.txtName, "Jo Smith")
+        TypeInto(f.txtUseremail, "jo@school.nz")
+        f.CheckBox9.Checked = True
+        f.Dispose()
+        Dim dt = read_sql("SELECT [Logon],[Name],[Email],[Rights] FROM [Users]")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal("Jo Smith", dt.Rows(0).Item(1))
+        Assert.Equal("jo@school.nz", dt.Rows(0).Item(2))
+        Assert.Equal("1", Mid(dt.Rows(0).Item(3), 21, 1))
+
+        f = Opened()
+        Click(f.cmdUsers)
+        Assert.Equal("jsmith", f.grdUsers.Cell(1, 1).Text)
+        ClickCell(f.grdUsers, 1, 1)
+        Assert.Equal("jo@school.nz", f.txtUseremail.Text)
+        Assert.True(f.CheckBox9.Checked)
+        f.Dispose()
+    End Sub
+
 End Class
