@@ -301,7 +301,7 @@ Partial Public Class frmOESchedule
             sEmail = retrieve_field("Students", "Email", "ID", sAppDetails(4))
             sName = retrieve_field("Students", "Preferred name", "ID", sAppDetails(4))
         Else
-            sEmail = retrieve_field("Staff", "Email", "ID", sAppDetails(4))
+            sEmail = retrieve_field("Staff", "School email", "ID", sAppDetails(4))
             sName = retrieve_field("Staff", "First names", "ID", sAppDetails(4))
         End If
 
