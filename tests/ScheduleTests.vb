@@ -52,4 +52,33 @@ Public Class ScheduleTests
             Assert.Equal(1, f.grdAlarms.Rows)
         End Using
     End Sub
+
+    ' A meeting's email is addressed to the person met: for a staff member, the school email that
+    ' the staff screen saves.
+    <Fact>
+    Public Sub MeetingEmailGoesToTheStaffMembersSchoolEmail()
+        Dim sMailto As String = ""
+        NewDatabase()
+        sUsername = "Jo Teacher"
+        sRights = ""
+        For Each sDay As String In New String() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
+            save_default(sDay & " times", "9.00am|9.30am|")
+        Next
+        save_default("Provider", "School mail")
+        save_default("School email address", "office@school.example")
+        run_sql("Insert Into [Staff] ([Family name],[First names],[School email]) Values (?,?,?)", "Tane", "Mere", "mere@school.example")
+        AddHandler Global.solvelix.My.MyProject.Forms.frmOESearch.Shown, AddressOf pick_the_one_found
+        Using f As New frmOESchedule
+            f.Show()
+            f.optStaff.Checked = True
+            ClickCell(f.vsfDay, 2, 1)
+            Raise(f.txtStudent, "OnKeyPress", New KeyPressEventArgs("T"c))
+            Answer(Of frmOESendemail)(Sub(d)
+                                          sMailto = d.cmbMailto.Text
+                                          d.cmdCancel.PerformClick()
+                                      End Sub)
+            f.cmdEmail.PerformClick()
+        End Using
+        Assert.Equal("mere@school.example", sMailto)
+    End Sub
 End Class
