@@ -27,7 +27,6 @@ Partial Public Class frmOEStaff
         Dim da As WDABase
         Dim dt As DataTable
         Dim obj As WDABase
-        Dim objOLC As WDABase
         Dim ilp As Integer
 
         cmdImport.Visible = False
@@ -78,30 +77,26 @@ Partial Public Class frmOEStaff
             Exit Sub
         End If
 
-        ' bExtra is true only if StExtra can be read and has rows. Any failure or an empty table
-        ' falls back to the four basic fields.
+        MUSACConnection = New OleDbConnection _
+        ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
+        sMainfile & ";Jet OLEDB:Database Password=MUSAC_DB_PASSWORD")
+
+        ' bExtra is true only if the MUSAC file's StExtra can be read and has rows. Any failure or an
+        ' empty table falls back to the four basic fields.
         Try
-            objOLC = New WDABase
-            objOLC.OpenConnection()
-            objOLC.SQL = "Select [Staff ID] from [StExtra]"
-            objOLC.InitialiseCommand()
-            objOLC.InitialiseDataAdapter()
+            MUSACDataAdapter = New OleDbDataAdapter(New OleDbCommand("Select [Staff ID] from [StExtra]", MUSACConnection))
             dt = New DataTable
-            objOLC.FillDataTable(dt)
+            MUSACDataAdapter.Fill(dt)
             If dt.Rows.Count > 0 Then
                 bExtra = True
             Else
                 bExtra = False
             End If
             dt.Dispose()
-            objOLC.Dispose()
+            MUSACDataAdapter.Dispose()
         Catch
             bExtra = False
         End Try
-
-        MUSACConnection = New OleDbConnection _
-        ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
-        sMainfile & ";Jet OLEDB:Database Password=MUSAC_DB_PASSWORD")
 
         sMUSACSQL = "SELECT [Teacherpointer], [Teachersurname], [Teacherfirstnames],[Teachercode],[Email_address] from [Teachers] order by [Teachersurname], [Teacherfirstnames]"
 

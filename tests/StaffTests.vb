@@ -78,6 +78,45 @@ Public Class StaffTests
         End Using
     End Sub
 
+    ' Typed for a staff member already stored, each is saved whole by the update.
+    <Theory>
+    <InlineData("txtMedicalert", "Medic Alert", "MA1234")>
+    <InlineData("txtFAComment", "FAComment", "Renewal booked for October")>
+    Public Sub DetailTypedForAStoredMemberIsSaved(ByVal sBox As String, ByVal sField As String, ByVal sText As String)
+        Using f As Form = OpenStaff()
+            Enter(f, sBox, sText)
+            Assert.Equal(sText, Staff().Rows(0)(sField).ToString)
+        End Using
+    End Sub
+
+    ' A MUSAC staff.mdb whose StExtra has Adams's address and marks Brown a reliever.
+    <Fact>
+    Public Sub MusacImportBringsInDetailsAndLeavesOutTheReliever()
+        Dim sYeardb As String = NewDatabase()
+        sCMPath = sDbasepath & "\musac"
+        IO.Directory.CreateDirectory(Replace(sCMPath, "\", "/"))
+        dbname = sCMPath & "\staff.mdb"
+        IO.File.Create(Replace(dbname, "\", "/")).Close()
+        Dim sCols As String = String.Join(", ", Enumerable.Range(1, 95).Select(Function(i) "[C" & i & "] TEXT(50)"))
+        For Each s As String In New String() {"CREATE TABLE [Teachers] ([Teacherpointer] LONG, [Teachersurname] TEXT(50), [Teacherfirstnames] TEXT(50), [Teachercode] TEXT(10), [Email_address] TEXT(50))",
+                "CREATE TABLE [StExtra] ([Staff ID] LONG, " & sCols & ")", "CREATE TABLE [StExtra3] ([Staff ID] LONG, " & sCols & ")",
+                "INSERT INTO [Teachers] VALUES (1, 'Adams', 'Jo', 'JA', '')", "INSERT INTO [Teachers] VALUES (2, 'Brown', 'Al', 'AB', '')",
+                "INSERT INTO [StExtra] ([Staff ID], [C9], [C32]) VALUES (1, '1 Main Street', 'Teacher')",
+                "INSERT INTO [StExtra] ([Staff ID], [C32]) VALUES (2, 'Reliever')", "INSERT INTO [StExtra3] ([Staff ID], [C38]) VALUES (1, 'True')"}
+            run_sql(s)
+        Next
+        dbname = sYeardb
+        lMainsizex = 1200 : lMainsizey = 800
+        Using f As Form = New frmOEStaff()
+            f.Show()
+            CType(Ctl(f, "cmdImport"), Button).PerformClick()
+            Dim dt As DataTable = read_sql("Select [Family name],[Address1] from [Staff]")
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal("1 Main Street", dt.Rows(0)(1).ToString)
+        End Using
+        sCMPath = ""
+    End Sub
+
     ' A contractor is kept on the organisation page, index 7, which shows the same name.
     <Fact>
     Public Sub ContractorMovesToTheOrganisationPage()
