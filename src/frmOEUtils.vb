@@ -122,7 +122,8 @@ Public Class frmOEUtils
         Dim oPrintdoc As New C1.C1PrintDocument.C1PrintDocument
         oPrintdoc.StartDoc()
 
-        ' sCurfile is empty until Button2_Click or cmdEOY_Click has run.
+        ' The database's file name, without its path, as Button2_Click takes it.
+        sCurfile = sRight(dbname, Len(dbname) - InStrRev(dbname, "\"))
         oPrintdoc.RenderBlockText("Instructions for sending a backup of " & sCurfile & " to Selbetor Software" & vbCr)
         oPrintdoc.RenderBlockText("The task is to email a renamed and compressed copy of the database." & vbCr)
         If bFilecopied Then
@@ -130,7 +131,7 @@ Public Class frmOEUtils
             oPrintdoc.RenderBlockText("The file is named : " & sFilename & " and it is in the directory : " & My.Computer.FileSystem.SpecialDirectories.Desktop & vbCr)
         Else
             oPrintdoc.RenderBlockText("The file has not yet been copied or renamed." & vbCr & _
-                "The database (" & sCurfile & ") is in the directory : " & sApppath & vbCr & _
+                "The database (" & sCurfile & ") is in the directory : " & sDbasepath & vbCr & _
                 "Please copy the database and rename it to e.g. 'schoolname.txt'" & vbCr)
             oPrintdoc.RenderBlockText("")
         End If
@@ -213,7 +214,7 @@ Public Class frmOEUtils
 
             ' Dir returns an empty string when no file matches, so a non-empty result means next
             ' year's file is already there.
-            If Dir(sApppath & "\" & snewfile) <> "" Then
+            If Dir(sDbasepath & "\" & snewfile) <> "" Then
                 ' well at least if reaches this then the file exists
                 Label5.Visible = True
             End If

@@ -67,4 +67,47 @@ Public Class StartTests
         fMain.Close()
         fMain.Dispose()
     End Sub
+
+    ' Started on a data folder: the second End of Year visit finds next year's file made there.
+    <Fact>
+    Public Sub SecondEndOfYearVisitWarnsOfNextYearsFile()
+        NewDatabase()
+        sApppath = AppDomain.CurrentDomain.BaseDirectory
+        Using f As New frmOEUtils
+            f.Show()
+            f.cmdEOY.PerformClick()
+            Assert.False(f.Label5.Visible)
+            f.Button4.PerformClick()
+            f.cmdEOY.PerformClick()
+            Assert.True(f.Label5.Visible)
+        End Using
+    End Sub
+
+    ' Email your database: the printed instructions name the year's database and the data folder.
+    <Fact>
+    Public Sub SendingInstructionsNameTheDatabaseAndItsFolder()
+        NewDatabase()
+        sApppath = AppDomain.CurrentDomain.BaseDirectory
+        Dim sPrinted As String = ""
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     Dim c() As Control = f.Controls.OfType(Of C1.Win.C1PrintPreview.C1PrintPreview).ToArray
+                                     If f.Visible AndAlso c.Length > 0 Then
+                                         tmr.Stop()
+                                         sPrinted = RenderedText(CType(c(0), C1.Win.C1PrintPreview.C1PrintPreview).Document)
+                                         f.Close()
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        Using f As New frmOEUtils
+            f.Show()
+            f.cmdSendDB.PerformClick()
+            tmr.Start()
+            f.Button3.PerformClick()
+        End Using
+        Assert.Contains("backup of solvelix" & Year(Today) & ".mdb to", sPrinted)
+        Assert.Contains("is in the directory : " & sDbasepath, sPrinted)
+    End Sub
 End Class
