@@ -211,7 +211,6 @@ Partial Public Class frmOEConfig
     End Sub
 
     Private Sub cmdSelectLogo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSelectLogo.Click
-        Dim i As Integer
         Dim s As String = get_default("Doc logo")
         If s <> "" Then
             ofd1.FileName = s
@@ -222,10 +221,8 @@ Partial Public Class frmOEConfig
         ofd1.ShowDialog()
         ' An empty FileName after the dialog clears both the stored logo and the picture.
         If ofd1.FileName <> "" Then
-            s = ofd1.FileName
-            i = InStrRev(s, "/")
-            If i > 0 Then s = sRight(s, Len(s) - i)
-            save_default("Doc logo", s)
+            ' The full path is stored, as render_logo and the page read it again.
+            save_default("Doc logo", ofd1.FileName)
             picLogo.Load(ofd1.FileName)
         Else
             picLogo.Image = Nothing

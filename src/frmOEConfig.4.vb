@@ -350,7 +350,6 @@ Partial Public Class frmOEConfig
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         'logo for unofficial documents
         Dim sLogo As String
-        Dim i As Integer
 
         sLogo = get_default("Doc logo unofficial")
         If sLogo <> "" Then
@@ -363,13 +362,8 @@ Partial Public Class frmOEConfig
         ' After a cancel, FileName keeps the preset value, so the stored logo is saved again. An
         ' empty name clears both the picture and the setting.
         If ofd1.FileName <> "" Then
+            ' The full path is stored, as render_logo and the page read it again.
             sLogo = ofd1.FileName
-            ' Only the text after the last "/" is stored, so a path written with "\" is stored in
-            ' full. The picture loads from the full path in either case.
-            i = InStrRev(sLogo, "/")
-            If i > 0 Then
-                sLogo = sRight(sLogo, Len(sLogo) - i)
-            End If
             save_default("Doc logo unofficial", sLogo)
 
             picLogo2.Load(ofd1.FileName)
@@ -433,7 +427,7 @@ Partial Public Class frmOEConfig
             txtSigdir.Text = sSetting
         End If
 
-        sSetting = get_default("FootprintsDir")
+        sSetting = get_default("FootDir")
 
         If sSetting <> "" Then
             txtFootprintsdir.Text = sSetting
@@ -611,7 +605,7 @@ Partial Public Class frmOEConfig
         FolderBrowserDialog1.ShowDialog()
 
         If FolderBrowserDialog1.SelectedPath <> sApppath Then
-            save_default("FootprintsDir", FolderBrowserDialog1.SelectedPath)
+            save_default("FootDir", FolderBrowserDialog1.SelectedPath)
             txtFootprintsdir.Text = FolderBrowserDialog1.SelectedPath
         End If
 

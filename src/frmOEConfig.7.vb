@@ -322,6 +322,12 @@ Partial Public Class frmOEConfig
         End If
     End Sub
 
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        ' An empty list is the default: the Events screen then offers every document for the level.
+        save_default("Risk level docs " & iDocsrow.ToString, "")
+        show_riskdocs()
+    End Sub
+
     Private Sub grdOurRisks_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdOurRisks.LostFocus
         Dim i As Integer
         For i = 1 To grdOurRisks.Rows - 1

@@ -110,6 +110,21 @@ Partial Public Class frmOEConfig
         load_users()
     End Sub
 
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        ' The chosen user is removed; the boxes are cleared and the list read again, as for an add.
+        Dim wda As WDABase
+        If luserrec > 0 AndAlso MsgBox("Remove the user : " & txtEntrycode.Text & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            wda = New WDABase
+            wda.SQL = "DELETE FROM [Users] WHERE [ID] = ?"
+            wda.InitialiseCommand()
+            wda.Command.Parameters.AddWithValue("ID", luserrec)
+            wda.ExecuteStoredProcedure()
+            wda.Dispose()
+            cmdAdd_Click(sender, e)
+            load_users()
+        End If
+    End Sub
+
     '***************************************************************************************************************************************************************
     '* LINKS : "CMPath" is "KAMAR", the MUSAC path, or empty for neither
     '***************************************************************************************************************************************************************
@@ -134,6 +149,13 @@ Partial Public Class frmOEConfig
         Else
             save_default("CMPath", "")
         End If
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' What the Staff screen's Kamar import (import_process_kamar) reads, in its column order.
+        MsgBox("To link to Kamar, choose Kamar above, export the staff from Kamar as the file selbetorstaff.csv and put it in the program's folder : " & sApppath & vbCrLf & vbCrLf & _
+            "Each staff member is a line, each value followed by a comma: code, position, family name, first names, (not read), address 1, address 2, address 3, home phone, (not read), cell phone, school email, home email, vehicle registration, emergency contact name, address, day phone, cell phone, licence number, doctor, emergency contact relationship. A line holding ""Family Name"" is a heading and is skipped." & vbCrLf & vbCrLf & _
+            "The Staff screen then offers ""Update staff from Kamar"". Students are not read from Kamar: the Students screen imports from MUSAC (cm.mdb) only.")
     End Sub
 
     '***************************************************************************************************************************************************************

@@ -168,4 +168,107 @@ Public Class ConfigTests
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub UserRemovedIsGoneFromUsersAndTheList()
+        test_structure(NewDatabase())
+        run_sql("INSERT INTO [Users] ([Logon],[Name]) VALUES (?,?)", "ann", "Ann")
+        run_sql("INSERT INTO [Users] ([Logon],[Name]) VALUES (?,?)", "bob", "Bob")
+        Dim f = Opened()
+        Click(f.cmdUsers)
+        ClickCell(f.grdUsers, 2, 1)
+        Answer("MessageBoxForm", Sub(d) d.DialogResult = DialogResult.Yes)
+        Click(f.Button6)
+        Dim dt = read_sql("SELECT [Logon] FROM [Users]")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal("ann", dt.Rows(0).Item(0))
+        Assert.Equal(2, f.grdUsers.Rows)
+        Assert.Equal("ann", f.grdUsers.Cell(1, 1).Text)
+        Assert.Equal("", f.txtEntrycode.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub KamarButtonTellsTheFileAndFolderTheImportReads()
+        NewDatabase()
+        Dim sText As String = ""
+        Dim f = Opened()
+        Click(f.cmdLinks)
+        Answer("MessageBoxForm", Sub(d)
+                                     sText = CStr(d.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d))
+                                     d.DialogResult = DialogResult.OK
+                                 End Sub)
+        Click(f.Button1)
+        f.Dispose()
+        Assert.Contains("selbetorstaff.csv", sText)
+        Assert.Contains(sApppath, sText)
+    End Sub
+
+    <Fact>
+    Public Sub RestoredDefaultSelectionIsStoredEmptyAndShown()
+        NewDatabase()
+        Dim f = Opened()
+        Click(f.cmdRisks)
+        ClickRow(f.grdRisklevels, 2)
+        f.grdDocsattached.Cell(1, 2).Text = "1"
+        Raise(f.grdDocsattached, "Leave", EventArgs.Empty)
+        Click(f.Button16)
+        Assert.Equal("", get_default("Risk level docs 2"))
+        Assert.Equal("0", f.grdDocsattached.Cell(1, 2).Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FootprintsFolderIsStoredUnderTheNameTheStudentsScreenReads()
+        NewDatabase()
+        Dim sFolder As String = IO.Directory.CreateDirectory(IO.Path.Combine(sApppath, "feet")).FullName
+        Dim f = Opened()
+        Click(f.cmdPhotos)
+        Answer("DialogForm", Sub(d)
+                                 f.FolderBrowserDialog1.SelectedPath = sFolder
+                                 d.DialogResult = DialogResult.OK
+                             End Sub)
+        Click(f.txtFootprintsdir)
+        f.Dispose()
+        Assert.Equal(sFolder, get_default("FootDir"))
+
+        f = Opened()
+        Click(f.cmdPhotos)
+        Assert.Equal(sFolder, f.txtFootprintsdir.Text)
+        f.Dispose()
+    End Sub
+
+    ' The logo is chosen in the file dialog, kept with its full path, shown when the page opens
+    ' again and, for official documents, drawn on a printed document.
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub LogoChosenIsStoredWithItsPathAndShownAgain(ByVal bUnofficial As Boolean)
+        NewDatabase()
+        Dim sLogo As String = IO.Path.Combine(sApppath, "logo.jpg")
+        Using b As New Drawing.Bitmap(40, 30)
+            b.Save(sLogo, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim f = Opened()
+        Click(f.cmdLogo)
+        Answer("DialogForm", Sub(d)
+                                 CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.ofd1), ComboBox).Text = sLogo
+                                 CType(d.AcceptButton, Button).PerformClick()
+                             End Sub)
+        Click(If(bUnofficial, f.Button13, f.cmdSelectLogo))
+        f.Dispose()
+        Assert.Equal(sLogo, get_default(If(bUnofficial, "Doc logo unofficial", "Doc logo")))
+
+        f = Opened()
+        Click(f.cmdLogo)
+        Assert.NotNull(If(bUnofficial, f.picLogo2, f.picLogo).Image)
+        f.Dispose()
+        If bUnofficial Then Exit Sub
+        Dim cpd As New C1.C1PrintDocument.C1PrintDocument
+        cpd.StartDoc()
+        render_logo(cpd)
+        Dim a As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim p As Object = CType(cpd.GetType.GetField("_pages", a).GetValue(cpd), IList)(0)
+        Assert.Equal(1, CType(p.GetType.GetField("Items", a).GetValue(p), IList).Count)
+    End Sub
+
 End Class

@@ -45,12 +45,18 @@ Module ScreenDriver
 
     ''' <summary>Answers the next modal dialog of type T, once it shows, as the user would.</summary>
     Public Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        Answer(GetType(T).Name, Sub(f) act(CType(f, T)))
+    End Sub
+
+    ''' <summary>Answers the next modal dialog whose form's type is named sForm (a message box's
+    ''' "MessageBoxForm", a file or folder dialog's "DialogForm"), once it shows.</summary>
+    Public Sub Answer(ByVal sForm As String, ByVal act As Action(Of Form))
         Dim tmr As New Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is T AndAlso f.Visible Then
+                                     If f.GetType.Name = sForm AndAlso f.Visible Then
                                          tmr.Stop()
-                                         act(CType(f, T))
+                                         act(f)
                                          Exit For
                                      End If
                                  Next
