@@ -181,27 +181,47 @@ Partial Public Class frmOESchedule
         print_grid("Things to be done in the next " & txtDays.Text & " days for " & slUsername, grdAlarms, 6)
     End Sub
 
+    Private Sub cmdPrintweek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintweek.Click
+        print_grid("Meetings for " & slUsername & " in the week of " & Label13.Text, vsfWeek, 2, IIf(chkWeekend.Checked, 5, 7))
+    End Sub
+
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        print_text("Meeting with " & txtStudent.Text & " at " & lblTime.Text & " on " & lblDate.Text & vbCrLf & vbCrLf & _
+            "Purpose : " & cmbPurpose.Text & vbCrLf & "Prior arrangements : " & txtBefore.Text & vbCrLf & _
+            "Details : " & txtDetails.Text & vbCrLf & "Follow up details : " & txtAfter.Text & vbCrLf & _
+            "Date due : " & txtDateafter.Text)
+    End Sub
+
     ''' <summary>
-    ''' Prints the title, then a line for each row of g from row 1 that names a person in column
-    ''' 1, with its first iCols columns.
+    ''' Prints the title, then for each of iDays days (blocks of iCols columns side by side, as in
+    ''' the week view, each headed by its day when there are more than one) a line for each row of
+    ''' g from row 1 that names a person in the block's second column, with the block's columns.
     ''' </summary>
-    Private Sub print_grid(ByVal sTitle As String, ByVal g As FlexCell.Grid, ByVal iCols As Integer)
-        Dim i, j As Integer
-        Dim s As String
+    Private Sub print_grid(ByVal sTitle As String, ByVal g As FlexCell.Grid, ByVal iCols As Integer, Optional ByVal iDays As Integer = 1)
+        Dim i, j, k As Integer
+        Dim s As String = sTitle & vbCrLf & vbCrLf
+        For k = 0 To iCols * (iDays - 1) Step iCols
+            If iDays > 1 Then s = s & vbCrLf & g.Cell(0, k + 1).Text & vbCrLf
+            For i = 1 To g.Rows - 1
+                If g.Cell(i, k + 1).Text <> "" Then
+                    For j = k To k + iCols - 1
+                        s = s & g.Cell(i, j).Text & "    "
+                    Next j
+                    s = s & vbCrLf
+                End If
+            Next i
+        Next k
+        print_text(s)
+    End Sub
+
+    ''' <summary>
+    ''' Shows sText in the print preview, from which it prints.
+    ''' </summary>
+    Private Sub print_text(ByVal sText As String)
         Dim oPrintdoc As New C1.C1PrintDocument.C1PrintDocument
         With oPrintdoc
             .StartDoc()
-            .RenderBlockText(sTitle & vbCrLf)
-            .RenderBlockText(vbCrLf)
-            For i = 1 To g.Rows - 1
-                If g.Cell(i, 1).Text <> "" Then
-                    s = ""
-                    For j = 0 To iCols - 1
-                        s = s & g.Cell(i, j).Text & "    "
-                    Next j
-                    .RenderBlockText(s & vbCrLf)
-                End If
-            Next i
+            .RenderBlockText(sText)
             .EndDoc()
             .Print(True)
         End With

@@ -6,14 +6,19 @@ Public Class ScheduleTests
         f.BeginInvoke(New MethodInvoker(Sub() Raise(f.txtlook, "OnKeyPress", New KeyPressEventArgs(Chr(13)))))
     End Sub
 
-    <Fact>
-    Public Sub MeetingMadeShowsOnItsDayAndInTheAlarms()
+    ' A new database where Jo Teacher's meetings can be at 9.00am and 9.30am every day.
+    Private Sub new_schedule()
         NewDatabase()
         sUsername = "Jo Teacher"
         sRights = ""
         For Each sDay As String In New String() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
             save_default(sDay & " times", "9.00am|9.30am|")
         Next
+    End Sub
+
+    <Fact>
+    Public Sub MeetingMadeShowsOnItsDayAndInTheAlarms()
+        new_schedule()
         run_sql("Insert Into [Students] ([Family name],[First names]) Values (?,?)", "Ngata", "Aroha")
         AddHandler Global.solvelix.My.MyProject.Forms.frmOESearch.Shown, AddressOf pick_the_one_found
         Using f As New frmOESchedule
@@ -58,12 +63,7 @@ Public Class ScheduleTests
     <Fact>
     Public Sub MeetingEmailGoesToTheStaffMembersSchoolEmail()
         Dim sMailto As String = ""
-        NewDatabase()
-        sUsername = "Jo Teacher"
-        sRights = ""
-        For Each sDay As String In New String() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
-            save_default(sDay & " times", "9.00am|9.30am|")
-        Next
+        new_schedule()
         save_default("Provider", "School mail")
         save_default("School email address", "office@school.example")
         run_sql("Insert Into [Staff] ([Family name],[First names],[School email]) Values (?,?,?)", "Tane", "Mere", "mere@school.example")
@@ -81,4 +81,46 @@ Public Class ScheduleTests
         End Using
         Assert.Equal("mere@school.example", sMailto)
     End Sub
+
+    ' Reads the print preview that clicking b opens, then closes it.
+    Private Function printed(ByVal b As Button) As String
+        Dim sText As String = ""
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     For Each cpp As C1.Win.C1PrintPreview.C1PrintPreview In f.Controls.OfType(Of C1.Win.C1PrintPreview.C1PrintPreview)()
+                                         tmr.Stop()
+                                         sText = RenderedText(cpp.Document)
+                                         f.Close()
+                                         Exit Sub
+                                     Next
+                                 Next
+                             End Sub
+        tmr.Start()
+        b.PerformClick()
+        tmr.Stop()
+        Return sText
+    End Function
+
+    <Fact>
+    Public Sub WeeksPrintShowsEveryDaysMeetingsAndAMeetingsPrintItsDetails()
+        new_schedule()
+        ' The week view shows this week, or the next one at a weekend.
+        Dim dMonday As Date = Today.AddDays(If(Today.DayOfWeek = DayOfWeek.Saturday, 2, 1 - Today.DayOfWeek))
+        Dim sSQL As String = "Insert Into [Appointments] ([Appointment_date],[Appointment_time],[Student],[Before],[Before_complete],[After_complete],[User]) Values (?,?,?,?,True,True,'Jo Teacher')"
+        run_sql(sSQL, Format(dMonday, "dd/MM/yyyy"), "9.00am", "Ngata, Aroha", "Bring the consent form")
+        run_sql(sSQL, Format(dMonday.AddDays(6), "dd/MM/yyyy"), "9.30am", "Brown, Sam", "")
+        Using f As New frmOESchedule
+            f.Show()
+            f.TabControl1.SelectedTab = f.TabPage2
+            Dim sWeek As String = printed(f.cmdPrintweek)
+            Assert.Contains("9.00am    Ngata, Aroha", sWeek)
+            Assert.Contains("9.30am    Brown, Sam", sWeek)
+            ClickCell(f.vsfWeek, 1, 1)
+            Dim sMeeting As String = printed(f.cmdPrint)
+            Assert.Contains("Meeting with Ngata, Aroha at 9.00am on " & Format(dMonday, "dd/MM/yyyy"), sMeeting)
+            Assert.Contains("Prior arrangements : Bring the consent form", sMeeting)
+        End Using
+    End Sub
+
 End Class
