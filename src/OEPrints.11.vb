@@ -177,7 +177,7 @@ Partial Module OEPrints
 
         ' Media Wallet cards, lefthand side of card
 
-        frmOEMain.picLogo.Image = Image.FromFile(sApppath & "\images\Media1.jpg")
+        frmOEMain.picLogo.Image = Image.FromFile(IO.Path.Combine(sApppath, "images", "Media1.jpg"))
 
         Dim ia As Integer
         ' Four rows of two 9.5cm × 6.0cm cells give eight cards per call, each showing the same
@@ -221,7 +221,7 @@ Partial Module OEPrints
 
         ' Media Wallet cards, righthand side of card
 
-        frmOEMain.picLogo.Image = Image.FromFile(sApppath & "\images\Media2.jpg")
+        frmOEMain.picLogo.Image = Image.FromFile(IO.Path.Combine(sApppath, "images", "Media2.jpg"))
 
         Dim ia As Integer
         For ia = 1 To 4

@@ -296,7 +296,7 @@ Partial Module OEPrints
                         Dim top As Long = y
                         ' The chart is loaded into the same picLogo control used for the logo, so
                         ' it replaces whatever image picLogo held before.
-                        frmOEMain.picLogo.Load(sApppath & "\images\bodies.jpg")
+                        frmOEMain.picLogo.Load(IO.Path.Combine(sApppath, "images", "bodies.jpg"))
 
                         Dim rio2 As New RenderImage(cpd)
                         rio2.Style.ImageAlign.StretchHorz = True

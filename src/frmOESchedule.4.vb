@@ -257,7 +257,7 @@ Partial Public Class frmOESchedule
             .DisplayFocusRect = False
             'Add the month slot pictures to the cells
             For iMonthcount = 1 To 31
-                .Images.Add(sApppath & "\images\monthcell" & iMonthcount.ToString & ".jpg", "Monthcell" & iMonthcount.ToString)
+                .Images.Add(IO.Path.Combine(sApppath, "images", "monthcell" & iMonthcount.ToString & ".jpg"), "Monthcell" & iMonthcount.ToString)
             Next iMonthcount
             'Place the appropriate images in the cells
             For icols = 1 To 7

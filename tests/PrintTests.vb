@@ -84,6 +84,16 @@ Public Class PrintTests
         Assert.DoesNotContain("Absent", sPrinted)
     End Sub
 
+    ' The body chart is a picture beside the program (a blank placeholder).
+    <Fact>
+    Public Sub DocumentWithTheBodyChartPrints()
+        NewDatabase()
+        sApppath = IO.Path.GetDirectoryName(New Uri(GetType(WDABase).Assembly.CodeBase).LocalPath)
+        run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
+        add_template("Injuries", "Injuries {Spec.table(217)} marked")
+        Assert.Contains("marked", print_for_events("Injuries"))
+    End Sub
+
     <Fact>
     Public Sub CalendarListsTheChosenMonthsEventsInDateOrderWithTheirStaff()
         NewDatabase()

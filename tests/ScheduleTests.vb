@@ -123,4 +123,16 @@ Public Class ScheduleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MonthViewShowsItsDayPictures()
+        NewDatabase()
+        sApppath = IO.Path.GetDirectoryName(New Uri(GetType(WDABase).Assembly.CodeBase).LocalPath)
+        Using f As New frmOESchedule
+            f.Show()
+            f.TabControl1.SelectedTab = f.TabPage3
+            ' The first week's Sunday is always one of the month's days.
+            Dim oFind As Reflection.MethodInfo = GetType(FlexCell.GridImages).GetMethod("Find", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.NotNull(oFind.Invoke(f.vsfmonth.Images, New Object() {f.vsfmonth.Cell(1, 7).ImageKey}))
+        End Using
+    End Sub
 End Class
