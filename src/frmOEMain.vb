@@ -208,9 +208,9 @@ Public Class frmOEMain
         ' Set up the alarm clock
         If get_default("Alarm active") = "1" Then
             sAlarmadvance = get_default("Alarm advance")
+            If sAlarmadvance = "" Then sAlarmadvance = "15"
             check_schedule()
             Timer2.Enabled = True
-            If sAlarmadvance = "" Then sAlarmadvance = "15"
             ' 300000 ms is five minutes between checks, replacing the designer's interval.
             Timer2.Interval = 300000
         Else
@@ -393,12 +393,12 @@ Public Class frmOEMain
                     minutes_tocheck = 0
                 Else
                     ' 43200 is twelve hours on the same seconds scale, so "2.30pm" becomes 43200 +
-                    ' 7200 + 1800 = 52200.
+                    ' 7200 + 1800 = 52200. The hour is read modulo 12: "12.18pm" is 43200 + 1080.
                     minutes_tocheck = CInt(60 * 720)
                 End If
                 stemp = sLeft(stemp, Len(stemp) - 2)
                 pos = InStr(stemp, ".")
-                minutes_tocheck = CLng(minutes_tocheck + (3600 * Val(sLeft(stemp, pos - 1))) + (60 * Val(sRight(stemp, Len(stemp) - pos))))
+                minutes_tocheck = CLng(minutes_tocheck + (3600 * (Val(sLeft(stemp, pos - 1)) Mod 12)) + (60 * Val(sRight(stemp, Len(stemp) - pos))))
                 ' Both bounds are strict, so an appointment exactly now or exactly at the end of
                 ' the advance window gives no message.
                 If minutes_tocheck > minutes_now And minutes_tocheck < minutes_now + minutes_allowed Then

@@ -135,4 +135,55 @@ Public Class ScheduleTests
             Assert.NotNull(oFind.Invoke(f.vsfmonth.Images, New Object() {f.vsfmonth.Cell(1, 7).ImageKey}))
         End Using
     End Sub
+
+    ' Starts the main screen with the alarm on, its advance sAdvance and Jo Teacher's meeting today
+    ' at the time fTime gives, on a clock at 11am (in a time zone where it is 11 o'clock now), and
+    ' returns the alarm's message.
+    Private Function alarm_at_start(ByVal sAdvance As String, ByVal fTime As Func(Of String)) As String
+        Dim sMessage As String = ""
+        Dim sZone As String = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & (Date.UtcNow.Hour - 11).ToString("+0;-0;0"))
+        TimeZoneInfo.ClearCachedData()
+        Try
+            NewDatabase()
+            sUsername = "Jo Teacher"
+            save_default("Alarm active", "1")
+            save_default("Alarm advance", sAdvance)
+            run_sql("Insert Into [Appointments] ([Appointment_date],[Appointment_time],[Student],[User]) Values (?,?,?,?)", Format(Today, "dd/MM/yyyy"), fTime(), "Ngata, Aroha", "Jo Teacher")
+            Dim tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms
+                                         If f.Visible AndAlso f.GetType.Name = "MessageBoxForm" Then
+                                             tmr.Stop()
+                                             sMessage = CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                                             f.Close()
+                                             Exit For
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Dim fMain As frmOEMain = Global.solvelix.My.MyProject.Forms.frmOEMain
+            fMain.Show()
+            tmr.Stop()
+            fMain.Close()
+            fMain.Dispose()
+        Finally
+            Environment.SetEnvironmentVariable("TZ", sZone)
+            TimeZoneInfo.ClearCachedData()
+        End Try
+        Return sMessage
+    End Function
+
+    <Fact>
+    Public Sub MeetingInTheTwelveOClockHourRaisesItsAlarm()
+        Assert.Equal("You have a scheduled appointment with Ngata, Aroha at 12.18pm", alarm_at_start("90", Function() "12.18pm"))
+    End Sub
+
+    <Fact>
+    Public Sub WithTheAdvanceEmptyAMeetingInFiveMinutesRaisesItsAlarmAtTheStart()
+        Assert.Contains("Ngata, Aroha", alarm_at_start("", Function()
+                                                             Dim t As Date = Now.AddMinutes(5)
+                                                             Return Format(t, "h.mm") & If(t.Hour < 12, "am", "pm")
+                                                         End Function))
+    End Sub
 End Class
