@@ -6,14 +6,19 @@ Public Class ScheduleTests
         f.BeginInvoke(New MethodInvoker(Sub() Raise(f.txtlook, "OnKeyPress", New KeyPressEventArgs(Chr(13)))))
     End Sub
 
-    <Fact>
-    Public Sub MeetingMadeShowsOnItsDayAndInTheAlarms()
+    ' A new database where Jo Teacher's meetings can be at 9.00am and 9.30am every day.
+    Private Sub new_schedule()
         NewDatabase()
         sUsername = "Jo Teacher"
         sRights = ""
         For Each sDay As String In New String() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
             save_default(sDay & " times", "9.00am|9.30am|")
         Next
+    End Sub
+
+    <Fact>
+    Public Sub MeetingMadeShowsOnItsDayAndInTheAlarms()
+        new_schedule()
         run_sql("Insert Into [Students] ([Family name],[First names]) Values (?,?)", "Ngata", "Aroha")
         AddHandler Global.solvelix.My.MyProject.Forms.frmOESearch.Shown, AddressOf pick_the_one_found
         Using f As New frmOESchedule
@@ -58,12 +63,7 @@ Public Class ScheduleTests
     <Fact>
     Public Sub MeetingEmailGoesToTheStaffMembersSchoolEmail()
         Dim sMailto As String = ""
-        NewDatabase()
-        sUsername = "Jo Teacher"
-        sRights = ""
-        For Each sDay As String In New String() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
-            save_default(sDay & " times", "9.00am|9.30am|")
-        Next
+        new_schedule()
         save_default("Provider", "School mail")
         save_default("School email address", "office@school.example")
         run_sql("Insert Into [Staff] ([Family name],[First names],[School email]) Values (?,?,?)", "Tane", "Mere", "mere@school.example")
@@ -80,5 +80,110 @@ Public Class ScheduleTests
             f.cmdEmail.PerformClick()
         End Using
         Assert.Equal("mere@school.example", sMailto)
+    End Sub
+
+    ' Reads the print preview that clicking b opens, then closes it.
+    Private Function printed(ByVal b As Button) As String
+        Dim sText As String = ""
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     For Each cpp As C1.Win.C1PrintPreview.C1PrintPreview In f.Controls.OfType(Of C1.Win.C1PrintPreview.C1PrintPreview)()
+                                         tmr.Stop()
+                                         sText = RenderedText(cpp.Document)
+                                         f.Close()
+                                         Exit Sub
+                                     Next
+                                 Next
+                             End Sub
+        tmr.Start()
+        b.PerformClick()
+        tmr.Stop()
+        Return sText
+    End Function
+
+    <Fact>
+    Public Sub WeeksPrintShowsEveryDaysMeetingsAndAMeetingsPrintItsDetails()
+        new_schedule()
+        ' The week view shows this week, or the next one at a weekend.
+        Dim dMonday As Date = Today.AddDays(If(Today.DayOfWeek = DayOfWeek.Saturday, 2, 1 - Today.DayOfWeek))
+        Dim sSQL As String = "Insert Into [Appointments] ([Appointment_date],[Appointment_time],[Student],[Before],[Before_complete],[After_complete],[User]) Values (?,?,?,?,True,True,'Jo Teacher')"
+        run_sql(sSQL, Format(dMonday, "dd/MM/yyyy"), "9.00am", "Ngata, Aroha", "Bring the consent form")
+        run_sql(sSQL, Format(dMonday.AddDays(6), "dd/MM/yyyy"), "9.30am", "Brown, Sam", "")
+        Using f As New frmOESchedule
+            f.Show()
+            f.TabControl1.SelectedTab = f.TabPage2
+            Dim sWeek As String = printed(f.cmdPrintweek)
+            Assert.Contains("9.00am    Ngata, Aroha", sWeek)
+            Assert.Contains("9.30am    Brown, Sam", sWeek)
+            ClickCell(f.vsfWeek, 1, 1)
+            Dim sMeeting As String = printed(f.cmdPrint)
+            Assert.Contains("Meeting with Ngata, Aroha at 9.00am on " & Format(dMonday, "dd/MM/yyyy"), sMeeting)
+            Assert.Contains("Prior arrangements : Bring the consent form", sMeeting)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MonthViewShowsItsDayPictures()
+        NewDatabase()
+        sApppath = IO.Path.GetDirectoryName(New Uri(GetType(WDABase).Assembly.CodeBase).LocalPath)
+        Using f As New frmOESchedule
+            f.Show()
+            f.TabControl1.SelectedTab = f.TabPage3
+            ' The first week's Sunday is always one of the month's days.
+            Dim oFind As Reflection.MethodInfo = GetType(FlexCell.GridImages).GetMethod("Find", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.NotNull(oFind.Invoke(f.vsfmonth.Images, New Object() {f.vsfmonth.Cell(1, 7).ImageKey}))
+        End Using
+    End Sub
+
+    ' Starts the main screen with the alarm on, its advance sAdvance and Jo Teacher's meeting today
+    ' at the time fTime gives, on a clock at 11am (in a time zone where it is 11 o'clock now), and
+    ' returns the alarm's message.
+    Private Function alarm_at_start(ByVal sAdvance As String, ByVal fTime As Func(Of String)) As String
+        Dim sMessage As String = ""
+        Dim sZone As String = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & (Date.UtcNow.Hour - 11).ToString("+0;-0;0"))
+        TimeZoneInfo.ClearCachedData()
+        Try
+            NewDatabase()
+            sUsername = "Jo Teacher"
+            save_default("Alarm active", "1")
+            save_default("Alarm advance", sAdvance)
+            run_sql("Insert Into [Appointments] ([Appointment_date],[Appointment_time],[Student],[User]) Values (?,?,?,?)", Format(Today, "dd/MM/yyyy"), fTime(), "Ngata, Aroha", "Jo Teacher")
+            Dim tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms
+                                         If f.Visible AndAlso f.GetType.Name = "MessageBoxForm" Then
+                                             tmr.Stop()
+                                             sMessage = CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                                             f.Close()
+                                             Exit For
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Dim fMain As frmOEMain = Global.solvelix.My.MyProject.Forms.frmOEMain
+            fMain.Show()
+            tmr.Stop()
+            fMain.Close()
+            fMain.Dispose()
+        Finally
+            Environment.SetEnvironmentVariable("TZ", sZone)
+            TimeZoneInfo.ClearCachedData()
+        End Try
+        Return sMessage
+    End Function
+
+    <Fact>
+    Public Sub MeetingInTheTwelveOClockHourRaisesItsAlarm()
+        Assert.Equal("You have a scheduled appointment with Ngata, Aroha at 12.18pm", alarm_at_start("90", Function() "12.18pm"))
+    End Sub
+
+    <Fact>
+    Public Sub WithTheAdvanceEmptyAMeetingInFiveMinutesRaisesItsAlarmAtTheStart()
+        Assert.Contains("Ngata, Aroha", alarm_at_start("", Function()
+                                                             Dim t As Date = Now.AddMinutes(5)
+                                                             Return Format(t, "h.mm") & If(t.Hour < 12, "am", "pm")
+                                                         End Function))
     End Sub
 End Class
