@@ -100,6 +100,7 @@ Partial Public Class frmOEStudents
             txtHomephone.Text = "" & dtData.Rows(0)(16)
             txtCellphone.Text = "" & dtData.Rows(0)(17)
             txtEmail.Text = "" & dtData.Rows(0)(18)
+            txtSpecEd.Text = sDetails(95)
             ' Column 4 is also the School SMS ID used to build the file names below.
             lblSMSNumber.Text = "" & dtData.Rows(0)(4)
             txtMailto.Text = "" & dtData.Rows(0)(19)
@@ -244,7 +245,7 @@ Partial Public Class frmOEStudents
         ' search by format is made.
         If sPhotograph <> "" Then
             If Dir(sPhotograph) <> "" Then
-                PicPhotograph.Image = System.Drawing.Image.FromFile(sPhotograph)
+                PicPhotograph.Image = System.Drawing.Image.FromFile(Replace(sPhotograph, "\", "/"))
             End If
         Else
             sFolderpath = get_default("PhotoDir")
@@ -324,7 +325,7 @@ Partial Public Class frmOEStudents
                         ' directly in that folder.
                         sPhotograph = sFolderpath & "\" & sPhotograph
                         If Dir(sPhotograph) <> "" Then
-                            PicPhotograph.Image = System.Drawing.Image.FromFile(sPhotograph)
+                            PicPhotograph.Image = System.Drawing.Image.FromFile(Replace(sPhotograph, "\", "/"))
                             ' The found path is written back to the record, so the next load takes
                             ' the stored-path branch and skips the search.
                             sDetails(92) = sPhotograph
@@ -340,7 +341,7 @@ Partial Public Class frmOEStudents
         sSignature = sDetails(93)
         If sSignature <> "" Then
             If Dir(sSignature) <> "" Then
-                picSignature.Image = System.Drawing.Image.FromFile(sSignature)
+                picSignature.Image = System.Drawing.Image.FromFile(Replace(sSignature, "\", "/"))
             End If
         Else
             sFolderpath = get_default("SigDir")
@@ -409,7 +410,7 @@ Partial Public Class frmOEStudents
                     If sSignature <> "" Then
                         sSignature = sFolderpath & "\" & sSignature
                         If Dir(sSignature) <> "" Then
-                            picSignature.Image = System.Drawing.Image.FromFile(sSignature)
+                            picSignature.Image = System.Drawing.Image.FromFile(Replace(sSignature, "\", "/"))
                             sDetails(93) = sSignature
                             Dim conn4 As New WDABase
                             conn4.save_student(lStudentrec, "[Signature]")
@@ -423,7 +424,7 @@ Partial Public Class frmOEStudents
         sFootprint = sDetails(94)
         If sFootprint <> "" Then
             If Dir(sFootprint) <> "" Then
-                picFootprint.Image = System.Drawing.Image.FromFile(sFootprint)
+                picFootprint.Image = System.Drawing.Image.FromFile(Replace(sFootprint, "\", "/"))
             End If
         Else
             sFolderpath = get_default("FootDir")
@@ -492,7 +493,7 @@ Partial Public Class frmOEStudents
                     If sFootprint <> "" Then
                         sFootprint = sFolderpath & "\" & sFootprint
                         If Dir(sFootprint) <> "" Then
-                            picFootprint.Image = System.Drawing.Image.FromFile(sFootprint)
+                            picFootprint.Image = System.Drawing.Image.FromFile(Replace(sFootprint, "\", "/"))
                             sDetails(94) = sFootprint
                             Dim conn4 As New WDABase
                             conn4.save_student(lStudentrec, "[Footprint]")

@@ -588,7 +588,6 @@ Partial Public Class frmOEStudents
         Me.txtFamilyname.Name = "txtFamilyname"
         Me.txtFamilyname.Size = New System.Drawing.Size(220, 20)
         Me.txtFamilyname.TabIndex = 1
-        Me.txtFamilyname.ReadOnly = True
         '
         'Label3
         '
@@ -604,7 +603,6 @@ Partial Public Class frmOEStudents
         Me.txtFirstnames.Name = "txtFirstnames"
         Me.txtFirstnames.Size = New System.Drawing.Size(220, 20)
         Me.txtFirstnames.TabIndex = 3
-        Me.txtFirstnames.ReadOnly = True
         '
         'Label4
         '
@@ -620,7 +618,6 @@ Partial Public Class frmOEStudents
         Me.txtPreferredname.Name = "txtPreferredname"
         Me.txtPreferredname.Size = New System.Drawing.Size(220, 20)
         Me.txtPreferredname.TabIndex = 5
-        Me.txtPreferredname.ReadOnly = True
         '
         'Label8
         '
@@ -652,7 +649,6 @@ Partial Public Class frmOEStudents
         Me.txtNSID.Name = "txtNSID"
         Me.txtNSID.Size = New System.Drawing.Size(220, 20)
         Me.txtNSID.TabIndex = 9
-        Me.txtNSID.ReadOnly = True
         '
         'Label10
         '
@@ -668,7 +664,6 @@ Partial Public Class frmOEStudents
         Me.txtYear.Name = "txtYear"
         Me.txtYear.Size = New System.Drawing.Size(220, 20)
         Me.txtYear.TabIndex = 11
-        Me.txtYear.ReadOnly = True
         '
         'Label11
         '
@@ -684,7 +679,6 @@ Partial Public Class frmOEStudents
         Me.txtClass.Name = "txtClass"
         Me.txtClass.Size = New System.Drawing.Size(220, 20)
         Me.txtClass.TabIndex = 13
-        Me.txtClass.ReadOnly = True
         '
         'Label62
         '
@@ -730,7 +724,6 @@ Partial Public Class frmOEStudents
         Me.txtDOB.Name = "txtDOB"
         Me.txtDOB.Size = New System.Drawing.Size(220, 20)
         Me.txtDOB.TabIndex = 19
-        Me.txtDOB.ReadOnly = True
         '
         'Label14
         '
@@ -761,7 +754,6 @@ Partial Public Class frmOEStudents
         Me.txtAddress1.Name = "txtAddress1"
         Me.txtAddress1.Size = New System.Drawing.Size(220, 20)
         Me.txtAddress1.TabIndex = 23
-        Me.txtAddress1.ReadOnly = True
         '
         'txtAddress2
         '
@@ -769,7 +761,6 @@ Partial Public Class frmOEStudents
         Me.txtAddress2.Name = "txtAddress2"
         Me.txtAddress2.Size = New System.Drawing.Size(220, 20)
         Me.txtAddress2.TabIndex = 24
-        Me.txtAddress2.ReadOnly = True
         '
         'txtAddress3
         '
@@ -777,7 +768,6 @@ Partial Public Class frmOEStudents
         Me.txtAddress3.Name = "txtAddress3"
         Me.txtAddress3.Size = New System.Drawing.Size(220, 20)
         Me.txtAddress3.TabIndex = 25
-        Me.txtAddress3.ReadOnly = True
         '
         'txtAddress4
         '
@@ -785,7 +775,6 @@ Partial Public Class frmOEStudents
         Me.txtAddress4.Name = "txtAddress4"
         Me.txtAddress4.Size = New System.Drawing.Size(220, 20)
         Me.txtAddress4.TabIndex = 26
-        Me.txtAddress4.ReadOnly = True
         '
         'Label16
         '
@@ -801,7 +790,6 @@ Partial Public Class frmOEStudents
         Me.txtPostcode.Name = "txtPostcode"
         Me.txtPostcode.Size = New System.Drawing.Size(220, 20)
         Me.txtPostcode.TabIndex = 28
-        Me.txtPostcode.ReadOnly = True
         '
         'Label17
         '
@@ -817,7 +805,6 @@ Partial Public Class frmOEStudents
         Me.txtHomephone.Name = "txtHomephone"
         Me.txtHomephone.Size = New System.Drawing.Size(220, 20)
         Me.txtHomephone.TabIndex = 30
-        Me.txtHomephone.ReadOnly = True
         '
         'Label18
         '
@@ -833,7 +820,6 @@ Partial Public Class frmOEStudents
         Me.txtCellphone.Name = "txtCellphone"
         Me.txtCellphone.Size = New System.Drawing.Size(220, 20)
         Me.txtCellphone.TabIndex = 32
-        Me.txtCellphone.ReadOnly = True
         '
         'Label23
         '
@@ -849,7 +835,6 @@ Partial Public Class frmOEStudents
         Me.txtEmail.Name = "txtEmail"
         Me.txtEmail.Size = New System.Drawing.Size(220, 20)
         Me.txtEmail.TabIndex = 34
-        Me.txtEmail.ReadOnly = True
         '
         'cmdEmail
         '
@@ -874,7 +859,6 @@ Partial Public Class frmOEStudents
         Me.txtSpecEd.Name = "txtSpecEd"
         Me.txtSpecEd.Size = New System.Drawing.Size(220, 60)
         Me.txtSpecEd.TabIndex = 37
-        Me.txtSpecEd.ReadOnly = True
         Me.txtSpecEd.Multiline = True
         Me.txtSpecEd.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         '

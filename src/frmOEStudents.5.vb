@@ -31,6 +31,8 @@ Partial Public Class frmOEStudents
             TabControl2.Height = 562
             Panel7.Visible = True
             Panel8.Visible = True
+            ' Enlarged, it lies over the photograph, signature and footprint.
+            TabControl2.BringToFront()
         Else
             TabControl2.Left = 393
             TabControl2.Top = 29
@@ -144,10 +146,9 @@ Partial Public Class frmOEStudents
             ' This literal uses the goal layout of goal text followed by "|" after each benchmark,
             ' "~" at the end of a group and Chr(241) between groups.
             If sgoal = "" Then sgoal = "e.g. To swim 1 km|Can swim 0.5km|Can swim 0.75km|~" & Chr(241) & "To speak more in group activities|Small contributions|~" & Chr(241) & "To be more considerate at home|Does dishes|~"
-            ' sDetails(89) is emptied before the grids are redisplayed. save_student_goals then
-            ' rebuilds sDetails(89) from whatever the grids hold and writes it, so the order of
-            ' these three steps matters.
-            sDetails(89) = ""
+            ' The defaults are shown, then save_student_goals rebuilds sDetails(89) from the grids
+            ' and stores it.
+            sDetails(89) = sgoal
             display_goals()
             save_student_goals()
         End If

@@ -191,7 +191,7 @@ Partial Public Class frmOEStudents
                 If Dir(ofd1.FileName) <> "" Then
                     ' Image.FromFile keeps the jpg file locked until the image is disposed, so the
                     ' file cannot be moved or replaced while it is shown.
-                    PicPhotograph.Image = Image.FromFile(ofd1.FileName)
+                    PicPhotograph.Image = Image.FromFile(Replace(ofd1.FileName, "\", "/"))
                     sPhotograph = ofd1.FileName
                     ' sDetails is filled first because save_student is given only the column list,
                     ' not the value.
@@ -229,7 +229,7 @@ Partial Public Class frmOEStudents
             ofd1.ShowDialog()
             If ofd1.FileName <> "" Then
                 If Dir(ofd1.FileName) <> "" Then
-                    picSignature.Image = Image.FromFile(ofd1.FileName)
+                    picSignature.Image = Image.FromFile(Replace(ofd1.FileName, "\", "/"))
                     sSignature = ofd1.FileName
                     ' Signature uses sDetails(93) and the Sigdir default. Otherwise it matches the
                     ' photograph handling.
@@ -264,7 +264,7 @@ Partial Public Class frmOEStudents
             ofd1.ShowDialog()
             If ofd1.FileName <> "" Then
                 If Dir(ofd1.FileName) <> "" Then
-                    picFootprint.Image = Image.FromFile(ofd1.FileName)
+                    picFootprint.Image = Image.FromFile(Replace(ofd1.FileName, "\", "/"))
                     sFootprint = ofd1.FileName
                     ' Footprint uses sDetails(94) and the Footdir default.
                     sDetails(94) = sFootprint

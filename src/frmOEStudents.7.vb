@@ -56,15 +56,84 @@ Partial Public Class frmOEStudents
             vsfStudents.Cell(i + 1, 1).Text = dt.Rows(i).Item(1).ToString & ", " & dt.Rows(i).Item(2).ToString
             vsfStudents.Cell(i + 1, 2).Text = dt.Rows(i).Item(3).ToString
             vsfStudents.Cell(i + 1, 3).Text = dt.Rows(i).Item(4).ToString
+            If CLng(dt.Rows(i).Item(0)) = lStudentrec Then iStudentrow = i + 1
         Next
     End Sub
 
     Private Sub vsfStudents_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles vsfStudents.MouseClick
-        If vsfStudents.MouseRow > 0 Then
-            iStudentrow = vsfStudents.MouseRow
+        show_row(vsfStudents.MouseRow)
+    End Sub
+
+    ''' <summary>
+    ''' "&lt;" and "&gt;" show the student listed before or after the one shown.
+    ''' </summary>
+    Private Sub cmdBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBack.Click, cmdNext.Click
+        show_row(CInt(iStudentrow) + If(sender Is cmdNext, 1, -1))
+    End Sub
+
+    ''' <summary>
+    ''' Shows the student of row iRow of vsfStudents; a row outside the list changes nothing.
+    ''' </summary>
+    Private Sub show_row(ByVal iRow As Integer)
+        If iRow > 0 And iRow < vsfStudents.Rows Then
+            iStudentrow = iRow
             lStudentrec = CLng(Val(vsfStudents.Cell(iStudentrow, 0).Text))
             display_student()
-            TabControl1_SelectedIndexChanged(sender, e)
+            TabControl1_SelectedIndexChanged(Nothing, EventArgs.Empty)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Clears the screen for a new student, who is stored when the first box is left.
+    ''' </summary>
+    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
+        clear_student()
+        txtFamilyname.Focus()
+    End Sub
+
+    Private Sub clear_student()
+        bLoading = True
+        ReDim sDetails(100)
+        lStudentrec = -999
+        sStudentname = ""
+        clear_boxes(TabControl1)
+        lblSMSNumber.Text = ""
+        display_medical()
+        display_goals()
+        display_events(0, 1)
+        PicPhotograph.Image = Nothing : picSignature.Image = Nothing : picFootprint.Image = Nothing
+        sPhotograph = "" : sSignature = "" : sFootprint = ""
+        ReDim sSensitive(2, 50)
+        iSensitive = 1 : iThisense = 1 : sSensitive(1, 1) = sUsername
+        Label67.Visible = False : cmdViewothers.Visible = False
+        cmdDelete.Visible = False
+        lblTop.Text = ""
+        bLoading = False
+    End Sub
+
+    Private Sub clear_boxes(ByVal c As Control)
+        For Each k As Control In c.Controls
+            If TypeOf k Is TextBoxBase Or TypeOf k Is ComboBox Then k.Text = ""
+            If TypeOf k Is CheckBox Then CType(k, CheckBox).Checked = False
+            clear_boxes(k)
+        Next
+    End Sub
+
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
+        Dim r As Integer
+        Dim w As WDABase
+        If MsgBox("Are you SURE that you wish to delete " & sStudentname & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            ' The student's events of this year are those listed in grdEvents.
+            For r = 1 To grdEvents.Rows - 1
+                w = New WDABase
+                w.delete_student_event(CLng(Val(grdEvents.Cell(r, 0).Text)))
+                w.Dispose()
+            Next
+            w = New WDABase
+            w.delete_student(lStudentrec)
+            w.Dispose()
+            clear_student()
+            load_students()
         End If
     End Sub
 
@@ -95,6 +164,8 @@ Partial Public Class frmOEStudents
             b.ForeColor = Color.White
         End If
         lblTop.Text = TabControl1.SelectedTab.Text & " for " & sStudentname
+        ' Events all years is read afresh, so an event removed or changed shows as it is now.
+        If TabControl1.SelectedIndex = 7 Then display_events(1, 1)
     End Sub
 
     ''' <summary>
@@ -351,8 +422,11 @@ Partial Public Class frmOEStudents
 
     Private Sub txtCG1Name_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCG1Name.GotFocus, txtCG1Add1.GotFocus, txtCG1Add2.GotFocus, txtCG1Add3.GotFocus, txtCG1Add4.GotFocus, txtCG1Hphone.GotFocus, txtCG1Wphone.GotFocus, txtCG1Cphone.GotFocus, txtCG1Email.GotFocus, _
             txtCG2Name.GotFocus, txtCG2Add1.GotFocus, txtCG2Add2.GotFocus, txtCG2Add3.GotFocus, txtCG2Add4.GotFocus, txtCG2Hphone.GotFocus, txtCG2Wphone.GotFocus, txtCG2Cphone.GotFocus, txtCG2Email.GotFocus, _
-            txtCGComments.GotFocus, txtMailto.GotFocus, txtEventCost14.GotFocus, txtEventComment14.GotFocus, txtEventTetanus14.GotFocus, txtEventTeacheraide14.GotFocus
-        sdatain = CType(sender, TextBox).Text
+            txtCGComments.GotFocus, txtMailto.GotFocus, txtEventCost14.GotFocus, txtEventComment14.GotFocus, txtEventTetanus14.GotFocus, txtEventTeacheraide14.GotFocus, _
+            txtFamilyname.GotFocus, txtFirstnames.GotFocus, txtPreferredname.GotFocus, txtNSID.GotFocus, txtYear.GotFocus, txtClass.GotFocus, cmbGender.GotFocus, txtDOB.GotFocus, cmbEthnicity.GotFocus, _
+            txtAddress1.GotFocus, txtAddress2.GotFocus, txtAddress3.GotFocus, txtAddress4.GotFocus, txtPostcode.GotFocus, txtHomephone.GotFocus, txtCellphone.GotFocus, txtEmail.GotFocus, cmbTeacher.GotFocus, txtSpecEd.GotFocus, _
+            cmbRelat1.GotFocus, cmbRelat2.GotFocus, txtCG1Medical.GotFocus, txtCG2Medical.GotFocus, cmbDoctors.GotFocus, cmbDentists.GotFocus, txtComCard.GotFocus, txtTetdate.GotFocus, txtMedAlert.GotFocus
+        sdatain = CType(sender, Control).Text
     End Sub
 
     ''' <summary>
@@ -361,7 +435,8 @@ Partial Public Class frmOEStudents
     ''' </summary>
     Private Sub txtCG1Name_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCG1Name.KeyDown, txtCG1Add1.KeyDown, txtCG1Add2.KeyDown, txtCG1Add3.KeyDown, txtCG1Add4.KeyDown, txtCG1Hphone.KeyDown, txtCG1Wphone.KeyDown, txtCG1Cphone.KeyDown, txtCG1Email.KeyDown, _
             txtCG2Name.KeyDown, txtCG2Add1.KeyDown, txtCG2Add2.KeyDown, txtCG2Add3.KeyDown, txtCG2Add4.KeyDown, txtCG2Hphone.KeyDown, txtCG2Wphone.KeyDown, txtCG2Cphone.KeyDown, txtCG2Email.KeyDown, _
-            txtCGComments.KeyDown, txtMailto.KeyDown, txtEventCost14.KeyDown, txtEventComment14.KeyDown, txtEventTetanus14.KeyDown, txtEventTeacheraide14.KeyDown, txtMedAlert.KeyDown, txtTetdate.KeyDown
+            txtCGComments.KeyDown, txtMailto.KeyDown, txtEventCost14.KeyDown, txtEventComment14.KeyDown, txtEventTetanus14.KeyDown, txtEventTeacheraide14.KeyDown, txtMedAlert.KeyDown, txtTetdate.KeyDown, _
+            txtFamilyname.KeyDown, txtFirstnames.KeyDown, txtPreferredname.KeyDown, txtNSID.KeyDown, txtYear.KeyDown, txtClass.KeyDown, txtDOB.KeyDown, txtAddress1.KeyDown, txtAddress2.KeyDown, txtAddress3.KeyDown, txtAddress4.KeyDown, txtPostcode.KeyDown, txtHomephone.KeyDown, txtCellphone.KeyDown, txtEmail.KeyDown
         Dim c As Control = CType(sender, Control)
         Dim bDown As Boolean = e.KeyCode = Keys.Down Or (e.KeyCode = Keys.Enter And Not CType(sender, TextBox).Multiline)
         If bDown Or e.KeyCode = Keys.Up Then
@@ -389,26 +464,80 @@ Partial Public Class frmOEStudents
         End If
     End Sub
 
-    Private Sub txtMedAlert_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedAlert.LostFocus, txtTetdate.LostFocus
-        Dim t As TextBox = CType(sender, TextBox)
-        Dim i As Integer = If(t Is txtTetdate, 45, 48)
-        If t Is txtTetdate Then t.Text = check_date(t.Text)
-        If t.Text <> "" & sDetails(i) Then
-            If Trim(txtFamilyname.Text) <> "" Then
-                sDetails(i) = t.Text
-                save_student_data(If(i = 45, "Tetanus date", "Medic Alert Number"))
-            Else
-                MsgBox("No Family Name specified")
-                t.Text = ""
-            End If
+    ''' <summary>
+    ''' The boxes saved one at a time when left; iBoxslots and sBoxcols give each one's sDetails slot
+    ''' and [Students] column.
+    ''' </summary>
+    Private Function saved_boxes() As Control()
+        Return New Control() {txtFamilyname, txtFirstnames, txtPreferredname, txtNSID, txtYear, txtClass, cmbGender, txtDOB, cmbEthnicity, txtAddress1, txtAddress2, txtAddress3, txtAddress4, txtPostcode, txtHomephone, txtCellphone, txtEmail, cmbTeacher, txtSpecEd, _
+            cmbRelat1, cmbRelat2, txtCG1Medical, txtCG2Medical, cmbDoctors, cmbDentists, txtComCard, txtTetdate, txtMedAlert}
+    End Function
+    Private ReadOnly iBoxslots() As Integer = {1, 2, 3, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 77, 95, 75, 76, 87, 88, 42, 43, 47, 45, 48}
+    Private ReadOnly sBoxcols() As String = {"Family name", "First names", "Preferred name", "NSID", "Yearlevel", "Class", "Gender", "Date of Birth", "Ethnicity", "Address1", "Address2", "Address3", "Address4", "Postcode", "Home phone", "Cell phone", "Email", "Form Teacher", "Special Ed Needs", _
+        "CG1Relationship", "CG2Relationship", "CG1Medical", "CG2Medical", "Doctor", "Dentist", "Community Services card", "Tetanus date", "Medic Alert Number"}
+
+    ''' <summary>
+    ''' Saves a changed box. The first box saved for a new student (after Add) stores the student:
+    ''' rows are found by [SMS Number], so the student takes the next free one.
+    ''' </summary>
+    Private Sub txtFamilyname_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFamilyname.LostFocus, txtFirstnames.LostFocus, txtPreferredname.LostFocus, txtNSID.LostFocus, txtYear.LostFocus, txtClass.LostFocus, cmbGender.LostFocus, txtDOB.LostFocus, cmbEthnicity.LostFocus, _
+            txtAddress1.LostFocus, txtAddress2.LostFocus, txtAddress3.LostFocus, txtAddress4.LostFocus, txtPostcode.LostFocus, txtHomephone.LostFocus, txtCellphone.LostFocus, txtEmail.LostFocus, cmbTeacher.LostFocus, txtSpecEd.LostFocus, _
+            cmbRelat1.LostFocus, cmbRelat2.LostFocus, txtCG1Medical.LostFocus, txtCG2Medical.LostFocus, cmbDoctors.LostFocus, cmbDentists.LostFocus, txtComCard.LostFocus, txtTetdate.LostFocus, txtMedAlert.LostFocus
+        Dim c As Control = CType(sender, Control)
+        Dim i As Integer = Array.IndexOf(saved_boxes(), c)
+        Dim sDate As String
+        If (c Is txtDOB Or c Is txtTetdate) And c.Text <> "" Then
+            ' A mistyped date (check_date gives "") keeps the date held before.
+            sDate = check_date(c.Text)
+            c.Text = If(sDate = "", sdatain, sDate)
+        End If
+        If c.Text = sdatain Then Exit Sub
+        If Trim(txtFamilyname.Text) = "" Then
+            MsgBox("No Family Name specified")
+            c.Text = ""
+            Exit Sub
+        End If
+        sDetails(iBoxslots(i)) = c.Text
+        If lStudentrec <= 0 Then
+            lStudentrec = -999
+            sDetails(4) = next_sms_number()
+            lblSMSNumber.Text = sDetails(4)
+            cmdDelete.Visible = True
+        End If
+        Dim w As New WDABase
+        w.save_student(lStudentrec, "[" & sBoxcols(i) & "],[SMS Number]")
+        w.Dispose()
+        If c Is cmbDoctors Then lblDoctor.Text = list_names(cmbDoctors, sDoctors, cmbDoctors.Text)
+        If c Is cmbDentists Then lblDentist.Text = list_names(cmbDentists, sDentists, cmbDentists.Text)
+        ' The names, year and class are listed.
+        If iBoxslots(i) <= 7 Then
+            sStudentname = txtPreferredname.Text & " " & txtFamilyname.Text
+            load_students()
+            TabControl1_SelectedIndexChanged(sender, e)
         End If
     End Sub
 
     ''' <summary>
+    ''' One more than the highest [SMS Number] held.
+    ''' </summary>
+    Private Function next_sms_number() As String
+        Dim l As Long = 0
+        Dim dt As New DataTable
+        Dim w As New WDABase
+        w.SQL = "Select [SMS Number] from [Students]"
+        w.FillDataTable(dt)
+        w.Dispose()
+        For Each r As DataRow In dt.Rows
+            l = Math.Max(l, CLng(Val("" & r(0))))
+        Next
+        Return (l + 1).ToString
+    End Function
+
+    ''' <summary>
     ''' Saves a changed field of the student event shown, to its [Student Events] column.
     ''' </summary>
-    Private Sub txtEventCost14_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEventCost14.LostFocus, chkEventPaid14.LostFocus, chkEventConsent14.LostFocus, txtEventComment14.LostFocus, txtEventTetanus14.LostFocus, txtEventTeacheraide14.LostFocus
-        Dim i As Integer = 5 + Array.IndexOf(New Control() {txtEventCost14, chkEventPaid14, chkEventConsent14, txtEventComment14, txtEventTetanus14, txtEventTeacheraide14}, sender)
+    Private Sub txtEventCost14_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEventCost14.LostFocus, chkEventPaid14.LostFocus, chkEventConsent14.LostFocus, txtEventComment14.LostFocus, txtEventTetanus14.LostFocus, txtEventTeacheraide14.LostFocus, chkHelper.LostFocus
+        Dim i As Integer = 5 + Array.IndexOf(New Control() {txtEventCost14, chkEventPaid14, chkEventConsent14, txtEventComment14, txtEventTetanus14, txtEventTeacheraide14, Nothing, Nothing, chkHelper}, sender)
         Dim sText As String = If(TypeOf sender Is CheckBox, CStr(CType(sender, CheckBox).Checked), CType(sender, Control).Text)
         If Val(sSEvents(0)) > 0 And sText <> "" & sSEvents(i) Then
             sSEvents(i) = sText
@@ -448,11 +577,12 @@ Partial Public Class frmOEStudents
     End Sub
 
     ''' <summary>
-    ''' Adds an empty row for a new medical condition; it is saved when the grid is left.
+    ''' Adds an empty row for a new medical condition or allergy; it is saved when the grid is left.
     ''' </summary>
-    Private Sub cmdAltermeds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAltermeds.Click
-        grdmedical.Rows = grdmedical.Rows + 1
-        grdmedical.Focus()
+    Private Sub cmdAltermeds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAltermeds.Click, cmdAlterAllergies.Click
+        Dim g As FlexCell.Grid = If(sender Is cmdAltermeds, grdmedical, grdAllergies)
+        g.Rows = g.Rows + 1
+        g.Focus()
     End Sub
 
     Private Sub grdmedical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grdmedical.Click
@@ -469,66 +599,56 @@ Partial Public Class frmOEStudents
     End Sub
 
     ''' <summary>
-    ''' Saves the grid's conditions as "condition~type~treatment|" entries when they changed.
+    ''' Saves the grid's conditions as "condition~type~treatment|" entries, or its allergies as
+    ''' "allergy|" entries, when they changed.
     ''' </summary>
-    Private Sub grdmedical_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdmedical.LostFocus
+    Private Sub grdmedical_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdmedical.LostFocus, grdAllergies.LostFocus
         Dim r As Integer
         Dim s As String = ""
-        For r = 1 To grdmedical.Rows - 1
-            If grdmedical.Cell(r, 1).Text <> "" Then s = s & grdmedical.Cell(r, 1).Text & "~" & grdmedical.Cell(r, 2).Text & "~" & grdmedical.Cell(r, 3).Text & "|"
+        Dim g As FlexCell.Grid = CType(sender, FlexCell.Grid)
+        Dim i As Integer = If(g Is grdmedical, 41, 78)
+        For r = 1 To g.Rows - 1
+            If g.Cell(r, 1).Text <> "" Then s = s & g.Cell(r, 1).Text & If(i = 41, "~" & g.Cell(r, 2).Text & "~" & g.Cell(r, 3).Text, "") & "|"
         Next
-        If s <> "" & sDetails(41) And Trim(txtFamilyname.Text) <> "" Then
-            sDetails(41) = s
-            save_student_data("Medical conditions")
+        If s <> "" & sDetails(i) And Trim(txtFamilyname.Text) <> "" Then
+            sDetails(i) = s
+            save_student_data(If(i = 41, "Medical conditions", "Allergies"))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the student's medical approvals to be read or changed; Cancel keeps them.
+    ''' </summary>
+    Private Sub cmdApprovals_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApprovals.Click
+        Dim s As String = InputBox("Medical approvals for " & sStudentname, "Medical approvals", "" & sDetails(46))
+        If s <> "" And s <> "" & sDetails(46) And Trim(txtFamilyname.Text) <> "" Then
+            sDetails(46) = s
+            save_student_data("Medical approvals")
         End If
     End Sub
 
     ''' <summary>
     ''' Adds or updates (as chosen in frmOEImport) the students of the school's MUSAC files under
-    ''' sCMPath. Each student is a [Row] of cm.mdb's cells tables; columns 1 to 19 of [Cells0]
-    ''' hold the details kept in sDetails(1) to sDetails(19), and the caregivers and medical
-    ''' details come through retrieve_caregiver and retrieve_medical.
+    ''' sCMPath. Each student is a [Row] of cm.mdb's cells tables, read by read_musac_student.
     ''' </summary>
     Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImport.Click
-        Dim iWhich, i, c As Integer
-        Dim lRow, lRec As Long
+        Dim iWhich, i As Integer
+        Dim lRec As Long
         Dim dt, dt2 As DataTable
         Dim w As WDABase
-        Dim sFields As String = "[Family name],[First names],[Preferred name],[SMS Number],[NSID],[Yearlevel],[Class],[Gender],[Date of Birth],[Ethnicity],[Address1],[Address2],[Address3],[Address4],[Postcode],[Home phone],[Cell phone],[Email],[Mailto]"
-        For Each s As String In sCGfields
-            If s <> "Mailto" And s <> "CGComments" Then sFields = sFields & ",[" & s & "]"
-        Next
-        sFields = sFields & ",[Medical conditions],[Doctor],[Dentist],[Medical notes]"
 
         frmOEImport.ShowDialog()
         iWhich = frmOEImport.iWhich
         frmOEImport.Close()
         frmOEImport.Dispose()
         If iWhich = 0 Then Exit Sub
-        sMainfile = sCMPath & "\cm.mdb"
-        If Dir(sMainfile) = "" Then
-            MsgBox("Unable to identify the MUSAC student database : " & sMainfile)
-            Exit Sub
-        End If
+        dt = musac_table("Select [Row] from [Cells0] where [Col] = 1")
+        If dt Is Nothing Then Exit Sub
         Cursor.Current = Cursors.WaitCursor
-        w = New WDABase
-        w.Connection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sMainfile & ";Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER")
-        w.SQL = "Select [Row] from [Cells0] where [Col] = 1"
-        dt = New DataTable
-        w.FillDataTable(dt)
-        w.Dispose()
         lstUpdate.Items.Clear()
         lstUpdate.Visible = True
         For i = 0 To dt.Rows.Count - 1
-            lRow = CLng(Val("" & dt.Rows(i).Item(0)))
-            ReDim sDetails(100)
-            For c = 1 To 19
-                sDetails(c) = retrievexMUSAC(c, 0, lRow)
-            Next
-            sMainfile = sCMPath & "\cm.mdb"
-            retrieve_caregiver(1, lRow)
-            retrieve_caregiver(2, lRow)
-            retrieve_medical(lRow)
+            read_musac_student(CLng(Val("" & dt.Rows(i).Item(0))))
             lRec = -999
             w = New WDABase
             w.SQL = "Select [ID] from [Students] where [SMS Number] = ?"
@@ -542,7 +662,7 @@ Partial Public Class frmOEStudents
             If lRec = -999 Or iWhich = 2 Then
                 lstUpdate.Items.Add(If(lRec = -999, "Added ", "Updated ") & sDetails(1) & ", " & sDetails(2))
                 w = New WDABase
-                w.save_student(lRec, sFields)
+                w.save_student(lRec, musac_fields())
                 w.Dispose()
                 lstUpdate.Refresh()
                 Application.DoEvents()
@@ -554,5 +674,74 @@ Partial Public Class frmOEStudents
         ' sDetails held the imported students, so the student shown is read again.
         If lStudentrec > 0 Then display_student()
     End Sub
+
+    ''' <summary>
+    ''' Brings the student shown up to date from the MUSAC row with the student's SMS number, as
+    ''' the import's update does.
+    ''' </summary>
+    Private Sub cmdMUSACUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMUSACUpdate.Click
+        Dim dt As DataTable = musac_table("Select [Row] from [Cells0] where [Col] = 4 and [Data] = ?", "" & sDetails(4))
+        If dt Is Nothing Then Exit Sub
+        If dt.Rows.Count = 0 Then
+            MsgBox("Unable to find " & sStudentname & " in MUSAC")
+            Exit Sub
+        End If
+        read_musac_student(CLng(Val("" & dt.Rows(0).Item(0))))
+        Dim w As New WDABase
+        w.save_student(lStudentrec, musac_fields())
+        w.Dispose()
+        display_student()
+    End Sub
+
+    ''' <summary>
+    ''' Runs sSQL, with aValues for its "?"s, on the MUSAC cm.mdb under sCMPath; Nothing, after a
+    ''' message, when there is none.
+    ''' </summary>
+    Private Function musac_table(ByVal sSQL As String, ByVal ParamArray aValues() As Object) As DataTable
+        Dim dt As New DataTable
+        sMainfile = sCMPath & "\cm.mdb"
+        If Dir(sMainfile) = "" Then
+            MsgBox("Unable to identify the MUSAC student database : " & sMainfile)
+            Return Nothing
+        End If
+        Dim w As New WDABase
+        w.Connection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sMainfile & ";Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER")
+        w.SQL = sSQL
+        w.InitialiseCommand()
+        For Each v As Object In aValues
+            w.Command.Parameters.AddWithValue("?", v)
+        Next
+        w.FillDataTable(dt)
+        w.Dispose()
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' Reads MUSAC row lRow into sDetails: columns 1 to 19 of [Cells0] hold sDetails(1) to
+    ''' sDetails(19), and the caregivers and medical details come through retrieve_caregiver and
+    ''' retrieve_medical.
+    ''' </summary>
+    Private Sub read_musac_student(ByVal lRow As Long)
+        Dim c As Integer
+        ReDim sDetails(100)
+        For c = 1 To 19
+            sDetails(c) = retrievexMUSAC(c, 0, lRow)
+        Next
+        sMainfile = sCMPath & "\cm.mdb"
+        retrieve_caregiver(1, lRow)
+        retrieve_caregiver(2, lRow)
+        retrieve_medical(lRow)
+    End Sub
+
+    ''' <summary>
+    ''' The [Students] columns that read_musac_student fills.
+    ''' </summary>
+    Private Function musac_fields() As String
+        Dim sFields As String = "[Family name],[First names],[Preferred name],[SMS Number],[NSID],[Yearlevel],[Class],[Gender],[Date of Birth],[Ethnicity],[Address1],[Address2],[Address3],[Address4],[Postcode],[Home phone],[Cell phone],[Email],[Mailto]"
+        For Each s As String In sCGfields
+            If s <> "Mailto" And s <> "CGComments" Then sFields = sFields & ",[" & s & "]"
+        Next
+        Return sFields & ",[Medical conditions],[Doctor],[Dentist],[Medical notes],[Community Services card]"
+    End Function
 
 End Class

@@ -191,6 +191,9 @@ Partial Public Class WDABase
                     Case "[Dentist]"
                         Command.Parameters.AddWithValue(sj, "" & sDetails(43))
                         c = c + 1
+                    Case "[Community Services card]"
+                        Command.Parameters.AddWithValue(sj, choppit("" & sDetails(47), 30))
+                        c = c + 1
                     Case "[General_Notes]"
                         Command.Parameters.AddWithValue(sj, "" & sDetails(49))
                     Case "[Swim 50]"
