@@ -36,6 +36,20 @@ Public Class StudentsTests
         Return OpenWith(lRec)
     End Function
 
+    ' Answers the next message Yes; its text is added to the list returned.
+    Private Shared Function AnswerMessage() As List(Of String)
+        Dim lTexts As New List(Of String)
+        Answer(Of Form)(Sub(d)
+                            lTexts.Add(CStr(d.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)))
+                            d.DialogResult = DialogResult.Yes
+                        End Sub, Function(d) d.GetType.Name = "MessageBoxForm")
+        Return lTexts
+    End Function
+
+    Private Shared Function Students(ByVal sColumns As String) As DataTable
+        Return read_sql("Select " & sColumns & " from [Students] order by [ID]")
+    End Function
+
     <Fact>
     Public Sub OpensAndListsTheStudents()
         test_structure(NewDatabase())
@@ -62,6 +76,89 @@ Public Class StudentsTests
         f.Dispose()
     End Sub
 
+    ' Two students added through the screen are each stored under their own SMS number, listed,
+    ' and stepped through with < and >.
+    <Fact>
+    Public Sub StudentsAddedOnTheScreenAreSteppedThrough()
+        test_structure(NewDatabase())
+        Using f As New frmOEStudents
+            f.Show()
+            f.cmdAdd.PerformClick()
+            TypeInto(f.txtFamilyname, "Tane")
+            TypeInto(f.txtPreferredname, "Mere")
+            TypeInto(f.txtYear, "9")
+            f.cmdAdd.PerformClick()
+            Assert.Equal("", f.txtYear.Text)
+            TypeInto(f.txtFamilyname, "Adams")
+            TypeInto(f.txtPreferredname, "Jo")
+            Dim dt As DataTable = Students("[Family name],[Preferred name],[Yearlevel],[SMS Number]")
+            Assert.Equal(New Object() {"Tane", "Mere", "9", "1"}, dt.Rows(0).ItemArray)
+            Assert.Equal(New Object() {"Adams", "Jo", DBNull.Value, "2"}, dt.Rows(1).ItemArray)
+            Assert.Equal("Adams, Jo", f.vsfStudents.Cell(1, 1).Text)
+            f.cmdNext.PerformClick()
+            Assert.Equal("9", f.txtYear.Text)
+            f.cmdNext.PerformClick()
+            Assert.Equal("Tane", f.txtFamilyname.Text)
+            f.cmdBack.PerformClick()
+            Assert.Equal("Adams", f.txtFamilyname.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BoxLeftWithoutAFamilyNameIsRefused()
+        test_structure(NewDatabase())
+        Using f As New frmOEStudents
+            f.Show()
+            f.cmdAdd.PerformClick()
+            Dim lMessages As List(Of String) = AnswerMessage()
+            TypeInto(f.txtFirstnames, "Mere")
+            Assert.Equal({"No Family Name specified"}, lMessages)
+            Assert.Equal("", f.txtFirstnames.Text)
+            Assert.Equal(0, Students("*").Rows.Count)
+        End Using
+    End Sub
+
+    ' Delete asks, then removes the student and the student's events, and no one else's.
+    <Fact>
+    Public Sub DeleteRemovesTheStudentAndTheirEvents()
+        test_structure(NewDatabase())
+        AddStudent("Adams", "Jo", "100")
+        Dim lRec As Long = AddStudent("Tane", "Mere", "200")
+        run_sql("INSERT INTO [Student Events] ([Student SMS Number],[Event Title]) VALUES ('200','Camp')")
+        run_sql("INSERT INTO [Student Events] ([Student SMS Number],[Event Title]) VALUES ('100','Hike')")
+        Using f As frmOEStudents = OpenWith(lRec)
+            AnswerMessage()
+            f.cmdDelete.PerformClick()
+            Assert.Equal("Adams", Students("[Family name]").Rows.Cast(Of DataRow).Single()(0))
+            Assert.Equal("Hike", read_sql("Select [Event Title] from [Student Events]").Rows.Cast(Of DataRow).Single()(0))
+            Assert.Equal(2, f.vsfStudents.Rows)
+            Assert.Equal("", f.txtFamilyname.Text)
+        End Using
+    End Sub
+
+    ' The relationship, a caregiver's medical box, the doctor, the community services card and the
+    ' special ed needs are kept when left, and shown when the student is picked again.
+    <Fact>
+    Public Sub BoxesLeftAreKeptAndShownAgain()
+        test_structure(NewDatabase())
+        save_default("Doctors", "Dr Lee~555 1234~Clinic Rd|")
+        Dim lRec As Long = AddStudent("Tane", "Mere", "200")
+        Dim aBoxes() As String = {"cmbRelat1", "txtCG2Medical", "cmbDoctors", "txtComCard", "txtSpecEd"}
+        Dim aTexts() As String = {"Mother", "Asthma", "Dr Lee", "CSC 42", "Reader"}
+        Using f As frmOEStudents = OpenWith(lRec)
+            For i As Integer = 0 To 4
+                TypeInto(f.Controls.Find(aBoxes(i), True)(0), aTexts(i))
+            Next
+            Assert.Equal("555 1234~Clinic Rd", f.lblDoctor.Text)
+        End Using
+        Assert.Equal(aTexts, Students("[CG1Relationship],[CG2Medical],[Doctor],[Community Services card],[Special Ed Needs]").Rows(0).ItemArray)
+        Using f As frmOEStudents = OpenWith(lRec)
+            For i As Integer = 0 To 4
+                Assert.Equal(aTexts(i), f.Controls.Find(aBoxes(i), True)(0).Text)
+            Next
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CaregiverFieldTypedAndLeftIsSaved()
         Dim lRec As Long
@@ -82,7 +179,63 @@ Public Class StudentsTests
         TypeInto(f.txtTetdate, "5 March 2024")
         Assert.Equal("05/03/2024", f.txtTetdate.Text)
         Assert.Equal("05/03/2024", read_sql("Select [Tetanus date] from [Students] where [ID] = " & lRec).Rows(0)(0).ToString)
+        ' A mistyped date is refused and the date kept before stays.
+        AnswerMessage()
+        TypeInto(f.txtTetdate, "not a date")
+        Assert.Equal("05/03/2024", f.txtTetdate.Text)
+        Assert.Equal("05/03/2024", read_sql("Select [Tetanus date] from [Students] where [ID] = " & lRec).Rows(0)(0).ToString)
         f.Dispose()
+    End Sub
+
+    ' An allergy added in its grid is kept when the grid is left; the medical approvals are typed
+    ' in the box the button shows.
+    <Fact>
+    Public Sub AllergyAndApprovalsAreKept()
+        Dim lRec As Long
+        Using f As frmOEStudents = OpenNew(lRec)
+            f.TabControl1.SelectedIndex = 3
+            f.cmdAlterAllergies.PerformClick()
+            f.grdAllergies.Cell(1, 1).Text = "Nuts"
+            Raise(f.grdAllergies, "OnLostFocus", EventArgs.Empty)
+            Answer(Of Form)(Sub(d)
+                                d.Controls.OfType(Of TextBox).Single().Text = "Inhaler as needed"
+                                d.DialogResult = DialogResult.OK
+                            End Sub, Function(d) d.Text = "Medical approvals")
+            f.cmdApprovals.PerformClick()
+            Assert.Equal(New Object() {"Nuts|", "Inhaler as needed"}, Students("[Allergies],[Medical approvals]").Rows(0).ItemArray)
+        End Using
+    End Sub
+
+    ' Reset stores the default goals, shown on the Goals page, which lies over the pictures.
+    <Fact>
+    Public Sub GoalsResetIsStored()
+        Dim lRec As Long
+        Using f As frmOEStudents = OpenNew(lRec)
+            f.cmdActionplan.PerformClick()
+            f.TabControl2.SelectedIndex = 2
+            Assert.Equal(0, f.Panel6.Controls.GetChildIndex(f.TabControl2))
+            AnswerMessage()
+            f.cmdReset.PerformClick()
+            Assert.Equal("e.g. To swim 1 km", f.grdIndividual.Cell(1, 1).Text)
+            Assert.StartsWith("e.g. To swim 1 km|Can swim 0.5km0|", Students("[Goals]").Rows(0)(0).ToString)
+        End Using
+    End Sub
+
+    ' The photograph is found in the photo folder by the student's SMS number and shown.
+    <Fact>
+    Public Sub PhotographIsShown()
+        test_structure(NewDatabase())
+        Dim sDir As String = sDbasepath & "\photos"
+        IO.Directory.CreateDirectory(Replace(sDir, "\", "/"))
+        Using b As New Drawing.Bitmap(4, 4)
+            b.Save(Replace(sDir, "\", "/") & "/200.jpg", Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        save_default("PhotoDir", sDir)
+        save_default("PhotoFormat", "School SMS ID.jpg  e.g.  13579.jpg")
+        Using f As frmOEStudents = OpenWith(AddStudent("Tane", "Mere", "200"))
+            Assert.NotNull(f.PicPhotograph.Image)
+            Assert.Equal(sDir & "\200.jpg", Students("[Photograph]").Rows(0)(0))
+        End Using
     End Sub
 
     <Fact>
@@ -119,8 +272,21 @@ Public Class StudentsTests
         Assert.Equal("Ms Hill", f.lblEventTIC14.Text)
         f.chkEventPaid14.Checked = True
         Raise(f.chkEventPaid14, "OnLostFocus", EventArgs.Empty)
-        Assert.Equal("True", read_sql("Select [Paid] from [Student Events]").Rows(0)(0).ToString)
+        f.chkHelper.Checked = True
+        Raise(f.chkHelper, "OnLostFocus", EventArgs.Empty)
+        Assert.Equal(New Object() {True, True}, read_sql("Select [Paid],[Helper] from [Student Events]").Rows(0).ItemArray)
         f.Dispose()
+    End Sub
+
+    ' Events all years is read when its page is opened, so an event added since shows.
+    <Fact>
+    Public Sub EventsAllYearsIsReadAfresh()
+        Dim lRec As Long
+        Using f As frmOEStudents = OpenNew(lRec)
+            run_sql("INSERT INTO [Student Events] ([Student SMS Number],[Event Title],[Cost]) VALUES ('200','Camp',25)")
+            f.cmdAllyears.PerformClick()
+            Assert.Equal("Camp", f.grdAll.Cell(1, 3).Text)
+        End Using
     End Sub
 
     ' A MUSAC cm.mdb under sCMPath: row 1 is the student with SMS number 100, row 2 a new one.
@@ -134,7 +300,7 @@ Public Class StudentsTests
                 "CREATE TABLE [Cells1] ([Row] LONG, [Col] LONG, [Data] MEMO)", "CREATE TABLE [Cells4] ([Row] LONG, [Col] LONG, [Data] LONG)",
                 "CREATE TABLE [Enumerated] ([EnumID] LONG, [Data] TEXT(100))", "CREATE TABLE [Doctors] ([ID] LONG, [Name] TEXT(100))",
                 "INSERT INTO [Cells0] VALUES (1, 1, 'Adams')", "INSERT INTO [Cells0] VALUES (1, 3, 'Joanne')", "INSERT INTO [Cells0] VALUES (1, 4, '100')",
-                "INSERT INTO [Cells0] VALUES (2, 1, 'Tane')", "INSERT INTO [Cells0] VALUES (2, 3, 'Mere')", "INSERT INTO [Cells0] VALUES (2, 4, '200')"}
+                "INSERT INTO [Cells0] VALUES (2, 1, 'Tane')", "INSERT INTO [Cells0] VALUES (2, 3, 'Mere')", "INSERT INTO [Cells0] VALUES (2, 4, '200')", "INSERT INTO [Cells0] VALUES (2, 220, 'CSC 7')"}
             run_sql(s)
         Next
         dbname = sYeardb
@@ -151,13 +317,27 @@ Public Class StudentsTests
         f.Show()
         Answer(Of frmOEImport)(Sub(d) If bUpdate Then d.cmdUpdatetoo.PerformClick() Else d.cmdNewonly.PerformClick())
         f.cmdImport.PerformClick()
-        Dim dt As DataTable = read_sql("Select [SMS Number],[Preferred name] from [Students] order by [SMS Number]")
+        Dim dt As DataTable = read_sql("Select [SMS Number],[Preferred name],[Community Services card] from [Students] order by [SMS Number]")
         Assert.Equal(2, dt.Rows.Count)
         Assert.Equal(If(bUpdate, "Joanne", "Jo"), dt.Rows(0)(1).ToString)
         Assert.Equal("Mere", dt.Rows(1)(1).ToString)
+        Assert.Equal("CSC 7", dt.Rows(1)(2).ToString)
         Assert.Equal(3, f.vsfStudents.Rows)
         Assert.True(f.Enabled)
         f.Dispose()
+    End Sub
+
+    ' Update from MUSAC brings the details of the student shown, and adds no one.
+    <Fact>
+    Public Sub MusacUpdateBringsTheStudentShown()
+        test_structure(NewDatabase())
+        Dim lRec As Long = AddStudent("Adams", "Jo", "100")
+        MakeMusac()
+        Using f As frmOEStudents = OpenWith(lRec)
+            f.cmdMUSACUpdate.PerformClick()
+            Assert.Equal("Joanne", f.txtPreferredname.Text)
+            Assert.Equal("Joanne", Students("[Preferred name]").Rows.Cast(Of DataRow).Single()(0))
+        End Using
     End Sub
 
 End Class
