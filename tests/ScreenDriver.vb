@@ -45,16 +45,20 @@ Module ScreenDriver
 
     ''' <summary>Answers the next modal dialog of type T, once it shows, as the user would.</summary>
     Public Sub Answer(Of T As Form)(ByVal act As Action(Of T))
-        Answer(GetType(T).Name, Sub(f) act(CType(f, T)))
+        Answer(Function(f) TypeOf f Is T, Sub(f) act(CType(f, T)))
     End Sub
 
     ''' <summary>Answers the next modal dialog whose form's type is named sForm (a message box's
-    ''' "MessageBoxForm", a file or folder dialog's "DialogForm"), once it shows.</summary>
+    ''' "MessageBoxForm", a file or folder dialog's "DialogForm") or whose caption is sForm.</summary>
     Public Sub Answer(ByVal sForm As String, ByVal act As Action(Of Form))
+        Answer(Function(f) f.GetType.Name = sForm OrElse f.Text = sForm, act)
+    End Sub
+
+    Private Sub Answer(ByVal bIs As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim tmr As New Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
-                                     If f.GetType.Name = sForm AndAlso f.Visible Then
+                                     If bIs(f) AndAlso f.Visible Then
                                          tmr.Stop()
                                          act(f)
                                          Exit For
