@@ -36,8 +36,8 @@ Partial Module OEPrints
             If sLogoname <> "" Then
                 ' If the file is missing, picLogo is not reloaded and keeps its previous image,
                 ' which is still drawn below.
-                If Dir$(sApppath & "\" & sLogoname) <> "" Then
-                    frmOEMain.picLogo.Load(sApppath & "\" & sLogoname)
+                If Dir$(sDbasepath & "\" & sLogoname) <> "" Then
+                    frmOEMain.picLogo.Load(IO.Path.Combine(sDbasepath, sLogoname))
                 End If
                 Dim rio2 As New RenderImage(cpd)
                 rio2.Style.ImageAlign.StretchHorz = True

@@ -285,10 +285,9 @@ Partial Public Class frmOEPrint
         ' Row 0 is the hidden zero-height header. A click reporting row 0 or less inserts nothing.
         If lRow <= 0 Then Exit Sub
         rtbDoc.Focus()
-        ' The brace and the parentheses are each wrapped in braces because SendKeys treats them as
-        ' special keys. For code 301 the text typed into rtbDoc is "{Spec.col(301)} " with a
-        ' trailing space.
-        SendKeys.Send("{{}Spec.col{(}" & grdData.Cell(lRow, 0).Text.ToString & "{)}{}} ")
+        ' The field goes in at the caret. For code 301 the text put into rtbDoc is
+        ' "{Spec.col(301)} " with a trailing space.
+        rtbDoc.SelectedText = "{Spec.col(" & grdData.Cell(lRow, 0).Text.ToString & ")} "
         ' Column 3 of the document's grid row takes the edited RTF before the Contents field of
         ' record lDocrec is saved.
         grdDocs.Cell(iDocrow, 3).Text = rtbDoc.Rtf
@@ -306,10 +305,10 @@ Partial Public Class frmOEPrint
         lRow = grdTables.MouseRow
         If lRow <= 0 Then Exit Sub
         rtbDoc.Focus()
-        ' This is typed the same way as a field, e.g. "{Spec.table(302)} ". Codes 301 to 313
+        ' This goes in the same way as a field, e.g. "{Spec.table(302)} ". Codes 301 to 313
         ' appear in both grids, so only the Spec.table or Spec.col prefix tells a table from a
         ' field.
-        SendKeys.Send("{{}Spec.table{(}" & grdTables.Cell(lRow, 0).Text.ToString & "{)}{}} ")
+        rtbDoc.SelectedText = "{Spec.table(" & grdTables.Cell(lRow, 0).Text.ToString & ")} "
         grdDocs.Cell(iDocrow, 3).Text = rtbDoc.Rtf
         load_docdetails()
         Dim wb As New WDABase
@@ -573,12 +572,13 @@ Partial Public Class frmOEPrint
                 rtbDoc.Rtf = "" & dt.Rows(0).Item(3).ToString
                 txtLogo.Text = "" & dt.Rows(0).Item(4).ToString
                 sLogoname = txtLogo.Text
-                ' The picture is replaced only when the file exists under sApppath. Otherwise the
-                ' earlier logo stays, while txtLogo and sLogoname already show the new name.
+                ' The picture is replaced only when the file exists in the database folder, where
+                ' logos are kept. Otherwise the earlier logo stays, while txtLogo and sLogoname
+                ' already show the new name.
                 If txtLogo.Text <> "" Then
-                    If Dir(sApppath & "\" & txtLogo.Text) <> "" Then
-                        picLogo.Load(sApppath & "\" & txtLogo.Text)
-                        frmOEMain.picLogo.Load(sApppath & "\" & txtLogo.Text)
+                    If Dir(sDbasepath & "\" & txtLogo.Text) <> "" Then
+                        picLogo.Load(IO.Path.Combine(sDbasepath, txtLogo.Text))
+                        frmOEMain.picLogo.Load(IO.Path.Combine(sDbasepath, txtLogo.Text))
                     End If
                 End If
                 iLogopos = Val("" & dt.Rows(0).Item(5).ToString)

@@ -103,8 +103,8 @@ Partial Public Class frmOEPrint
             Next i
         End If
         dt.Dispose()
-        wda.Dispose()
         wda.CloseConnection()
+        wda.Dispose()
 
         If lstIDs.Items.Count > 0 Then
             For i = 0 To lstIDs.Items.Count - 1
@@ -268,7 +268,7 @@ Partial Public Class frmOEPrint
         Dim lName, lID As Long
         Dim sName As String
         Dim bprinted As Boolean = False
-        If lstDocs.SelectedItem.ToString = "" Then
+        If "" & lstDocs.SelectedItem = "" Then
             MsgBox("No document selected for printing")
         Else
             sDocument = ""
@@ -410,12 +410,8 @@ Partial Public Class frmOEPrint
         End If
         rtbDoc.SelectionFont = New Font(rtbDoc.SelectionFont, newfontstyle)
         ' Each formatting change is written to document record lDocrec at once, unless bSetting is
-        ' True.
-        If bSetting = False Then
-            Dim wda As New WDABase
-            wda.save_document(lDocrec, "[Contents]")
-            wda.Dispose()
-        End If
+        ' True, as leaving the editor writes it: the text as now formatted, not as last saved.
+        If bSetting = False Then rtbDoc_Leave1(sender, e)
 
     End Sub
 
@@ -428,11 +424,7 @@ Partial Public Class frmOEPrint
             newfontstyle = rtbDoc.SelectionFont.Style + 2
         End If
         rtbDoc.SelectionFont = New Font(rtbDoc.SelectionFont, newfontstyle)
-        If bSetting = False Then
-            Dim wda As New WDABase
-            wda.save_document(lDocrec, "[Contents]")
-            wda.Dispose()
-        End If
+        If bSetting = False Then rtbDoc_Leave1(sender, e)
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
@@ -444,11 +436,7 @@ Partial Public Class frmOEPrint
             newfontstyle = rtbDoc.SelectionFont.Style + 4
         End If
         rtbDoc.SelectionFont = New Font(rtbDoc.SelectionFont, newfontstyle)
-        If bSetting = False Then
-            Dim wda As New WDABase
-            wda.save_document(lDocrec, "[Contents]")
-            wda.Dispose()
-        End If
+        If bSetting = False Then rtbDoc_Leave1(sender, e)
     End Sub
 
     Private Sub cmbFontName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFontName.SelectedIndexChanged
@@ -466,11 +454,7 @@ Partial Public Class frmOEPrint
         newfontstyle = rtbDoc.Font.Style
         newFont = New Font(sFontName, sSize, newfontstyle)
         rtbDoc.SelectionFont = newFont
-        If bSetting = False Then
-            Dim wda As New WDABase
-            wda.save_document(lDocrec, "[Contents]")
-            wda.Dispose()
-        End If
+        If bSetting = False Then rtbDoc_Leave1(sender, e)
     End Sub
 
     Private Sub cmbFontsize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFontsize.SelectedIndexChanged
@@ -484,11 +468,7 @@ Partial Public Class frmOEPrint
         newfontstyle = rtbDoc.Font.Style
         newFont = New Font(sFontName, sSize, newfontstyle)
         rtbDoc.SelectionFont = newFont
-        If bSetting = False Then
-            Dim wda As New WDABase
-            wda.save_document(lDocrec, "[Contents]")
-            wda.Dispose()
-        End If
+        If bSetting = False Then rtbDoc_Leave1(sender, e)
     End Sub
 
     Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click

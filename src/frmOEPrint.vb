@@ -95,11 +95,12 @@ Partial Public Class frmOEPrint
             rtbDoc.Rtf = grdDocs.Cell(iRow_Renamed, 3).Text
             txtLogo.Text = grdDocs.Cell(iRow_Renamed, 4).Text
             If txtLogo.Text <> "" Then
-                ' The image is loaded only if the file exists under sApppath. Otherwise both
-                ' picture boxes keep whatever image they had.
-                If Dir(sApppath & "\" & txtLogo.Text) <> "" Then
-                    picLogo.Load(sApppath & "\" & txtLogo.Text)
-                    frmOEMain.picLogo.Load(sApppath & "\" & txtLogo.Text)
+                ' The image is loaded only if the file exists in the database folder, where
+                ' txtLogo_Click keeps logos. Otherwise both picture boxes keep whatever image they
+                ' had.
+                If Dir(sDbasepath & "\" & txtLogo.Text) <> "" Then
+                    picLogo.Load(IO.Path.Combine(sDbasepath, txtLogo.Text))
+                    frmOEMain.picLogo.Load(IO.Path.Combine(sDbasepath, txtLogo.Text))
                 End If
             End If
             ' Any stored position other than 0 or 1 is shown as right.
@@ -342,11 +343,12 @@ Partial Public Class frmOEPrint
     Private Sub txtTitle_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTitle.LostFocus
         ' The title is locked only when the old title has "." as its third character and the
         ' document is marked official. Padding with three spaces makes Mid$ return a space for
-        ' titles shorter than three characters, so they never match.
+        ' titles shorter than three characters, so they never match. With no document chosen
+        ' there is nothing to save the title to.
         If txtTitle.Text <> sDatain And Mid$((sDatain & "   "), 3, 1) = "." And optOfficial.Checked = True Then
             MsgBox("You may not change the title of official documents")
             txtTitle.Text = sDatain
-        Else
+        ElseIf iDocrow > -1 Then
             grdDocs.Cell(iDocrow, 1).Text = txtTitle.Text
             load_docdetails()
             Dim oWDA As WDABase = New WDABase
@@ -395,12 +397,12 @@ Partial Public Class frmOEPrint
         iLogowidth = 700
         iLogoheight = 200
         iLogopos = 0
-        ofd1.InitialDirectory = sApppath
+        ofd1.InitialDirectory = sDbasepath
         ofd1.ShowDialog()
         sLogoname = ofd1.FileName
-        ' Only the bare file name is kept. The file must also exist in the database folder,
-        ' otherwise the selection is dropped.
-        j = InStrRev(sLogoname, "\")
+        ' Only the bare file name is kept, cut at either path separator. The file must also exist
+        ' in the database folder, otherwise the selection is dropped.
+        j = Math.Max(InStrRev(sLogoname, "\"), InStrRev(sLogoname, "/"))
         If j > 0 Then
             sLogoname = sRight(sLogoname, Len(sLogoname) - j)
             If Dir(sDbasepath & "\" & sLogoname) = "" Then
@@ -417,8 +419,8 @@ Partial Public Class frmOEPrint
             If bLoading = False Then
                 iLogowidth = 700
                 iLogoheight = 200
-                picLogo.Load(sApppath & "\" & txtLogo.Text)
-                frmOEMain.picLogo.Load(sApppath & "\" & txtLogo.Text)
+                picLogo.Load(IO.Path.Combine(sDbasepath, txtLogo.Text))
+                frmOEMain.picLogo.Load(IO.Path.Combine(sDbasepath, txtLogo.Text))
                 grdDocs.Cell(iDocrow, 4).Text = txtLogo.Text
                 grdDocs.Cell(iDocrow, 5).Text = "0"
                 grdDocs.Cell(iDocrow, 6).Text = iLogowidth.ToString

@@ -1724,8 +1724,8 @@ Module modOE
 
                         s2 = Join(s2, s4)
                     End If
+                    lstart = mark1 + 2
                 End If
-                lstart = mark1 + 2
                 overall = Len(raw)
                 mark = InStr(mark + 1, raw, "\{")
             Loop Until mark = 0

@@ -296,9 +296,9 @@ Partial Public Class WDABase
                     Case "[Position]"
                         Command.Parameters.AddWithValue(sFld, choppit("" & sDocDetails(5), 5))
                     Case "[Height]"
-                        Command.Parameters.AddWithValue(sFld, choppit("" & sDocDetails(6), 5))
-                    Case "[Width]"
                         Command.Parameters.AddWithValue(sFld, choppit("" & sDocDetails(7), 5))
+                    Case "[Width]"
+                        Command.Parameters.AddWithValue(sFld, choppit("" & sDocDetails(6), 5))
                     Case "[Official]"
                         If sDocDetails(8) = "1" Then
                             Command.Parameters.AddWithValue(sFld, True)

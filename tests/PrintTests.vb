@@ -1,38 +1,45 @@
 Public Class PrintTests
 
-    ' Stores an unofficial event template whose text is sText, as the designer keeps it.
-    Private Sub add_template(ByVal sTitle As String, ByVal sText As String)
+    ' Stores an unofficial template of type sType whose text is sText, as the designer keeps it.
+    Private Sub add_template(ByVal sTitle As String, ByVal sText As String, Optional ByVal sType As String = "Event")
         Using r As New RichTextBox
             r.Text = sText
-            run_sql("Insert Into [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) Values (?,?,?,?,?,?)", sTitle, "Event", r.Rtf, "", False, 0)
+            run_sql("Insert Into [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) Values (?,?,?,?,?,?)", sTitle, sType, r.Rtf, "", False, 0)
         End Using
     End Sub
 
-    ' Chooses the template on the printing screen, selects every event it lists and prints.
-    Private Function print_for_events(ByVal sTitle As String) As String
+    ' Chooses the template on the printing screen, narrows the list by sEvent if given, checks that
+    ' it lists iRows - 1 people or events, selects them all and prints: gives the texts printed, and
+    ' adds the images printed to lImages if given.
+    Private Function print_for(ByVal sTitle As String, ByVal iRows As Integer, Optional ByVal sEvent As String = "", Optional ByVal lImages As List(Of Drawing.Bitmap) = Nothing) As String
         save_default("Doc print", "1")
         Using f As New frmOEPrint
             f.Show()
             f.cmdPrint.PerformClick()
             f.lstDocs.SelectedItem = sTitle
-            Assert.Equal(2, f.grdStudents.Rows)
+            If sEvent <> "" Then f.lstEvents.SelectedItem = sEvent
+            Assert.Equal(iRows, f.grdStudents.Rows)
             f.cmdSelect.PerformClick()
             f.cmdProcPrint.PerformClick()
+            If lImages IsNot Nothing Then lImages.AddRange(Rendered(Of Drawing.Bitmap)(f.cpd2))
             Return RenderedText(f.cpd2)
         End Using
     End Function
+
+    ' Starts a new unofficial template on the designer and gives it its title.
+    Private Sub new_template(ByVal f As frmOEPrint, ByVal sTitle As String)
+        f.Show()
+        f.cmdDocuments.PerformClick()
+        f.optUnofficial.Checked = True
+        f.cmdNewdoc.PerformClick()
+        TypeInto(f.txtTitle, sTitle)
+    End Sub
 
     <Fact>
     Public Sub TemplateMadeInTheDesignerIsSavedListedAgainAndDeleted()
         NewDatabase()
         Using f As New frmOEPrint
-            f.Show()
-            f.cmdDocuments.PerformClick()
-            f.optUnofficial.Checked = True
-            f.cmdNewdoc.PerformClick()
-            Raise(f.txtTitle, "OnGotFocus", EventArgs.Empty)
-            f.txtTitle.Text = "Camp letter"
-            Raise(f.txtTitle, "OnLostFocus", EventArgs.Empty)
+            new_template(f, "Camp letter")
             f.rtbDoc.Text = "Dear parents of {Spec.col(101)}, welcome"
             Raise(f.rtbDoc, "OnLeave", EventArgs.Empty)
         End Using
@@ -57,31 +64,121 @@ Public Class PrintTests
         Assert.Equal(0, read_sql("Select [ID] from [Documents]").Rows.Count)
     End Sub
 
-    <Fact>
-    Public Sub TemplatePrintedForAnEventMergesTheEventsField()
+    ' Mono's rich text box leaves the second template's last closing brace bare (not "\}"), so
+    ' that field prints as typed, and the template once.
+    <Theory>
+    <InlineData("Dear parents of {Spec.col(101)}, welcome")>
+    <InlineData("Dear parents of {Spec.col(101)}, welcome {Spec.col(105)}")>
+    Public Sub TemplatePrintedForAnEventMergesTheEventsFieldOnce(ByVal sText As String)
         NewDatabase()
         run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
-        add_template("Camp letter", "Dear parents of {Spec.col(101)}, welcome")
-        Dim sPrinted As String = print_for_events("Camp letter")
+        add_template("Camp letter", sText)
+        Dim sPrinted As String = print_for("Camp letter", 2)
         Assert.Contains("Tongariro crossing, welcome", sPrinted)
-        Assert.DoesNotContain("Spec.col", sPrinted)
+        Assert.DoesNotContain("Spec.col(101)", sPrinted)
     End Sub
 
-    <Fact>
-    Public Sub RosterPrintedForAnEventListsItsStudents()
+    ' An event template's roster lists the event's students; student letters, the list narrowed by
+    ' the event, go to its students.
+    <Theory>
+    <InlineData("Event", "Participants {Spec.table(204)} listed", "", 2)>
+    <InlineData("Student", "Dear {Spec.col(301)} family", "Tongariro crossing", 3)>
+    Public Sub PrintedForAnEventReachesItsStudentsOnly(ByVal sType As String, ByVal sText As String, ByVal sEvent As String, ByVal iRows As Integer)
         NewDatabase()
         run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
         Dim lEvent As Long = CLng(read_sql("Select [ID] from [Events]").Rows(0)(0))
         run_sql("Insert Into [Students] ([Family name],[First names],[SMS Number]) Values (?,?,?)", "Ngata", "Aroha", "1001")
         run_sql("Insert Into [Students] ([Family name],[First names],[SMS Number]) Values (?,?,?)", "Brown", "Sam", "1002")
         run_sql("Insert Into [Students] ([Family name],[First names],[SMS Number]) Values (?,?,?)", "Absent", "Kim", "1003")
-        run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID]) Values (?,?)", "1001", lEvent)
-        run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID]) Values (?,?)", "1002", lEvent)
-        add_template("Roster", "Participants {Spec.table(204)} listed")
-        Dim sPrinted As String = print_for_events("Roster")
+        run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID],[Event Title]) Values (?,?,?)", "1001", lEvent, "Tongariro crossing")
+        run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID],[Event Title]) Values (?,?,?)", "1002", lEvent, "Tongariro crossing")
+        add_template("Letter", sText, sType)
+        Dim sPrinted As String = print_for("Letter", iRows, sEvent)
         Assert.Contains("Ngata", sPrinted)
         Assert.Contains("Brown", sPrinted)
         Assert.DoesNotContain("Absent", sPrinted)
+    End Sub
+
+    <Fact>
+    Public Sub PrintingWithNoDocumentChosenSaysSo()
+        NewDatabase()
+        Dim sMessage As String = ""
+        Using f As New frmOEPrint
+            f.Show()
+            f.cmdPrint.PerformClick()
+            Answer("MessageBoxForm", Sub(d)
+                                         sMessage = CStr(d.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
+                                         d.DialogResult = DialogResult.OK
+                                     End Sub)
+            f.cmdProcPrint.PerformClick()
+        End Using
+        Assert.Equal("No document selected for printing", sMessage)
+    End Sub
+
+    <Fact>
+    Public Sub TemplateWithFieldsATableAndBoldIsSavedAndShownAgainAsMade()
+        NewDatabase()
+        Using f As New frmOEPrint
+            new_template(f, "Camp letter")
+            f.rtbDoc.Text = "Dear parents of "
+            f.rtbDoc.Select(f.rtbDoc.TextLength, 0)
+            ClickCell(f.grdData, 1, 1)
+            ClickCell(f.grdData, 2, 1)
+            ClickCell(f.grdTables, 3, 1)
+            f.rtbDoc.SelectedText = "for the trip"
+            f.rtbDoc.Select(0, 4)
+            f.Button7.PerformClick()
+        End Using
+        Using f As New frmOEPrint
+            f.Show()
+            f.cmdDocuments.PerformClick()
+            ClickCell(f.grdDocs, 1, 1)
+            Assert.Equal("Dear parents of {Spec.col(101)} {Spec.col(102)} {Spec.table(98)} for the trip", f.rtbDoc.Text.TrimEnd())
+            f.rtbDoc.Select(0, 4)
+            Assert.True(f.rtbDoc.SelectionFont.Bold)
+            f.rtbDoc.Select(5, 7)
+            Assert.False(f.rtbDoc.SelectionFont.Bold)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NoBlankDocumentIsStoredWhenTheTitleIsLeftWithNoneChosen()
+        NewDatabase()
+        Using f As New frmOEPrint
+            f.Show()
+            f.cmdDocuments.PerformClick()
+            f.optUnofficial.Checked = True
+            f.optOfficial.Checked = True
+            Raise(f.txtTitle, "OnLostFocus", EventArgs.Empty)
+        End Using
+        Assert.Equal(0, read_sql("Select [ID] from [Documents]").Rows.Count)
+    End Sub
+
+    ' The logo is chosen from the database folder, which is not the program's own; it is kept by
+    ' name, and a new document's default logo size is stored as 700 wide and 200 high.
+    <Fact>
+    Public Sub LogoAttachedToADocumentShowsOnItsPrintedPage()
+        NewDatabase()
+        sApppath = IO.Directory.CreateDirectory(IO.Path.Combine(sDbasepath, "program")).FullName
+        Using b As New Drawing.Bitmap(35, 10)
+            Drawing.Graphics.FromImage(b).Clear(Drawing.Color.Red)
+            b.Save(IO.Path.Combine(sDbasepath, "crest.png"))
+        End Using
+        run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
+        Using f As New frmOEPrint
+            new_template(f, "Camp letter")
+            Dim dt As DataTable = read_sql("Select [Width],[Height] from [Documents]")
+            Assert.Equal("700 200", dt.Rows(0)(0).ToString & " " & dt.Rows(0)(1).ToString)
+            Answer("DialogForm", Sub(d)
+                                     GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.ofd1).Text = IO.Path.Combine(sDbasepath, "crest.png")
+                                     CType(GetType(FileDialog).GetField("openSaveButton", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.ofd1), Button).PerformClick()
+                                 End Sub)
+            Raise(f.txtLogo, "OnClick", EventArgs.Empty)
+        End Using
+        Assert.Equal("crest.png", read_sql("Select [Logo] from [Documents]").Rows(0)(0).ToString)
+        Dim lImages As New List(Of Drawing.Bitmap)
+        print_for("Camp letter", 2, "", lImages)
+        Assert.Contains(lImages, Function(b) b.Width = 35 AndAlso b.GetPixel(1, 1).ToArgb = Drawing.Color.Red.ToArgb)
     End Sub
 
     <Fact>

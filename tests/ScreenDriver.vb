@@ -21,19 +21,24 @@ Module ScreenDriver
         Raise(g, "OnClick", EventArgs.Empty)
     End Sub
 
-    ''' <summary>The texts a print document drew: its pages keep each drawing step, and a step
-    ''' that draws text holds it.</summary>
-    Public Function RenderedText(ByVal cpd As C1.C1PrintDocument.C1PrintDocument) As String
-        Dim s As New Text.StringBuilder
+    ''' <summary>What a print document drew of type T (a text, an image): its pages keep each
+    ''' drawing step, and a step holds what it draws.</summary>
+    Public Function Rendered(Of T)(ByVal cpd As C1.C1PrintDocument.C1PrintDocument) As List(Of T)
+        Dim l As New List(Of T)
         For Each p As Object In CType(GetType(C1.C1PrintDocument.C1PrintDocument).GetField("_pages", Anything).GetValue(cpd), IEnumerable)
             For Each a As [Delegate] In CType(p.GetType().GetField("Items", Anything).GetValue(p), IEnumerable)
                 If a.Target Is Nothing Then Continue For
                 For Each f As FieldInfo In a.Target.GetType().GetFields(Anything)
-                    If f.FieldType Is GetType(String) Then s.AppendLine(CStr(f.GetValue(a.Target)))
+                    If f.FieldType Is GetType(T) Then l.Add(CType(f.GetValue(a.Target), T))
                 Next
             Next
         Next
-        Return s.ToString
+        Return l
+    End Function
+
+    ''' <summary>The texts a print document drew, a line each.</summary>
+    Public Function RenderedText(ByVal cpd As C1.C1PrintDocument.C1PrintDocument) As String
+        Return String.Join(vbCrLf, Rendered(Of String)(cpd)) & vbCrLf
     End Function
 
     ''' <summary>Types into a box as a user does: it gets the focus, takes the text and loses the focus.</summary>
@@ -45,12 +50,18 @@ Module ScreenDriver
 
     ''' <summary>Answers the next modal dialog of type T, once it shows, as the user would.</summary>
     Public Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        Answer(GetType(T).Name, Sub(f) act(CType(f, T)))
+    End Sub
+
+    ''' <summary>Answers the next modal dialog whose form type is named sForm, as Mono's own
+    ''' "MessageBoxForm" (a MsgBox) and "DialogForm" (a file dialog) are.</summary>
+    Public Sub Answer(ByVal sForm As String, ByVal act As Action(Of Form))
         Dim tmr As New Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is T AndAlso f.Visible Then
+                                     If f.GetType.Name = sForm AndAlso f.Visible Then
                                          tmr.Stop()
-                                         act(CType(f, T))
+                                         act(f)
                                          Exit For
                                      End If
                                  Next
