@@ -106,7 +106,7 @@ Public Class PrintTests
         sApppath = IO.Path.GetDirectoryName(New Uri(GetType(WDABase).Assembly.CodeBase).LocalPath)
         run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
         add_template("Injuries", "Injuries {Spec.table(217)} marked")
-        Assert.Contains("marked", print_for_events("Injuries"))
+        Assert.Contains("marked", print_for("Injuries", 2))
     End Sub
 
     <Fact>
