@@ -94,7 +94,7 @@ Partial Public Class frmOEEvents
         Panel41.Refresh()
 
         sDocument = "1.1"
-        print_a_document(cpd1, 0, 0, sDocument, 0, iWho, 0, 200, 60)
+        print_a_document(cpd1, lEventrec, 0, sDocument, 1, iWho, 0, 200, 60)
         cpd1.Print(True)
 
         Panel41.Visible = False

@@ -91,6 +91,95 @@ CREATE TABLE [Appointments] ([ID] COUNTER PRIMARY KEY, [Appointment_date] TEXT(1
 CREATE TABLE [Documents] ([ID] COUNTER PRIMARY KEY, [Title] TEXT(50), [Type] TEXT(12), [Contents] MEMO,
  [Logo] TEXT(60), [Position] TEXT(5), [Width] TEXT(5), [Height] TEXT(5), [Official] YESNO, [Format] LONG);
 
+-- The templates of the official documents, one for each title the print code looks up (OEPrints.5.vb):
+-- the heading, then the merge fields and tables, each on its line, as the designer keeps them.
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('01.1 Event Proposal','Event',
+ '{\rtf1\ansi\deff0\pard \b Event Proposal\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par Location: \{Spec.col(105)\}\par Departure date: \{Spec.col(107)\}\par Return date: \{Spec.col(109)\}\par Purpose: \{Spec.col(143)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('02.0 Event Approval','Event',
+ '{\rtf1\ansi\deff0\pard \b Event Approval\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par Departure date: \{Spec.col(107)\}\par Return date: \{Spec.col(109)\}\par Cost per student: \{Spec.col(113)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('03.0 Event Planning Checklist','Event',
+ '{\rtf1\ansi\deff0\pard \b Event Planning Checklist\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par Departure date: \{Spec.col(107)\}\par Staffing: \{Spec.col(138)\}\par Transport details: \{Spec.col(115)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('04.0 Parents Information','Event',
+ '{\rtf1\ansi\deff0\pard \b Parents Information\b0\par Event: \{Spec.col(101)\}\par Location: \{Spec.col(105)\}\par Departure date: \{Spec.col(107)\}\par Departure time: \{Spec.col(108)\}\par Return date: \{Spec.col(109)\}\par Return time: \{Spec.col(110)\}\par Cost per student: \{Spec.col(113)\}\par Transport details: \{Spec.col(115)\}\par Accommodation details: \{Spec.col(116)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('05.0 Blanket Consent Guidelines','Event',
+ '{\rtf1\ansi\deff0\pard \b Blanket Consent Guidelines\b0\par Event: \{Spec.col(101)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('05.0 Blanket Consent','Student',
+ '{\rtf1\ansi\deff0\pard \b Blanket Consent\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par Caregiver1 Name: \{Spec.col(320)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(305)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('05.1 Blanket Consent','Student',
+ '{\rtf1\ansi\deff0\pard \b Blanket Consent\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par Caregiver1 Name: \{Spec.col(320)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(305)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('05.2 Blanket Consent','Student',
+ '{\rtf1\ansi\deff0\pard \b Blanket Consent\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par Caregiver1 Name: \{Spec.col(320)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(305)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('06.0 Parental Consent','Student',
+ '{\rtf1\ansi\deff0\pard \b Parental Consent\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par Caregiver1 Name: \{Spec.col(320)\}\par Caregiver1 Home Phone: \{Spec.col(325)\}\par Event: \{Spec.col(101)\}\par Departure date: \{Spec.col(107)\}\par Return date: \{Spec.col(109)\}\par \{Spec.table(302)\}\par \{Spec.table(304)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('07.0 Health Profile (Student)','Student',
+ '{\rtf1\ansi\deff0\pard \b Health Profile (Student)\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par Date of Birth: \{Spec.col(309)\}\par Doctor and details: \{Spec.col(392)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(302)\}\par \{Spec.table(303)\}\par \{Spec.table(304)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('08.0 Medications Administered','Student',
+ '{\rtf1\ansi\deff0\pard \b Medications Administered\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(307)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('09.0 Health Care Plan','Student',
+ '{\rtf1\ansi\deff0\pard \b Health Care Plan\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par HCPCondition: \{Spec.col(360)\}\par HCPSymptoms: \{Spec.col(361)\}\par HCPEmergency: \{Spec.col(369)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(303)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('10.0 Aquatic Consents','Student',
+ '{\rtf1\ansi\deff0\pard \b Aquatic Consents\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par Can swim 50m: \{Spec.col(350)\}\par Able to tread water: \{Spec.col(353)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(306)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('11.0 Student Contract','Student',
+ '{\rtf1\ansi\deff0\pard \b Student Contract\b0\par Family name: \{Spec.col(301)\}\par First names: \{Spec.col(302)\}\par Event: \{Spec.col(101)\}\par Departure date: \{Spec.col(107)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('12.0 Activity Leader','Staff',
+ '{\rtf1\ansi\deff0\pard \b Activity Leader\b0\par Family name: \{Spec.col(501)\}\par First names: \{Spec.col(502)\}\par Position: \{Spec.col(558)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(506)\}\par \{Spec.table(507)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('13.0 Volunteer Assistant Agreement','Staff',
+ '{\rtf1\ansi\deff0\pard \b Volunteer Assistant Agreement\b0\par Family name: \{Spec.col(501)\}\par First names: \{Spec.col(502)\}\par Home phone: \{Spec.col(512)\}\par Cell phone: \{Spec.col(513)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(506)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('14.0 Contracting Checklist','Staff',
+ '{\rtf1\ansi\deff0\pard \b Contracting Checklist\b0\par Family name: \{Spec.col(501)\}\par First names: \{Spec.col(502)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(506)\}\par \{Spec.table(507)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('15.0 School/Provider Agreement','Staff',
+ '{\rtf1\ansi\deff0\pard \b School/Provider Agreement\b0\par Family name: \{Spec.col(501)\}\par First names: \{Spec.col(502)\}\par Event: \{Spec.col(101)\}\par Departure date: \{Spec.col(107)\}\par Return date: \{Spec.col(109)\}\par \{Spec.table(813)\}\par \{Spec.table(814)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('16.0 Outside provider','Staff',
+ '{\rtf1\ansi\deff0\pard \b Outside provider\b0\par Family name: \{Spec.col(501)\}\par First names: \{Spec.col(502)\}\par Cell phone: \{Spec.col(513)\}\par Event: \{Spec.col(101)\}\par \{Spec.table(814)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('17.0 RAMS: Hazard Management and control','Event',
+ '{\rtf1\ansi\deff0\pard \b RAMS: Hazard Management and control\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par \{Spec.table(223)\}\par \{Spec.table(219)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('18.0 RAMS  : Risk Management Plan','Event',
+ '{\rtf1\ansi\deff0\pard \b RAMS  : Risk Management Plan\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par \{Spec.table(220)\}\par \{Spec.table(221)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('19.0 Safety Action Plan','Event',
+ '{\rtf1\ansi\deff0\pard \b Safety Action Plan\b0\par Event: \{Spec.col(101)\}\par Location: \{Spec.col(105)\}\par \{Spec.table(224)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('20.0 Participants Summary','Event',
+ '{\rtf1\ansi\deff0\pard \b Participants Summary\b0\par Event: \{Spec.col(101)\}\par Departure date: \{Spec.col(107)\}\par \{Spec.table(204)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('20.1 Participants with Meds','Event',
+ '{\rtf1\ansi\deff0\pard \b Participants with Meds\b0\par Event: \{Spec.col(101)\}\par \{Spec.table(204)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('21.0 Event Phone Numbers','Event',
+ '{\rtf1\ansi\deff0\pard \b Event Phone Numbers\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par PIC Cell phone: \{Spec.col(184)\}\par \{Spec.table(205)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('22.0 Venue/Facility Safety','Event',
+ '{\rtf1\ansi\deff0\pard \b Venue/Facility Safety\b0\par Event: \{Spec.col(101)\}\par Location: \{Spec.col(105)\}\par Accommodation: \{Spec.col(135)\}\par Accommodation details: \{Spec.col(116)\}\par \{Spec.table(206)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('23.0 Transport Safety 1','Event',
+ '{\rtf1\ansi\deff0\pard \b Transport Safety 1\b0\par Event: \{Spec.col(101)\}\par Transport: \{Spec.col(134)\}\par Transport details: \{Spec.col(115)\}\par \{Spec.table(207)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('23.1 Transport Safety 2','Event',
+ '{\rtf1\ansi\deff0\pard \b Transport Safety 2\b0\par Event: \{Spec.col(101)\}\par Transport used: \{Spec.col(152)\}\par Distance travelled: \{Spec.col(153)\}\par \{Spec.table(207)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('23.2 Transport Permission Slips','Event',
+ '{\rtf1\ansi\deff0\pard \b Transport Permission Slips\b0\par Event: \{Spec.col(101)\}\par Departure date: \{Spec.col(107)\}\par Return date: \{Spec.col(109)\}\par \{Spec.table(208)\}\par \{Spec.table(209)\}\par \{Spec.table(210)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('23.3 Transport Risk Management','Event',
+ '{\rtf1\ansi\deff0\pard \b Transport Risk Management\b0\par Event: \{Spec.col(101)\}\par Transport: \{Spec.col(134)\}\par \{Spec.table(220)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('24.0 Self Audit Checklist','Event',
+ '{\rtf1\ansi\deff0\pard \b Self Audit Checklist\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par Event Planner: \{Spec.col(125)\}\par SOLVELIX: \{Spec.col(126)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('25.1 Media Wallet Cards 1','Event',
+ '{\rtf1\ansi\deff0\pard \b Media Wallet Cards 1\b0\par Event: \{Spec.col(101)\}\par \{Spec.table(211)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('25.2 Media Wallet Cards 2','Event',
+ '{\rtf1\ansi\deff0\pard \b Media Wallet Cards 2\b0\par Event: \{Spec.col(101)\}\par \{Spec.table(212)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('26.0 Report and Evaluation','Event',
+ '{\rtf1\ansi\deff0\pard \b Report and Evaluation\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par Departure date: \{Spec.col(107)\}\par \{Spec.table(213)\}\par \{Spec.table(214)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('27.0 Leader Logbook','Event',
+ '{\rtf1\ansi\deff0\pard \b Leader Logbook\b0\par Event: \{Spec.col(101)\}\par Person in charge: \{Spec.col(104)\}\par Location: \{Spec.col(105)\}\par Departure date: \{Spec.col(107)\}\par Return date: \{Spec.col(109)\}\par Hours: \{Spec.col(166)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('28.0 Equipment Log','Event',
+ '{\rtf1\ansi\deff0\pard \b Equipment Log\b0\par Event: \{Spec.col(101)\}\par Departure date: \{Spec.col(107)\}\par \{Spec.table(215)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('29.0 Injury Report Form','Event',
+ '{\rtf1\ansi\deff0\pard \b Injury Report Form\b0\par Event: \{Spec.col(101)\}\par Location: \{Spec.col(105)\}\par \{Spec.table(217)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('29.1 Injury Report Details','Event',
+ '{\rtf1\ansi\deff0\pard \b Injury Report Details\b0\par Event: \{Spec.col(101)\}\par \{Spec.table(218)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('30.0 NID Report Form','Event',
+ '{\rtf1\ansi\deff0\pard \b NID Report Form\b0\par Event: \{Spec.col(101)\}\par Location: \{Spec.col(105)\}\par Departure date: \{Spec.col(107)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('31.0 First Aid Kit A','Event',
+ '{\rtf1\ansi\deff0\pard \b First Aid Kit A\b0\par Event: \{Spec.col(101)\}\par Max students: \{Spec.col(141)\}\par No of Teachers: \{Spec.col(148)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('31.1 First Aid Kit B','Event',
+ '{\rtf1\ansi\deff0\pard \b First Aid Kit B\b0\par Event: \{Spec.col(101)\}\par Max students: \{Spec.col(141)\}\par No of Teachers: \{Spec.col(148)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('31.2 First Aid Kit C','Event',
+ '{\rtf1\ansi\deff0\pard \b First Aid Kit C\b0\par Event: \{Spec.col(101)\}\par Max students: \{Spec.col(141)\}\par No of Teachers: \{Spec.col(148)\}\par}','',True,0);
+INSERT INTO [Documents] ([Title],[Type],[Contents],[Logo],[Official],[Format]) VALUES ('32.0 Event and Staff Register','Event',
+ '{\rtf1\ansi\deff0\pard \b Event and Staff Register\b0\par Event: \{Spec.col(101)\}\par \{Spec.table(216)\}\par}','',True,0);
+
 CREATE TABLE [Emails] ([ID] COUNTER PRIMARY KEY, [Time date] TEXT(30), [From] TEXT(50), [To] TEXT(50),
  [Subject] MEMO, [Message] MEMO, [Attachment] MEMO);
 

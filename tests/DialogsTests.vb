@@ -113,7 +113,7 @@ Public Class DialogsTests
     <Fact>
     Public Sub DocshowShowsTheStoredDocument()
         NewDatabase()
-        run_sql("Insert Into [Documents] ([Title], [Contents]) Values (?, ?)", "05.0 Blanket Consent", "{\rtf1 Consent for all day trips\par}")
+        run_sql("Update [Documents] Set [Contents] = ? Where [Title] = ?", "{\rtf1 Consent for all day trips\par}", "05.0 Blanket Consent")
         Using f As New frmOEConfig
             f.Show()
             f.cmdRisks.PerformClick()

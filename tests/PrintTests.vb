@@ -36,7 +36,7 @@ Public Class PrintTests
             f.rtbDoc.Text = "Dear parents of {Spec.col(101)}, welcome"
             Raise(f.rtbDoc, "OnLeave", EventArgs.Empty)
         End Using
-        Dim dt As DataTable = read_sql("Select [Title],[Type],[Contents],[Official] from [Documents]")
+        Dim dt As DataTable = read_sql("Select [Title],[Type],[Contents],[Official] from [Documents] where [Official] = False")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal("Camp letter", dt.Rows(0)(0).ToString)
         Assert.Equal("Event", dt.Rows(0)(1).ToString)
@@ -54,7 +54,7 @@ Public Class PrintTests
             f.cmdDeldoc.PerformClick()
             Assert.Equal(1, f.grdDocs.Rows)
         End Using
-        Assert.Equal(0, read_sql("Select [ID] from [Documents]").Rows.Count)
+        Assert.Equal(0, read_sql("Select [ID] from [Documents] where [Official] = False").Rows.Count)
     End Sub
 
     <Fact>
