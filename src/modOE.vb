@@ -1667,12 +1667,23 @@ Module modOE
                     End If
                     Dim sTxt As String, i As Integer
                     sTxt = Mid(raw, mark + 2, mark1 - mark - 2)
+                    ' Mono's rich text box loses some closing "\}" or writes it as a bare "}", and the
+                    ' field runs on into the next one: it ends at its ")" (and that "}"), and the
+                    ' text after it is read on from there.
+                    If InStr(sTxt, "\{") > 0 Then
+                        i = InStr(sTxt, ")")
+                        mark1 = mark + i
+                        If Mid(sTxt, i + 1, 1) = "}" Then mark1 += 1
+                        sTxt = Left(sTxt, i)
+                    End If
                     ' strip the rtf control words from the field text
                     i = 1
                     Do
                         i = InStr(i, sTxt, "\")
                         If i > 0 Then
                             spentry = InStr(i, sTxt, " ")
+                            ' a control word that ends the field has no space after it
+                            If spentry = 0 Then spentry = Len(sTxt)
                             sTxt = Left(sTxt, i - 1) & Right(sTxt, Len(sTxt) - spentry)
                         End If
                     Loop Until i = 0

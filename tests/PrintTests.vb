@@ -68,6 +68,17 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub TemplateWithSeveralFieldsOnALinePrintsOnce()
+        NewDatabase()
+        run_sql("Insert Into [Events] ([Title],[Location],[TIC]) Values (?,?,?)", "Tongariro crossing", "Mangatepopo", "Smith, Jo")
+        add_template("Camp letter", "Trip {Spec.col(101)} from {Spec.col(105)}" & vbLf & "Led by {Spec.col(104)} today")
+        Dim sPrinted As String = print_for_events("Camp letter")
+        Assert.Single(Split(sPrinted, "Led by"), Function(s) s.Contains("Smith, Jo today"))
+        Assert.Contains("Mangatepopo", sPrinted)
+        Assert.DoesNotContain("Spec.col", sPrinted)
+    End Sub
+
+    <Fact>
     Public Sub RosterPrintedForAnEventListsItsStudents()
         NewDatabase()
         run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
