@@ -43,7 +43,7 @@ Public Class PrintTests
             f.rtbDoc.Text = "Dear parents of {Spec.col(101)}, welcome"
             Raise(f.rtbDoc, "OnLeave", EventArgs.Empty)
         End Using
-        Dim dt As DataTable = read_sql("Select [Title],[Type],[Contents],[Official] from [Documents]")
+        Dim dt As DataTable = read_sql("Select [Title],[Type],[Contents],[Official] from [Documents] where [Official] = False")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal("Camp letter", dt.Rows(0)(0).ToString)
         Assert.Equal("Event", dt.Rows(0)(1).ToString)
@@ -61,20 +61,22 @@ Public Class PrintTests
             f.cmdDeldoc.PerformClick()
             Assert.Equal(1, f.grdDocs.Rows)
         End Using
-        Assert.Equal(0, read_sql("Select [ID] from [Documents]").Rows.Count)
+        Assert.Equal(0, read_sql("Select [ID] from [Documents] where [Official] = False").Rows.Count)
     End Sub
 
-    ' Mono's rich text box leaves the second template's last closing brace bare (not "\}"), so
-    ' that field prints as typed, and the template once.
+    ' Each template prints once, its fields merged, though Mono's rich text box leaves some closing
+    ' braces bare (not "\}"): a template's last field, which then prints as typed, and fields
+    ' that share a line.
     <Theory>
-    <InlineData("Dear parents of {Spec.col(101)}, welcome")>
-    <InlineData("Dear parents of {Spec.col(101)}, welcome {Spec.col(105)}")>
-    Public Sub TemplatePrintedForAnEventMergesTheEventsFieldOnce(ByVal sText As String)
+    <InlineData("Dear parents of {Spec.col(101)}, welcome", "Tongariro crossing, welcome")>
+    <InlineData("Dear parents of {Spec.col(101)}, welcome {Spec.col(105)}", "Tongariro crossing, welcome")>
+    <InlineData("Trip {Spec.col(101)} from {Spec.col(105)}" & vbLf & "Led by {Spec.col(104)} today", "Smith, Jo today")>
+    Public Sub TemplatePrintedForAnEventMergesItsFieldsOnce(ByVal sText As String, ByVal sMerged As String)
         NewDatabase()
-        run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
+        run_sql("Insert Into [Events] ([Title],[Location],[TIC]) Values (?,?,?)", "Tongariro crossing", "Mangatepopo", "Smith, Jo")
         add_template("Camp letter", sText)
         Dim sPrinted As String = print_for("Camp letter", 2)
-        Assert.Contains("Tongariro crossing, welcome", sPrinted)
+        Assert.Equal(2, Split(sPrinted, sMerged).Length)
         Assert.DoesNotContain("Spec.col(101)", sPrinted)
     End Sub
 
@@ -161,7 +163,7 @@ Public Class PrintTests
             f.optOfficial.Checked = True
             Raise(f.txtTitle, "OnLostFocus", EventArgs.Empty)
         End Using
-        Assert.Equal(0, read_sql("Select [ID] from [Documents]").Rows.Count)
+        Assert.Equal(0, read_sql("Select [ID] from [Documents] where [Official] = False").Rows.Count)
     End Sub
 
     ' The logo is chosen from the database folder, which is not the program's own; it is kept by
@@ -177,7 +179,7 @@ Public Class PrintTests
         run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
         Using f As New frmOEPrint
             new_template(f, "Camp letter")
-            Dim dt As DataTable = read_sql("Select [Width],[Height] from [Documents]")
+            Dim dt As DataTable = read_sql("Select [Width],[Height] from [Documents] where [Official] = False")
             Assert.Equal("700 200", dt.Rows(0)(0).ToString & " " & dt.Rows(0)(1).ToString)
             Answer("DialogForm", Sub(d)
                                      GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.ofd1).Text = IO.Path.Combine(sDbasepath, "crest.png")
@@ -185,7 +187,7 @@ Public Class PrintTests
                                  End Sub)
             Raise(f.txtLogo, "OnClick", EventArgs.Empty)
         End Using
-        Assert.Equal("crest.png", read_sql("Select [Logo] from [Documents]").Rows(0)(0).ToString)
+        Assert.Equal("crest.png", read_sql("Select [Logo] from [Documents] where [Official] = False").Rows(0)(0).ToString)
         Dim lImages As New List(Of Drawing.Bitmap)
         print_for("Camp letter", 2, "", lImages)
         Assert.Contains(lImages, Function(b) b.Width = 35 AndAlso b.GetPixel(1, 1).ToArgb = Drawing.Color.Red.ToArgb)
