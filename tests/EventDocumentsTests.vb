@@ -21,8 +21,8 @@ Public Class EventDocumentsTests
         Return f
     End Function
 
-    ' Each button, the heading of its template and a datum of the event that it merges. 25.1, 25.2
-    ' and 29.0 draw pictures from the images folder, and 30.0 opens a PDF: they are left out.
+    ' Each button, the heading of its template and a datum of the event that it merges; 25.1, 25.2
+    ' and 29.0 draw the pictures beside the program. 30.0 opens a PDF: it is left out.
     <Fact>
     Public Sub EachNumberedDocumentPrintsItsHeadingWithTheEventsData()
         Dim aDocs(,) As String = {{"Button17", "Event Planning Checklist", "Ropata, Wiremu"}, {"cmd1Approval2", "Event Approval", "03/03/2027"},
@@ -42,8 +42,11 @@ Public Class EventDocumentsTests
             {"Button38", "Leader Logbook", "Mt Ruapehu"}, {"Button39", "Equipment Log", "01/03/2027"},
             {"Button49", "Injury Report Details", "Tongariro Camp"}, {"Button51", "First Aid Kit A", "Tongariro Camp"},
             {"Button52", "First Aid Kit B", "Tongariro Camp"}, {"Button53", "First Aid Kit C", "Tongariro Camp"},
+            {"Button35", "Media Wallet Cards 1", "Tongariro Camp"}, {"Button36", "Media Wallet Cards 2", "Tongariro Camp"},
+            {"Button43", "Injury Report Form", "Tongariro Camp"},
             {"Button48", "Event and Staff Register", "Tongariro Camp"}}
         Using f As frmOEEvents = OpenEvent()
+            sApppath = IO.Path.GetDirectoryName(New Uri(GetType(WDABase).Assembly.CodeBase).LocalPath)
             For i As Integer = 0 To aDocs.GetUpperBound(0)
                 Raise(f.Controls.Find(aDocs(i, 0), True)(0), "OnClick", EventArgs.Empty)
                 Dim sPrinted As String = RenderedText(f.cpd1)
