@@ -18,8 +18,12 @@ Public Class frmOESendemail
             sFrom = get_default("School email address")
         End If
         Try
-            Dim oMessage As New System.Net.Mail.MailMessage(sFrom, cmbMailto.Text, txtSubject.Text, txtMessage.Text)
-            If txtBcc.Text <> "" Then oMessage.Bcc.Add(txtBcc.Text)
+            Dim oMessage As New System.Net.Mail.MailMessage
+            oMessage.From = New System.Net.Mail.MailAddress(sFrom)
+            oMessage.Subject = txtSubject.Text
+            oMessage.Body = txtMessage.Text
+            add_addresses(oMessage.To, cmbMailto.Text)
+            add_addresses(oMessage.Bcc, txtBcc.Text)
             Dim oSmtp As New System.Net.Mail.SmtpClient
             oSmtp.Send(oMessage)
             oMessage.Dispose()
@@ -38,6 +42,16 @@ Public Class frmOESendemail
         oAdp.save_email()
         oAdp.Dispose()
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Adds each address of a list as the callers build them, "a@x;b@y;" (a staff member's cell may
+    ''' itself hold "school;home"), leaving out the empty entries.
+    ''' </summary>
+    Private Sub add_addresses(ByVal oList As System.Net.Mail.MailAddressCollection, ByVal sList As String)
+        For Each sAddress As String In Split(sList, ";")
+            If Trim(sAddress) <> "" Then oList.Add(Trim(sAddress))
+        Next
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

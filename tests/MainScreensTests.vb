@@ -1,29 +1,49 @@
 Public Class MainScreensTests
 
-    <Fact>
-    Public Sub SentEmailReachesTheMailServerAndIsListed()
-        NewDatabase()
-        save_default("School email address", "office@school.example")
-        ' A mail server on this machine, on the port the tests' configuration names.
-        Dim oServer As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:2525") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+    ' Sends the dialog's email through a mail server on this machine, on the port the tests'
+    ' configuration names, and returns what the server printed and logged (-d logs each recipient).
+    Private Function sent_through_server(ByVal fSend As frmOESendemail) As String
+        Dim oServer As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -d -l 127.0.0.1:2525") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         Try
             Threading.Thread.Sleep(1500)
-            Dim fSend As New frmOESendemail
-            fSend.bFrommeeting = False
-            fSend.cmbMailto.Text = "parent@home.example"
-            fSend.txtSubject.Text = "Camp next week"
-            fSend.txtMessage.Text = "Bring a raincoat"
             fSend.Show()
             fSend.cmdSend.PerformClick()
         Finally
             Threading.Thread.Sleep(500)
             oServer.Kill()
         End Try
-        Assert.Contains("Subject: Camp next week", oServer.StandardOutput.ReadToEnd)
+        Return oServer.StandardOutput.ReadToEnd & oServer.StandardError.ReadToEnd
+    End Function
+
+    <Fact>
+    Public Sub SentEmailReachesTheMailServerAndIsListed()
+        NewDatabase()
+        save_default("School email address", "office@school.example")
+        Dim fSend As New frmOESendemail
+        fSend.bFrommeeting = False
+        fSend.cmbMailto.Text = "parent@home.example"
+        fSend.txtSubject.Text = "Camp next week"
+        fSend.txtMessage.Text = "Bring a raincoat"
+        Assert.Contains("Subject: Camp next week", sent_through_server(fSend))
         Dim r As DataRow = read_sql("Select * from [Emails]").Rows(0)
         Assert.Equal("office@school.example", r(2))
         Assert.Equal("parent@home.example", r(3))
         Assert.Equal("Camp next week", r(4))
+    End Sub
+
+    ' As the events screen fills it: the subject, and the addresses picked as a ";"-list in Bcc.
+    <Fact>
+    Public Sub EmailToAListOfAddressesReachesEachOfThem()
+        NewDatabase()
+        save_default("School email address", "office@school.example")
+        Dim fSend As New frmOESendemail
+        fSend.txtSubject.Text = "Message concerning the SOLVELIX event : Camp"
+        fSend.txtBcc.Text = "a@x.example;b@y.example;c@z.example;"
+        Dim sLog As String = sent_through_server(fSend)
+        For Each sAddress As String In New String() {"a@x.example", "b@y.example", "c@z.example"}
+            Assert.Contains("recip: " & sAddress, sLog)
+        Next
+        Assert.Equal("Message concerning the SOLVELIX event : Camp", read_sql("Select [Subject] from [Emails]").Rows(0)(0))
     End Sub
 
     <Fact>
