@@ -61,6 +61,7 @@ Partial Public Class frmOEEvents
                 grdItems.Cell(i, 2).Text = sRight(sItems(i - 1), Len(sItems(i - 1)) - k)
             End If
         Next
+        load_outcomes()
         cmdBack.Visible = True
         cmdNext.Visible = True
         cmdDelete.Visible = True
@@ -90,7 +91,6 @@ Partial Public Class frmOEEvents
         Dim i, k As Integer
         Dim bTick As Boolean
         Dim sName As String
-        Dim oDB As WDABase
         Dim dt As DataTable
 
         bLoading = True
@@ -168,21 +168,7 @@ Partial Public Class frmOEEvents
         For k = 0 To 1
             If k = 0 Then sName = "" & sEDetails(4) Else sName = "" & sEDetails(37)
             If sName <> "" Then
-                oDB = New WDABase
-                oDB.OpenConnection()
-                i = InStr(sName, ", ")
-                If i > 0 Then
-                    oDB.SQL = "Select [Code],[OrgContact],[Role] from [Staff] where [Family name] = ? and [First names] = ?"
-                    oDB.InitialiseCommand()
-                    oDB.Command.Parameters.AddWithValue("[Family name]", sLeft(sName, i - 1))
-                    oDB.Command.Parameters.AddWithValue("[First names]", Trim(sRight(sName, Len(sName) - i)))
-                Else
-                    oDB.SQL = "Select [Code],[OrgContact],[Role] from [Staff] where [Family name] = ?"
-                    oDB.InitialiseCommand()
-                    oDB.Command.Parameters.AddWithValue("[Family name]", sName)
-                End If
-                dt = New DataTable
-                oDB.FillDataTable(dt)
+                dt = staff_named("[Code],[OrgContact],[Role]", sName)
                 If dt.Rows.Count > 0 Then
                     If k = 0 Then
                         lblCode.Text = "" & dt.Rows(0).Item(0)
@@ -192,7 +178,6 @@ Partial Public Class frmOEEvents
                     End If
                 End If
                 dt.Dispose()
-                oDB.Dispose()
             End If
         Next
         bLoading = False
@@ -576,6 +561,29 @@ Partial Public Class frmOEEvents
     End Sub
 
     ''' <summary>
+    ''' The other way round from fill_records: the grid's rows as records of columns 1 on, "|" between
+    ''' them and "~" after each, leaving out rows whose first two columns are empty. They are kept in
+    ''' sEDetails(iSlot) and saved to the [Events] column sField.
+    ''' </summary>
+    Private Sub save_records(ByVal g As FlexCell.Grid, ByVal iSlot As Integer, ByVal sField As String)
+        Dim i, c As Integer
+        Dim s As String = ""
+        For i = 1 To g.Rows - 1
+            If g.Cell(i, 1).Text <> "" Or g.Cell(i, 2).Text <> "" Then
+                For c = 1 To g.Cols - 1
+                    s = s & g.Cell(i, c).Text & If(c < g.Cols - 1, "|", "~")
+                Next
+            End If
+        Next
+        sEDetails(iSlot) = s
+        If lEventrec > 0 Then
+            Dim oDB As New WDABase
+            oDB.save_event(lEventrec, sField)
+            oDB.Dispose()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' The RAMS page: the hazards (from the "Hazards" default, "risk|hazard|controls~") and the
     ''' event's chosen hazards, its risks, causal factors, critical incidents, documents and
     ''' competencies.
@@ -810,12 +818,12 @@ Partial Public Class frmOEEvents
 #End Region
 
 #Region "Saving the details"
-    Private Sub detail_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocation.GotFocus, txtCosts.GotFocus, txtCurriculum.GotFocus, txtDistance.GotFocus, txtDocs1.GotFocus, txtDocs2.GotFocus, txtEnd3.GotFocus, txtGroup.GotFocus, txtHours.GotFocus, txtMaxboys.GotFocus, txtMaxgirls.GotFocus, txtMaxkids.GotFocus, txtNoTeachers.GotFocus, txtProgramme.GotFocus, txtStart3.GotFocus, txtTiming.GotFocus, txtTransportcomment.GotFocus, txtTransportused.GotFocus, txtAccomcomment.GotFocus, cmbTerm.GotFocus, cmbContractor.GotFocus
+    Private Sub detail_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocation.GotFocus, txtCosts.GotFocus, txtCurriculum.GotFocus, txtDistance.GotFocus, txtDocs1.GotFocus, txtDocs2.GotFocus, txtEnd3.GotFocus, txtGroup.GotFocus, txtHours.GotFocus, txtMaxboys.GotFocus, txtMaxgirls.GotFocus, txtMaxkids.GotFocus, txtNoTeachers.GotFocus, txtNoKids.GotFocus, txtNoVolunteers.GotFocus, txtNoNights.GotFocus, txtProgramme.GotFocus, txtStart3.GotFocus, txtTiming.GotFocus, txtTransportcomment.GotFocus, txtTransportused.GotFocus, txtAccomcomment.GotFocus, cmbTerm.GotFocus, cmbContractor.GotFocus
         ' The text on entry, so that leaving saves only a change.
         sDatain = sender.Text
     End Sub
 
-    Private Sub detail_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation.KeyDown, txtCosts.KeyDown, txtCurriculum.KeyDown, txtDistance.KeyDown, txtEnd3.KeyDown, txtGroup.KeyDown, txtHours.KeyDown, txtMaxboys.KeyDown, txtMaxgirls.KeyDown, txtMaxkids.KeyDown, txtNoTeachers.KeyDown, txtProgramme.KeyDown, txtStart3.KeyDown, txtTiming.KeyDown, txtTransportcomment.KeyDown, txtTransportused.KeyDown, txtAccomcomment.KeyDown, cmbTerm.KeyDown, cmbContractor.KeyDown
+    Private Sub detail_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation.KeyDown, txtCosts.KeyDown, txtCurriculum.KeyDown, txtDistance.KeyDown, txtEnd3.KeyDown, txtGroup.KeyDown, txtHours.KeyDown, txtMaxboys.KeyDown, txtMaxgirls.KeyDown, txtMaxkids.KeyDown, txtNoTeachers.KeyDown, txtNoKids.KeyDown, txtNoVolunteers.KeyDown, txtNoNights.KeyDown, txtProgramme.KeyDown, txtStart3.KeyDown, txtTiming.KeyDown, txtTransportcomment.KeyDown, txtTransportused.KeyDown, txtAccomcomment.KeyDown, cmbTerm.KeyDown, cmbContractor.KeyDown
         ' Enter and Down move on to the next box, except in boxes of several lines.
         If (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down) And Not (TypeOf sender Is TextBox AndAlso sender.Multiline) Then
             Me.SelectNextControl(sender, True, True, True, True)
@@ -827,7 +835,7 @@ Partial Public Class frmOEEvents
     ''' Saves a changed detail to its [Events] column through its sEDetails slot. With no event
     ''' shown, the text waits in the box for cmdAdd.
     ''' </summary>
-    Private Sub detail_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocation.LostFocus, txtCosts.LostFocus, txtCurriculum.LostFocus, txtDistance.LostFocus, txtDocs1.LostFocus, txtDocs2.LostFocus, txtEnd3.LostFocus, txtGroup.LostFocus, txtHours.LostFocus, txtMaxboys.LostFocus, txtMaxgirls.LostFocus, txtMaxkids.LostFocus, txtNoTeachers.LostFocus, txtProgramme.LostFocus, txtStart3.LostFocus, txtTiming.LostFocus, txtTransportcomment.LostFocus, txtTransportused.LostFocus, txtAccomcomment.LostFocus, cmbTerm.LostFocus, cmbContractor.LostFocus
+    Private Sub detail_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocation.LostFocus, txtCosts.LostFocus, txtCurriculum.LostFocus, txtDistance.LostFocus, txtDocs1.LostFocus, txtDocs2.LostFocus, txtEnd3.LostFocus, txtGroup.LostFocus, txtHours.LostFocus, txtMaxboys.LostFocus, txtMaxgirls.LostFocus, txtMaxkids.LostFocus, txtNoTeachers.LostFocus, txtNoKids.LostFocus, txtNoVolunteers.LostFocus, txtNoNights.LostFocus, txtProgramme.LostFocus, txtStart3.LostFocus, txtTiming.LostFocus, txtTransportcomment.LostFocus, txtTransportused.LostFocus, txtAccomcomment.LostFocus, cmbTerm.LostFocus, cmbContractor.LostFocus
         Dim iSlot As Integer
         Dim sField As String
         If lEventrec <= 0 Or sender.Text = sDatain Then Exit Sub
@@ -845,6 +853,9 @@ Partial Public Class frmOEEvents
             Case "cmbContractor" : iSlot = 37 : sField = "[Contractor1]"
             Case "txtMaxkids" : iSlot = 41 : sField = "[Maxkids]"
             Case "txtNoTeachers" : iSlot = 48 : sField = "[Teachers]"
+            Case "txtNoKids" : iSlot = 49 : sField = "[Kids]"
+            Case "txtNoVolunteers" : iSlot = 50 : sField = "[Volunteers]"
+            Case "txtNoNights" : iSlot = 51 : sField = "[Nights]"
             Case "txtTransportused" : iSlot = 52 : sField = "[Tused]"
             Case "txtDistance" : iSlot = 53 : sField = "[Distance]"
             Case "txtCosts" : iSlot = 54 : sField = "[Costs]"
@@ -956,21 +967,7 @@ Partial Public Class frmOEEvents
 #Region "RAMS"
     Private Sub grdChosen_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdChosen.Leave
         ' Each hazard is saved as "risk|hazard|flag|controls~"; flag 1 marks it significant.
-        Dim i As Integer
-        Dim s As String = ""
-        With grdChosen
-            For i = 1 To .Rows - 1
-                If .Cell(i, 1).Text <> "" Or .Cell(i, 2).Text <> "" Then
-                    s = s & .Cell(i, 1).Text & "|" & .Cell(i, 2).Text & "|" & .Cell(i, 3).Text & "|" & .Cell(i, 4).Text & "~"
-                End If
-            Next
-        End With
-        sEDetails(44) = s
-        If lEventrec > 0 Then
-            Dim oDB As New WDABase
-            oDB.save_event(lEventrec, "[Hazards]")
-            oDB.Dispose()
-        End If
+        save_records(grdChosen, 44, "[Hazards]")
     End Sub
 
     Private Sub grdChosen_LeaveCell(ByVal Sender As Object, ByVal e As FlexCell.Grid.LeaveCellEventArgs) Handles grdChosen.LeaveCell

@@ -380,6 +380,7 @@ Partial Public Class frmOEEvents
         cmdStudents.ForeColor = Color.White
         TabControl1.SelectedIndex = 6
         lblTop.Text = "Students attached to " & sEventname
+        load_grdSelect()
 
     End Sub
 

@@ -170,7 +170,7 @@ Partial Public Class frmOEEvents
             .Rows = 1
 
             .Rows = .Rows + 1
-            .Cell(.Rows - 1, 1).Text = txtTICname.Text
+            .Cell(.Rows - 1, 1).Text = cmbTIC.Text
             .Cell(.Rows - 1, 2).Text = "TIC"
 
             If txtAdults.Text <> "" Then
@@ -235,6 +235,33 @@ Partial Public Class frmOEEvents
             .Rows = 1
         End With
 
+    End Sub
+    ''' <summary>
+    ''' Fills grdSelect with the year's students in name order, in the columns add_a_student reads.
+    ''' The name is "Family, preferred name", as load_current_takers writes it, so that a student
+    ''' already on the event is matched when reselected.
+    ''' </summary>
+    Private Sub load_grdSelect()
+        Dim oRead As New WDABase
+        Dim dtStudents As New DataTable
+        Dim iRow, iCol As Integer
+
+        gBox13.Visible = True
+        Label192.Text = "Loading students"
+        gBox13.Refresh()
+        setup_grdSelect()
+        oRead.SQL = "Select [SMS Number], [Family name] & ', ' & [Preferred name], [Yearlevel], [Class], [ID], [Special Ed Needs] " & _
+        "from [Students] order by [Family name], [Preferred name]"
+        oRead.FillDataTable(dtStudents)
+        oRead.Dispose()
+        grdSelect.Rows = dtStudents.Rows.Count + 1
+        For iRow = 1 To dtStudents.Rows.Count
+            For iCol = 0 To 5
+                grdSelect.Cell(iRow, iCol).Text = "" & dtStudents.Rows(iRow - 1).Item(iCol)
+            Next
+        Next
+        cmdDisplayall.Visible = False
+        gBox13.Visible = False
     End Sub
     Private Sub setup_grdStudents()
         With grdStudents
@@ -320,6 +347,19 @@ Partial Public Class frmOEEvents
 
 
     End Sub
+    ''' <summary>
+    ''' Fills grdOutcomes from the event's "area|outcome|flag~" records (slot 55), with five empty
+    ''' rows for new entries.
+    ''' </summary>
+    Private Sub load_outcomes()
+        setup_grdOutcomes()
+        fill_records(grdOutcomes, "" & sEDetails(55))
+        grdOutcomes.Rows = grdOutcomes.Rows + 5
+    End Sub
+    Private Sub grdOutcomes_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdOutcomes.Leave
+        ' Saved as "area|outcome|flag~" records, as the printed 26.0 reads them.
+        save_records(grdOutcomes, 55, "[Outcomes]")
+    End Sub
     Private Sub setup_grdItems()
         With grdItems
             .Range(0, 0, .Rows - 1, .Cols - 1).ClearAll()
@@ -377,7 +417,7 @@ Partial Public Class frmOEEvents
 
             If iColPressed = 2 Or iColPressed = 3 Then ' Filter on the specific item
                 gBox13.Visible = True
-                Label149.Text = "Displaying selection"
+                Label192.Text = "Displaying selection"
                 gBox13.Refresh()
 
                 Cursor.Current = Cursors.WaitCursor

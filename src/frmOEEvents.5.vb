@@ -198,6 +198,89 @@ Partial Public Class frmOEEvents
         End If
     End Sub
 
+    Private Sub incident_box_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtProgtype.GotFocus, txtIncidentdetails.GotFocus, txtDays.GotFocus, txtFUWho.GotFocus, txtFUAction.GotFocus, txtFUDate.GotFocus, txtFUResponsible.GotFocus, txtFUComment.GotFocus
+        sDatain = sender.Text
+    End Sub
+
+    ''' <summary>
+    ''' The days lost, programme type, narrative and follow-up boxes are saved as txtWeather is,
+    ''' each to its slot of sIDetails and the [Incidents] column that load_incident_fields names.
+    ''' </summary>
+    Private Sub incident_box_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtProgtype.LostFocus, txtIncidentdetails.LostFocus, txtDays.LostFocus, txtFUWho.LostFocus, txtFUAction.LostFocus, txtFUDate.LostFocus, txtFUResponsible.LostFocus, txtFUComment.LostFocus
+        Dim tBoxes() As TextBox = {txtDays, txtProgtype, txtIncidentdetails, txtFUWho, txtFUAction, txtFUDate, txtFUResponsible, txtFUComment}
+        Dim iSlots() As Integer = {7, 13, 20, 21, 22, 23, 24, 25}
+        Dim iSlot As Integer = iSlots(Array.IndexOf(tBoxes, sender))
+        If lIrec > 0 And sender.Text <> sDatain Then
+            sIDetails(iSlot) = sender.Text
+            Dim oWDA As New WDABase
+            oWDA.save_incident(lIrec, sIncidentfields(iSlot))
+            oWDA.Dispose()
+        ElseIf lIrec <= 0 Then
+            sender.Text = "" : MsgBox("Please enter the incident location before specifying its details")
+        End If
+    End Sub
+
+    Private Sub chkEnded_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkEnded.CheckedChanged
+        If bLoading Then Exit Sub
+        If lIrec > 0 Then
+            If chkEnded.Checked Then sIDetails(8) = "1" Else sIDetails(8) = "0"
+            Dim oWDA As New WDABase
+            oWDA.save_incident(lIrec, "[Ended participation]")
+            oWDA.Dispose()
+        Else
+            MsgBox("Please enter the incident location before specifying that it ended participation")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A click on one of those attending adds the person to the incident: a student or helper by
+    ''' the SMS number in column 0, the TIC or another adult by the [Staff] record of their
+    ''' "Family name, First names". The incident is then shown again with its people.
+    ''' </summary>
+    Private Sub grdPersons_Click(ByVal sender As Object, ByVal e As EventArgs) Handles grdPersons.Click
+        Dim iRow As Integer = grdPersons.MouseRow
+        Dim oWDA As WDABase
+        Dim oDT As DataTable
+
+        If iRow < 1 Then Exit Sub
+        If lIrec <= 0 Then
+            MsgBox("Please enter the incident location before specifying the people involved")
+            Exit Sub
+        End If
+        oWDA = New WDABase
+        If grdPersons.Cell(iRow, 0).Text <> "" Then
+            oWDA.save_student_incident(lIrec, grdPersons.Cell(iRow, 0).Text)
+        Else
+            oDT = staff_named("[ID]", grdPersons.Cell(iRow, 1).Text)
+            If oDT.Rows.Count > 0 Then oWDA.save_staff_incident(lIrec, oDT.Rows(0).Item(0))
+        End If
+        oWDA.Dispose()
+        display_incident()
+    End Sub
+
+    ''' <summary>
+    ''' The [Staff] rows (columns sFields) of "Family name, First names", or of the family name alone
+    ''' where there is no comma, as the printed forms match them.
+    ''' </summary>
+    Private Function staff_named(ByVal sFields As String, ByVal sName As String) As DataTable
+        Dim oDB As New WDABase
+        Dim dt As New DataTable
+        Dim i As Integer = InStr(sName, ", ")
+        If i > 0 Then
+            oDB.SQL = "Select " & sFields & " from [Staff] where [Family name] = ? and [First names] = ?"
+            oDB.InitialiseCommand()
+            oDB.Command.Parameters.AddWithValue("[Family name]", sLeft(sName, i - 1))
+            oDB.Command.Parameters.AddWithValue("[First names]", Trim(sRight(sName, Len(sName) - i)))
+        Else
+            oDB.SQL = "Select " & sFields & " from [Staff] where [Family name] = ?"
+            oDB.InitialiseCommand()
+            oDB.Command.Parameters.AddWithValue("[Family name]", sName)
+        End If
+        oDB.FillDataTable(dt)
+        oDB.Dispose()
+        Return dt
+    End Function
+
     Private Sub save_new_incident()
         Dim oWDA As New WDABase
         oWDA.save_incident(lIrec, "[Event ID],[Location],[IDate],[In charge],[Age],[Gender],[Position]")

@@ -493,8 +493,7 @@ Partial Public Class frmOEEvents
             ' afterwards.
             gBox13.Refresh()
             Cursor.Current = Cursors.WaitCursor
-            ' Rows 0 to 2 keep their heights, and only rows from 3 on are reset.
-            For iRow As Integer = 3 To .Rows - 1
+            For iRow As Integer = 1 To .Rows - 1
                 .Row(iRow).Height = 20
             Next
             Cursor.Current = Cursors.Arrow

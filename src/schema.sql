@@ -73,7 +73,7 @@ CREATE TABLE [Staff Events] ([ID] COUNTER PRIMARY KEY, [Staff ID] LONG, [Event I
  [Event Date] TEXT(10), [Event Title] TEXT(60), [Pending] LONG);
 
 CREATE TABLE [Incidents] ([ID] COUNTER PRIMARY KEY, [Event ID] LONG, [Location] TEXT(30), [IDate] TEXT(10),
- [ITime] TEXT(10), [Severity] TEXT(20), [Types] MEMO, [Days lost] LONG, [Ended participation] LONG,
+ [ITime] TEXT(10), [Severity] TEXT(20), [Types] MEMO, [Days lost] LONG, [Ended participation] YESNO,
  [Weather] MEMO, [Weather comment] TEXT(100), [Injury] MEMO, [Injury other] TEXT(30), [Event type] TEXT(60),
  [Activity] MEMO, [Activity other] TEXT(30), [In charge] TEXT(50), [Age] LONG, [Gender] TEXT(10),
  [Position] TEXT(50), [General comment] MEMO, [FUWho] TEXT(50), [FUAction] MEMO, [FUDate] TEXT(10),

@@ -125,4 +125,92 @@ Public Class EventsTests
             Assert.StartsWith("*Task Roles|Initiator contributor|", get_default("Roles"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub StudentsPickedFromTheListAreOnTheEvent()
+        test_structure(NewDatabase())
+        ' The screen takes the main window's size, which the student list is laid out in.
+        lMainsizex = 1200 : lMainsizey = 800
+        run_sql("Insert Into [Students] ([Family name],[Preferred name],[SMS Number],[Yearlevel]) Values (?,?,?,?)", "Brown", "Sam", "1002", "10")
+        run_sql("Insert Into [Students] ([Family name],[Preferred name],[SMS Number],[Yearlevel]) Values (?,?,?,?)", "Ngata", "Aroha", "1001", "9")
+        run_sql("Insert Into [Students] ([Family name],[Preferred name],[SMS Number],[Yearlevel]) Values (?,?,?,?)", "Tane", "Mere", "1003", "9")
+        Using f As frmOEEvents = OpenWithEvent()
+            Raise(f.cmdStudents, "OnClick")
+            Assert.Equal(4, f.grdSelect.Rows)
+            Assert.Equal("Ngata, Aroha", f.grdSelect.Cell(2, 1).Text)
+            ' A click on a year shows only that year's students; Select picks those shown.
+            ClickCell(f.grdSelect, 2, 2)
+            ScreenDriver.Raise(f.grdSelect, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Raise(f.cmdSelectall, "OnClick")
+            Raise(f.cmdSavestudents, "OnClick")
+            Assert.Equal(3, f.grdStudents.Rows)
+        End Using
+        Dim dt As DataTable = read_sql("Select [Student SMS Number] from [Student Events] order by [Student SMS Number]")
+        Assert.Equal(2, dt.Rows.Count)
+        Assert.Equal("1001", dt.Rows(0)(0))
+        Assert.Equal("1003", dt.Rows(1)(0))
+    End Sub
+
+    <Fact>
+    Public Sub IncidentDetailsAndPeopleAreStoredAndShownAgain()
+        test_structure(NewDatabase())
+        run_sql("Insert Into [Students] ([Family name],[First names],[Preferred name],[SMS Number]) Values (?,?,?,?)", "Ngata", "Aroha", "Aroha", "1001")
+        run_sql("Insert Into [Staff] ([Family name],[First names]) Values (?,?)", "Goldsmith", "Jo")
+        OpenWithEvent().Dispose()
+        run_sql("Update [Events] Set [TIC] = ?", "Goldsmith, Jo")
+        run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID],[Helper]) Values (?,?,?)", "1001", 1, False)
+        Using f As New frmOEEvents()
+            f.Show()
+            Raise(f.cmdNext, "OnClick")
+            Raise(f.cmdIncidents, "OnClick")
+            Raise(f.cmdAddIncident, "OnClick")
+            TypeInto(f.txtProgtype, "Tramping")
+            TypeInto(f.txtIncidentdetails, "Slipped on wet rock")
+            TypeInto(f.txtDays, "2")
+            TypeInto(f.txtFUWho, "Nurse")
+            f.chkEnded.Checked = True
+            ' Those attending: the TIC (a staff member), then the student.
+            ClickCell(f.grdPersons, 1, 1)
+            ClickCell(f.grdPersons, 2, 1)
+            Assert.Equal(5, f.grdInvolved.Rows)
+            Dim r As DataRow = read_sql("Select [Event type],[General comment],[Days lost],[Ended participation],[FUWho] from [Incidents]").Rows(0)
+            Assert.Equal("Tramping|Slipped on wet rock|2|True|Nurse", String.Join("|", r.ItemArray))
+            ' Chosen again from the list, the incident is shown with its people.
+            f.lstIncidents.SelectedIndex = 0
+            ScreenDriver.Raise(f.lstIncidents, "OnClick", EventArgs.Empty)
+            Assert.Equal("Slipped on wet rock", f.txtIncidentdetails.Text)
+            Assert.True(f.chkEnded.Checked)
+            Assert.Equal("Jo Goldsmith", f.grdInvolved.Cell(1, 1).Text)
+            Assert.Equal("Aroha Ngata", f.grdInvolved.Cell(3, 1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EvaluationNumbersAndOutcomesAreStoredAndPrinted()
+        NewDatabase()
+        Using r As New RichTextBox
+            r.Text = "Outcomes {Spec.table(213)} for {Spec.col(149)} students"
+            run_sql("Insert Into [Documents] ([Title],[Type],[Contents],[Official],[Format]) Values (?,?,?,?,?)", "26.0 Report and Evaluation", "Event", r.Rtf, True, 0)
+        End Using
+        Using f As frmOEEvents = OpenWithEvent()
+            TypeInto(f.txtNoKids, "24")
+            TypeInto(f.txtNoVolunteers, "3")
+            TypeInto(f.txtNoNights, "2")
+            f.grdOutcomes.Cell(1, 1).Text = "Science"
+            f.grdOutcomes.Cell(1, 2).Text = "Names the rocks"
+            f.grdOutcomes.Cell(1, 3).Text = "1"
+            ScreenDriver.Raise(f.grdOutcomes, "OnLeave", EventArgs.Empty)
+            Assert.Equal("24|3|2|Science|Names the rocks|1~", EventField("[Kids] & '|' & [Volunteers] & '|' & [Nights] & '|' & [Outcomes]"))
+            Raise(f.Button37, "OnClick")
+            Dim sPrinted As String = RenderedText(f.cpd1)
+            Assert.Contains("Names the rocks" & Environment.NewLine & "Yes", sPrinted)
+            Assert.Contains("for 24 students", sPrinted)
+        End Using
+        Using f As New frmOEEvents()
+            f.Show()
+            Raise(f.cmdNext, "OnClick")
+            Assert.Equal("Names the rocks", f.grdOutcomes.Cell(1, 2).Text)
+            Assert.Equal("1", f.grdOutcomes.Cell(1, 3).Text)
+        End Using
+    End Sub
 End Class
