@@ -190,7 +190,7 @@ Public Class EventsTests
         NewDatabase()
         Using r As New RichTextBox
             r.Text = "Outcomes {Spec.table(213)} for {Spec.col(149)} students"
-            run_sql("Insert Into [Documents] ([Title],[Type],[Contents],[Official],[Format]) Values (?,?,?,?,?)", "26.0 Report and Evaluation", "Event", r.Rtf, True, 0)
+            run_sql("Update [Documents] Set [Contents] = ? Where [Title] = ?", r.Rtf, "26.0 Report and Evaluation")
         End Using
         Using f As frmOEEvents = OpenWithEvent()
             TypeInto(f.txtNoKids, "24")

@@ -38,7 +38,7 @@ Module ScreenDriver
 
     ''' <summary>The texts a print document drew, a line each.</summary>
     Public Function RenderedText(ByVal cpd As C1.C1PrintDocument.C1PrintDocument) As String
-        Return String.Join(vbCrLf, Rendered(Of String)(cpd)) & vbCrLf
+        Return String.Join(Environment.NewLine, Rendered(Of String)(cpd)) & Environment.NewLine
     End Function
 
     ''' <summary>Types into a box as a user does: it gets the focus, takes the text and loses the focus.</summary>
