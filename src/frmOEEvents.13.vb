@@ -144,6 +144,8 @@ Partial Public Class frmOEEvents
         txtHours.Text = sEDetails(66)
         txtGroup.Text = sEDetails(67)
         txtTiming.Text = sEDetails(71)
+        ' The other adults are kept one to a line.
+        fill_records(grdSelected, Replace("" & sEDetails(12), vbCrLf, "~"))
 
         ' Type, time period and staffing are flag strings, one character per row; transport and
         ' accommodation are "|"-terminated lists of the ticked names.
@@ -215,6 +217,7 @@ Partial Public Class frmOEEvents
             Case 5 : lblTop.Text = "Incidents associated with " & sEventname
             Case 6 : lblTop.Text = "Students attached to " & sEventname
             Case 7 : lblTop.Text = "RAMS and SAP for " & sEventname
+            Case 9 : lblTop.Text = "Report and Evaluation for " & sEventname
             Case 10 : lblTop.Text = "Sending emails relating to " & sEventname
         End Select
     End Sub
@@ -260,6 +263,7 @@ Partial Public Class frmOEEvents
 
         ReDim sEDetails(100)
         sEDetails(1) = txtTitle.Text
+        sEDetails(2) = cmbCategory.Text
         sEDetails(4) = cmbTIC.Text
         sEDetails(5) = txtLocation.Text
         sEDetails(7) = txtStart3.Text
@@ -378,7 +382,8 @@ Partial Public Class frmOEEvents
             .Cols = 3
             .AllowUserSort = False
             .Column(0).Width = 0
-            .Column(1).Width = 120
+            ' The names take the width that the tick column and the border leave.
+            .Column(1).Width = .Width - 30
             .Column(2).Width = 25
             .Column(2).CellType = CellTypeEnum.Checkbox
             .Row(0).Height = 0
@@ -727,6 +732,26 @@ Partial Public Class frmOEEvents
         fill_records(grdSeniors, "" & sEDetails(23))
         lblStudent.Text = "Student :"
         txtSComment.Text = ""
+        iHstudentrow = 0
+    End Sub
+
+    Private Sub grdHstudents_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdHstudents.Click
+        ' The student helper picked is the one the comment is for.
+        If grdHstudents.MouseRow < 1 Then Exit Sub
+        iHstudentrow = grdHstudents.MouseRow
+        lblStudent.Text = "Student : " & grdHstudents.Cell(iHstudentrow, 1).Text
+    End Sub
+
+    Private Sub cmdUpdateSeniors_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdUpdateSeniors.Click
+        If iHstudentrow < 1 Then
+            MsgBox("Please select a student")
+            Exit Sub
+        End If
+        sEDetails(23) = sEDetails(23) & grdHstudents.Cell(iHstudentrow, 1).Text & "|" & txtSComment.Text & "~"
+        Dim oDB As New WDABase
+        oDB.save_event(lEventrec, "[Senior]")
+        oDB.Dispose()
+        display_seniors()
     End Sub
 
     Private Sub display_strengths()
@@ -758,7 +783,9 @@ Partial Public Class frmOEEvents
             .Rows = 2
             .AllowUserSort = False
             .Column(0).Width = 0
-            .Column(1).Width = 180
+            ' The criteria stay in sight, so they leave room for a person's column (60 pixels), the
+            ' scroll bar and the border.
+            .Column(1).Width = .Width - 85
             .Row(1).Height = 0
             .Cell(0, 1).Text = "Criteria"
             .Images.Clear()
@@ -810,7 +837,8 @@ Partial Public Class frmOEEvents
 #End Region
 
 #Region "Saving the details"
-    Private Sub detail_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocation.GotFocus, txtCosts.GotFocus, txtCurriculum.GotFocus, txtDistance.GotFocus, txtDocs1.GotFocus, txtDocs2.GotFocus, txtEnd3.GotFocus, txtGroup.GotFocus, txtHours.GotFocus, txtMaxboys.GotFocus, txtMaxgirls.GotFocus, txtMaxkids.GotFocus, txtNoTeachers.GotFocus, txtProgramme.GotFocus, txtStart3.GotFocus, txtTiming.GotFocus, txtTransportcomment.GotFocus, txtTransportused.GotFocus, txtAccomcomment.GotFocus, cmbTerm.GotFocus, cmbContractor.GotFocus
+    Private Sub detail_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocation.GotFocus, txtCosts.GotFocus, txtCurriculum.GotFocus, txtDistance.GotFocus, txtDocs1.GotFocus, txtDocs2.GotFocus, txtEnd3.GotFocus, txtGroup.GotFocus, txtHours.GotFocus, txtMaxboys.GotFocus, txtMaxgirls.GotFocus, txtMaxkids.GotFocus, txtNoTeachers.GotFocus, txtProgramme.GotFocus, txtStart3.GotFocus, txtTiming.GotFocus, txtTransportcomment.GotFocus, txtTransportused.GotFocus, txtAccomcomment.GotFocus, cmbTerm.GotFocus, cmbContractor.GotFocus, _
+            cmbTIC.GotFocus, txtCost.GotFocus, cmbCategory.GotFocus, txtStarttime.GotFocus, txtEndtime.GotFocus, txtAgerange.GotFocus, txtASratio.GotFocus, txtLPratio.GotFocus, txtFinancial.GotFocus, txtPurpose.GotFocus, cmbContact.GotFocus, txtStaff.GotFocus, txtKnowledge.GotFocus, cmbOutside1.GotFocus, cmbOutside2.GotFocus
         ' The text on entry, so that leaving saves only a change.
         sDatain = sender.Text
     End Sub
@@ -827,23 +855,39 @@ Partial Public Class frmOEEvents
     ''' Saves a changed detail to its [Events] column through its sEDetails slot. With no event
     ''' shown, the text waits in the box for cmdAdd.
     ''' </summary>
-    Private Sub detail_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocation.LostFocus, txtCosts.LostFocus, txtCurriculum.LostFocus, txtDistance.LostFocus, txtDocs1.LostFocus, txtDocs2.LostFocus, txtEnd3.LostFocus, txtGroup.LostFocus, txtHours.LostFocus, txtMaxboys.LostFocus, txtMaxgirls.LostFocus, txtMaxkids.LostFocus, txtNoTeachers.LostFocus, txtProgramme.LostFocus, txtStart3.LostFocus, txtTiming.LostFocus, txtTransportcomment.LostFocus, txtTransportused.LostFocus, txtAccomcomment.LostFocus, cmbTerm.LostFocus, cmbContractor.LostFocus
+    Private Sub detail_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocation.LostFocus, txtCosts.LostFocus, txtCurriculum.LostFocus, txtDistance.LostFocus, txtDocs1.LostFocus, txtDocs2.LostFocus, txtEnd3.LostFocus, txtGroup.LostFocus, txtHours.LostFocus, txtMaxboys.LostFocus, txtMaxgirls.LostFocus, txtMaxkids.LostFocus, txtNoTeachers.LostFocus, txtProgramme.LostFocus, txtStart3.LostFocus, txtTiming.LostFocus, txtTransportcomment.LostFocus, txtTransportused.LostFocus, txtAccomcomment.LostFocus, cmbTerm.LostFocus, cmbContractor.LostFocus, _
+            txtTitle.LostFocus, cmbTIC.LostFocus, txtCost.LostFocus, cmbCategory.LostFocus, txtStarttime.LostFocus, txtEndtime.LostFocus, txtAgerange.LostFocus, txtASratio.LostFocus, txtLPratio.LostFocus, txtFinancial.LostFocus, txtPurpose.LostFocus, cmbContact.LostFocus, txtStaff.LostFocus, txtKnowledge.LostFocus, cmbOutside1.LostFocus, cmbOutside2.LostFocus
         Dim iSlot As Integer
         Dim sField As String
         If lEventrec <= 0 Or sender.Text = sDatain Then Exit Sub
         Select Case sender.Name
+            Case "txtTitle" : iSlot = 1 : sField = "[Title]"
+            Case "cmbCategory" : iSlot = 2 : sField = "[Category]"
+            Case "cmbTIC" : iSlot = 4 : sField = "[TIC]"
             Case "txtLocation" : iSlot = 5 : sField = "[Location]"
             Case "cmbTerm" : iSlot = 6 : sField = "[Term]"
             Case "txtStart3" : iSlot = 7 : sField = "[Startdate]"
+            Case "txtStarttime" : iSlot = 8 : sField = "[Starttime]"
             Case "txtEnd3" : iSlot = 9 : sField = "[Enddate]"
+            Case "txtEndtime" : iSlot = 10 : sField = "[Endtime]"
+            Case "txtCost" : iSlot = 13 : sField = "[Cost]"
+            Case "txtFinancial" : iSlot = 14 : sField = "[Financial]"
             Case "txtTransportcomment" : iSlot = 15 : sField = "[Transport]"
             Case "txtAccomcomment" : iSlot = 16 : sField = "[Accommodation]"
             Case "txtCurriculum" : iSlot = 18 : sField = "[Curriculum Areas]"
+            Case "txtAgerange" : iSlot = 28 : sField = "[Age range]"
             Case "txtMaxboys" : iSlot = 29 : sField = "[Maxboys]"
             Case "txtMaxgirls" : iSlot = 30 : sField = "[Maxgirls]"
+            Case "txtASratio" : iSlot = 31 : sField = "[Adult-student]"
+            Case "txtLPratio" : iSlot = 32 : sField = "[Leader-participant]"
             Case "txtProgramme" : iSlot = 33 : sField = "[Programme]"
-            Case "cmbContractor" : iSlot = 37 : sField = "[Contractor1]"
+            Case "cmbContractor", "cmbOutside1" : iSlot = 37 : sField = "[Contractor1]"
             Case "txtMaxkids" : iSlot = 41 : sField = "[Maxkids]"
+            Case "cmbContact" : iSlot = 42 : sField = "[School contact]"
+            Case "txtPurpose" : iSlot = 43 : sField = "[Purpose]"
+            Case "cmbOutside2" : iSlot = 45 : sField = "[Contractor2]"
+            Case "txtStaff" : iSlot = 46 : sField = "[Staff]"
+            Case "txtKnowledge" : iSlot = 47 : sField = "[Knowledge]"
             Case "txtNoTeachers" : iSlot = 48 : sField = "[Teachers]"
             Case "txtTransportused" : iSlot = 52 : sField = "[Tused]"
             Case "txtDistance" : iSlot = 53 : sField = "[Distance]"
@@ -858,13 +902,27 @@ Partial Public Class frmOEEvents
         Dim oDB As New WDABase
         oDB.save_event(lEventrec, sField)
         oDB.Dispose()
+        If iSlot = 1 Then
+            ' The list of events and the heading show the new title.
+            sEventname = sender.Text
+            grdEvents.Cell(iEventrow, 1).Text = sEventname
+            update_top_label()
+        End If
     End Sub
 
-    Private Sub chkPrincipalApproval_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPrincipalApproval.CheckedChanged
+    Private Sub chkPrincipalApproval_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPrincipalApproval.CheckedChanged, chkPlanner.CheckedChanged, chkSOLVELIX.CheckedChanged, chkPrevisit.CheckedChanged
+        Dim iSlot As Integer
+        Dim sField As String
         If bLoading Or lEventrec <= 0 Then Exit Sub
-        If chkPrincipalApproval.Checked Then sEDetails(39) = "-1" Else sEDetails(39) = "0"
+        Select Case sender.Name
+            Case "chkPlanner" : iSlot = 25 : sField = "[Event Planner]"
+            Case "chkSOLVELIX" : iSlot = 26 : sField = "[SOLVELIX]"
+            Case "chkPrevisit" : iSlot = 27 : sField = "[Previsit]"
+            Case Else : iSlot = 39 : sField = "[Principal Approval]"
+        End Select
+        If sender.Checked Then sEDetails(iSlot) = "-1" Else sEDetails(iSlot) = "0"
         Dim oDB As New WDABase
-        oDB.save_event(lEventrec, "[Principal Approval]")
+        oDB.save_event(lEventrec, sField)
         oDB.Dispose()
     End Sub
 
@@ -1058,6 +1116,76 @@ Partial Public Class frmOEEvents
             oDB.save_event(lEventrec, "[Items]")
             oDB.Dispose()
         End If
+    End Sub
+#End Region
+
+#Region "Event approval"
+    Private Sub Button9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button9.Click
+        ' "Next Page" of the event approval.
+        TabControl10.SelectedIndex = 1
+    End Sub
+
+    ''' <summary>
+    ''' Lists the caregivers of the students on the event, or of all students, one to a row with
+    ''' their student and a tick box.
+    ''' </summary>
+    Private Sub optCaregivers_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optTakers.CheckedChanged, optAllkids.CheckedChanged
+        Dim oDB As New WDABase
+        Dim dt As New DataTable
+        Dim i, k As Integer
+        If Not sender.Checked Then Exit Sub
+        With grdParents
+            .Range(0, 0, .Rows - 1, .Cols - 1).ClearAll()
+            .Rows = 1
+            .Cols = 4
+            .AllowUserSort = False
+            .Column(0).Width = 0
+            .Column(1).Width = 150
+            .Column(2).Width = 150
+            .Column(3).Width = 25
+            .Column(3).CellType = CellTypeEnum.Checkbox
+            .Cell(0, 1).Text = "Caregiver"
+            .Cell(0, 2).Text = "Student"
+        End With
+        oDB.OpenConnection()
+        If sender Is optTakers Then
+            oDB.SQL = "Select [Family name],[First names],[CG1Name],[CG2Name] from [Students] where [SMS Number] in (Select [Student SMS Number] from [Student Events] where [Event ID] = ?) order by [Family name],[First names]"
+            oDB.InitialiseCommand()
+            oDB.Command.Parameters.AddWithValue("[Event ID]", lEventrec)
+        Else
+            oDB.SQL = "Select [Family name],[First names],[CG1Name],[CG2Name] from [Students] order by [Family name],[First names]"
+        End If
+        oDB.FillDataTable(dt)
+        For i = 0 To dt.Rows.Count - 1
+            For k = 2 To 3
+                If Trim("" & dt.Rows(i).Item(k)) <> "" Then
+                    grdParents.Rows = grdParents.Rows + 1
+                    grdParents.Cell(grdParents.Rows - 1, 1).Text = Trim("" & dt.Rows(i).Item(k))
+                    grdParents.Cell(grdParents.Rows - 1, 2).Text = dt.Rows(i).Item(0) & ", " & dt.Rows(i).Item(1)
+                End If
+            Next
+        Next
+        dt.Dispose()
+        oDB.Dispose()
+    End Sub
+
+    Private Sub cmdSaveCaregivers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSaveCaregivers.Click
+        ' The caregivers ticked join the other adults, each once.
+        Dim i, k As Integer
+        Dim bFound As Boolean
+        For i = 1 To grdParents.Rows - 1
+            If grdParents.Cell(i, 3).Text = "1" Then
+                bFound = False
+                For k = 1 To grdSelected.Rows - 1
+                    If grdSelected.Cell(k, 1).Text = grdParents.Cell(i, 1).Text Then bFound = True
+                Next
+                If Not bFound Then
+                    grdSelected.Rows = grdSelected.Rows + 1
+                    grdSelected.Cell(grdSelected.Rows - 1, 1).Text = grdParents.Cell(i, 1).Text
+                End If
+            End If
+        Next
+        save_adults()
     End Sub
 #End Region
 

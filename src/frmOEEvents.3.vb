@@ -397,6 +397,21 @@ Partial Public Class frmOEEvents
         Call load_saps()
         TabControl6.SelectedIndex = 3
     End Sub
+
+    Private Sub cmdOutcomes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOutcomes.Click, cmdEvaluation.Click
+        ' Both open the report and evaluation page, Outcomes at its curriculum areas and outcomes,
+        ' Evaluation at its item ratings.
+        If lEventrec < 0 Then
+            MsgBox("Please specify an event before selecting this option")
+            Exit Sub
+        End If
+        clear_buttons()
+        sender.BackColor = Color.FromArgb(255, 0, 105, 255)
+        sender.ForeColor = Color.White
+        TabControl1.SelectedIndex = 9
+        If sender Is cmdOutcomes Then TabControl5.SelectedIndex = 0 Else TabControl5.SelectedIndex = 1
+        update_top_label()
+    End Sub
     Private Sub txtTitle_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTitle.GotFocus
         ' The title's text is saved in sDatain when the box gains focus.
         sDatain = txtTitle.Text

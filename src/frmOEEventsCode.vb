@@ -155,7 +155,7 @@ Partial Public Class frmOEEvents
                                 Case 10
                                     ssql = ssql & "[Endtime]"
                                 Case 11
-                                    ssql = ssql & "[Rams]"
+                                    ssql = ssql & "[Rams_people]"
                                 Case 12
                                     ssql = ssql & "[Adults]"
                                 Case 13
@@ -180,6 +180,8 @@ Partial Public Class frmOEEvents
                                     ssql = ssql & "[Roles]"
                                 Case 23
                                     ssql = ssql & "[Senior]"
+                                Case 24
+                                    ssql = ssql & "[Incidents]"
                                 Case 25
                                     ssql = ssql & "[Event Planner]"
                                 Case 26
@@ -272,6 +274,8 @@ Partial Public Class frmOEEvents
                                     ssql = ssql & "[Userdocs]"
                                 Case 70
                                     ssql = ssql & "[Signposts]"
+                                Case 71
+                                    ssql = ssql & "[Timing]"
                             End Select
                         End If
                     Next

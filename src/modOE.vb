@@ -1578,7 +1578,7 @@ Module modOE
     Public sDocDetails(10) As String
     Public iStudentfields As Integer = 95
     Public iStafffields As Integer = 108
-    Public iEventfields As Integer = 70
+    Public iEventfields As Integer = 71
     Public iIncidentfields As Integer = 25
     Public iDocumentfields As Integer = 8
     Public sStudentfields(100) As String

@@ -26,24 +26,43 @@ Public Class EventsTests
 
     ''' <summary>Opens the screen and adds an event "Camp" from the pre-approval page.</summary>
     Friend Shared Function OpenWithEvent() As frmOEEvents
-        Dim f As New frmOEEvents()
-        f.Show()
+        Dim f As frmOEEvents = Opened()
         Ctl(f, "txtTitle").Text = "Camp"
+        Ctl(f, "cmbCategory").Text = "Risk level 3"
         Ctl(f, "txtStart3").Text = "01/03/2027"
         Ctl(f, "txtEnd3").Text = "03/03/2027"
         Raise(Ctl(f, "cmdAdd"), "OnClick")
         Return f
     End Function
 
+    ''' <summary>Opens the screen at the size the main window gives it.</summary>
+    Private Shared Function Opened() As frmOEEvents
+        lMainsizex = 1200 : lMainsizey = 800
+        Dim f As New frmOEEvents()
+        f.Show()
+        Return f
+    End Function
+
+    ''' <summary>Opens the screen again and picks the first event.</summary>
+    Private Shared Function Reopen() As frmOEEvents
+        Dim f As frmOEEvents = Opened()
+        Raise(Ctl(f, "cmdNext"), "OnClick")
+        Return f
+    End Function
+
+    ''' <summary>Sam Lee (caregivers Jane and Tom Lee) on the first event (ID 1), and Amy Ng (Kim Ng) not on it.</summary>
+    Private Shared Sub StudentOnEvent(ByVal bHelper As Boolean)
+        run_sql("Insert into [Students] ([SMS Number],[Family name],[First names],[Preferred name],[CG1Name],[CG2Name]) values ('101','Lee','Samuel','Sam','Jane Lee','Tom Lee')")
+        run_sql("Insert into [Students] ([SMS Number],[Family name],[First names],[CG1Name]) values ('102','Ng','Amy','Kim Ng')")
+        run_sql("Insert into [Student Events] ([Student SMS Number],[Event ID],[Helper]) values ('101',1,?)", bHelper)
+    End Sub
+
     <Fact>
     Public Sub EventAddedIsShownWhenReopened()
         TestDb.NewDatabase()
         OpenWithEvent().Dispose()
-        Using f As New frmOEEvents()
-            f.Show()
-            Dim grdEvents As Object = Ctl(f, "grdEvents")
-            Assert.Equal("Camp", grdEvents.Cell(1, 1).Text)
-            Raise(Ctl(f, "cmdNext"), "OnClick")
+        Using f As frmOEEvents = Reopen()
+            Assert.Equal("Camp", Ctl(f, "grdEvents").Cell(1, 1).Text)
             Assert.Equal("Camp", Ctl(f, "txtTitle2").Text)
             Assert.Equal("01/03/2027", Ctl(f, "txtStartdate").Text)
             Assert.Equal("03/03/2027", Ctl(f, "txtEnddate").Text)
@@ -123,6 +142,150 @@ Public Class EventsTests
             Raise(Ctl(f, "cmdRoles"), "OnClick")
             Raise(Ctl(f, "cmdSaveRoles"), "OnClick")
             Assert.StartsWith("*Task Roles|Initiator contributor|", get_default("Roles"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PreApprovalDetailsAreSavedAndTheTitleListed()
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            Assert.Equal("Risk level 3", EventField("[Category]"))
+            TypeInto(Ctl(f, "txtTitle"), "Winter camp")
+            TypeInto(Ctl(f, "cmbTIC"), "Smith, Jo")
+            TypeInto(Ctl(f, "txtCost"), "120")
+            TypeInto(Ctl(f, "cmbCategory"), "Risk level 5")
+            Assert.Equal("Winter camp", Ctl(f, "grdEvents").Cell(1, 1).Text)
+        End Using
+        Using f As frmOEEvents = Reopen()
+            Assert.Equal("Winter camp", Ctl(f, "txtTitle").Text)
+            Assert.Equal("Smith, Jo", Ctl(f, "cmbTIC").Text)
+            Assert.Equal("120", Ctl(f, "txtCost").Text)
+            Assert.Equal("Risk level 5", Ctl(f, "cmbCategory").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DuplicateCanBeRenamed()
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            Answer(Of Form)(Sub(m) m.DialogResult = DialogResult.OK, "MessageBoxForm")
+            Raise(Ctl(f, "cmdDoduplicate"), "OnClick")
+            TypeInto(Ctl(f, "txtTitle"), "Spring camp")
+            Assert.Equal("Camp|Spring camp", String.Join("|", read_sql("Select [Title] from [Events] order by [ID]").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EventApprovalDetailsAreSavedAndShownAgain()
+        Dim boxes(,) As String = {{"txtStarttime", "[Starttime]", "9:00"}, {"txtEndtime", "[Endtime]", "15:00"}, {"txtAgerange", "[Age range]", "12-13"},
+            {"txtASratio", "[Adult-student]", "8"}, {"txtLPratio", "[Leader-participant]", "10"}, {"txtFinancial", "[Financial]", "Paid by parents"},
+            {"txtPurpose", "[Purpose]", "Teamwork"}, {"cmbContact", "[School contact]", "Brown, Al"}, {"txtStaff", "[Staff]", "Brown, Al"},
+            {"txtKnowledge", "[Knowledge]", "First aid"}, {"cmbOutside1", "[Contractor1]", "Outdoors Ltd"}, {"cmbOutside2", "[Contractor2]", "Kayaks Ltd"}}
+        Dim i As Integer
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            For i = 0 To boxes.GetUpperBound(0)
+                TypeInto(Ctl(f, boxes(i, 0)), boxes(i, 2))
+                Assert.Equal(boxes(i, 2), EventField(boxes(i, 1)))
+            Next
+            For Each sTick As String In {"chkPlanner", "chkSOLVELIX", "chkPrevisit"}
+                Raise(Ctl(f, sTick), "OnClick")
+            Next
+            Assert.Equal("True True True", EventField("[Event Planner]") & " " & EventField("[SOLVELIX]") & " " & EventField("[Previsit]"))
+        End Using
+        Using f As frmOEEvents = Reopen()
+            For i = 0 To boxes.GetUpperBound(0)
+                Assert.Equal(boxes(i, 2), Ctl(f, boxes(i, 0)).Text)
+            Next
+            Assert.True(Ctl(f, "chkPlanner").Checked And Ctl(f, "chkSOLVELIX").Checked And Ctl(f, "chkPrevisit").Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CaregiversTickedAreSavedAsOtherAdults()
+        test_structure(TestDb.NewDatabase())
+        StudentOnEvent(False)
+        Using f As frmOEEvents = OpenWithEvent()
+            Dim grdParents As FlexCell.Grid = Ctl(f, "grdParents")
+            Ctl(f, "optAllkids").Checked = True
+            Assert.Equal(4, grdParents.Rows)
+            Ctl(f, "optTakers").Checked = True
+            Assert.Equal("Tom Lee", grdParents.Cell(2, 1).Text)
+            Assert.Equal("Lee, Samuel", grdParents.Cell(2, 2).Text)
+            ClickCell(grdParents, 2, 3)
+            Raise(Ctl(f, "cmdSaveCaregivers"), "OnClick")
+            Assert.Equal("Tom Lee" & vbCrLf, EventField("[Adults]"))
+        End Using
+        Using f As frmOEEvents = Reopen()
+            Assert.Equal("Tom Lee", Ctl(f, "grdSelected").Cell(1, 1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TickListsCanBeTicked()
+        test_structure(TestDb.NewDatabase())
+        StudentOnEvent(False)
+        Using f As frmOEEvents = OpenWithEvent()
+            Dim grdTimes As FlexCell.Grid = Ctl(f, "grdTimes")
+            ClickCell(grdTimes, 3, 2)
+            Raise(grdTimes, "OnLostFocus")
+            Assert.Equal("001000000", EventField("[Time Period]"))
+            Raise(Ctl(f, "cmdStrengths"), "OnClick")
+            Dim grdStrengths As FlexCell.Grid = Ctl(f, "grdStrengths")
+            ClickCell(grdStrengths, 3, 2)
+            ScreenDriver.Raise(grdStrengths, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Assert.StartsWith("01", read_sql("Select [Strengths] from [Student Events]").Rows(0).Item(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeniorLeaderCommentIsRecorded()
+        test_structure(TestDb.NewDatabase())
+        StudentOnEvent(True)
+        Using f As frmOEEvents = OpenWithEvent()
+            Raise(Ctl(f, "cmdSenior"), "OnClick")
+            ClickCell(Ctl(f, "grdHstudents"), 1, 1)
+            Ctl(f, "txtSComment").Text = "Led the group well"
+            Raise(Ctl(f, "cmdUpdateSeniors"), "OnClick")
+            Assert.Equal("Lee, Sam|Led the group well~", EventField("[Senior]"))
+        End Using
+        Using f As frmOEEvents = Reopen()
+            Raise(Ctl(f, "cmdSenior"), "OnClick")
+            Assert.Equal("Led the group well", Ctl(f, "grdSeniors").Cell(1, 2).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PageButtonsShowTheirPages()
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            Raise(Ctl(f, "Button9"), "OnClick")
+            Assert.Equal(1, Ctl(f, "TabControl10").SelectedIndex)
+            Raise(Ctl(f, "cmdOutcomes"), "OnClick")
+            Assert.Equal("Report and Evaluation: Curriculum Areas and Outcomes", Ctl(f, "TabControl1").SelectedTab.Text & ": " & Ctl(f, "TabControl5").SelectedTab.Text)
+            Raise(Ctl(f, "cmdEvaluation"), "OnClick")
+            Assert.Equal("Item Ratings", Ctl(f, "TabControl5").SelectedTab.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EventImportedFromLastYearKeepsItsRamsFactors()
+        Dim sThisyear As String = TestDb.NewDatabase()
+        test_structure(sThisyear)
+        dbname = sDbasepath & "\solvelix" & (Year(Today) - 1) & ".mdb"
+        create_database(dbname)
+        test_structure(dbname)
+        run_sql("Insert into [Events] ([Title],[Startdate],[Rams_people],[Incidents],[Timing]) values ('Camp','01/03/2000','Fatigue|Rest stops~','None','Term 1')")
+        dbname = sThisyear
+        Using f As frmOEEvents = Opened()
+            ClickCell(Ctl(f, "grdLastyear"), 1, 1)
+            Answer(Of Form)(Sub(m) m.DialogResult = DialogResult.OK, "MessageBoxForm")
+            Raise(Ctl(f, "cmdImport"), "OnClick")
+            Assert.Equal("Fatigue|Rest stops~|None|Term 1", EventField("[Rams_people] & '|' & [Incidents] & '|' & [Timing]"))
+            Raise(Ctl(f, "cmdNext"), "OnClick")
+            Assert.Equal("Term 1", Ctl(f, "txtTiming").Text)
+            Raise(Ctl(f, "cmdRAMS"), "OnClick")
+            Assert.Equal("Rest stops", Ctl(f, "grdPeopleselected").Cell(1, 2).Text)
         End Using
     End Sub
 End Class

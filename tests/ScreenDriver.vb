@@ -43,12 +43,13 @@ Module ScreenDriver
         Raise(c, "OnLostFocus", EventArgs.Empty)
     End Sub
 
-    ''' <summary>Answers the next modal dialog of type T, once it shows, as the user would.</summary>
-    Public Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+    ''' <summary>Answers the next modal dialog of type T (named sTypeName, if given: "MessageBoxForm"
+    ''' is a message box), once it shows, as the user would.</summary>
+    Public Sub Answer(Of T As Form)(ByVal act As Action(Of T), Optional ByVal sTypeName As String = Nothing)
         Dim tmr As New Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is T AndAlso f.Visible Then
+                                     If TypeOf f Is T AndAlso f.Visible AndAlso (sTypeName Is Nothing OrElse f.GetType.Name = sTypeName) Then
                                          tmr.Stop()
                                          act(CType(f, T))
                                          Exit For
