@@ -105,7 +105,7 @@ Partial Public Class frmOEEvents
 	Private Sub Button13_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button13.Click
         ' cpd1 is reused, so each document is built and printed before the next one replaces it.
         sDocument = "1.0"
-        print_a_document(cpd1, lEventrec, 0, sDocument, 1, iWho, 0, 200, 60)
+        OEPrints.print_approval_in_principle(cpd1, lEventrec, sDocument, 1)
         cpd1.Print(True)
 
         sDocument = "1.1"

@@ -62,6 +62,7 @@ Partial Public Class frmOEEvents
             End If
         Next
         load_outcomes()
+        display_event_goals()
         cmdBack.Visible = True
         cmdNext.Visible = True
         cmdDelete.Visible = True
@@ -78,6 +79,7 @@ Partial Public Class frmOEEvents
         sVisidocs = ""
         ReDim sEDetails(100)
         show_basic()
+        display_event_goals()
         lblTop.Text = ""
     End Sub
 
@@ -581,6 +583,13 @@ Partial Public Class frmOEEvents
             End If
         Next
         sEDetails(iSlot) = s
+        store_event(sField)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the [Events] columns sField of the event shown from sEDetails; with none shown, nothing.
+    ''' </summary>
+    Private Sub store_event(ByVal sField As String)
         If lEventrec > 0 Then
             Dim oDB As New WDABase
             oDB.save_event(lEventrec, sField)
@@ -717,11 +726,7 @@ Partial Public Class frmOEEvents
         Next
         txtAdults.Text = s
         sEDetails(12) = s
-        If lEventrec > 0 Then
-            Dim oDB As New WDABase
-            oDB.save_event(lEventrec, "[Adults]")
-            oDB.Dispose()
-        End If
+        store_event("[Adults]")
     End Sub
 
     Private Sub load_helpers()
@@ -1022,6 +1027,55 @@ Partial Public Class frmOEEvents
     End Sub
 #End Region
 
+#Region "Goals"
+    ''' <summary>
+    ''' The Goals page: the event's default goals, [Goals] in slot 20, as three lists (individual,
+    ''' within the group, outside the group) of "goal|benchmark|...|~" records with Chr(241) between
+    ''' them, as the Students screen keeps a student's goals. Five blank rows are left for new goals.
+    ''' </summary>
+    Private Sub display_event_goals()
+        Dim grids() As FlexCell.Grid = {grdIndividual, grdWithin, grdWithout}
+        Dim sParts() As String = Split("" & sEDetails(20), Chr(241))
+        Dim k, c As Integer
+        For k = 0 To 2
+            With grids(k)
+                .Range(0, 0, .Rows - 1, .Cols - 1).ClearAll()
+                .Cols = 5
+                .AllowUserSort = False
+                .Column(0).Width = 0
+                .Column(1).Width = 250
+                .Cell(0, 1).Text = "Goal"
+                For c = 2 To 4
+                    .Column(c).Width = 130
+                    .Cell(0, c).Text = "Benchmark " & (c - 1).ToString
+                Next
+                fill_records(grids(k), If(k <= UBound(sParts), sParts(k), ""))
+                .Rows = .Rows + 5
+            End With
+        Next
+    End Sub
+
+    Private Sub goals_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdIndividual.Leave, grdWithin.Leave, grdWithout.Leave
+        ' Rows with no goal are left out, and of a goal only the benchmarks typed are kept.
+        Dim grids() As FlexCell.Grid = {grdIndividual, grdWithin, grdWithout}
+        Dim k, i, c As Integer
+        Dim s As String = ""
+        For k = 0 To 2
+            If k > 0 Then s = s & Chr(241)
+            For i = 1 To grids(k).Rows - 1
+                If grids(k).Cell(i, 1).Text <> "" Then
+                    For c = 1 To 4
+                        If grids(k).Cell(i, c).Text <> "" Then s = s & grids(k).Cell(i, c).Text & "|"
+                    Next
+                    s = s & "~"
+                End If
+            Next
+        Next
+        sEDetails(20) = s
+        store_event("[Goals]")
+    End Sub
+#End Region
+
 #Region "RAMS"
     Private Sub grdChosen_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdChosen.Leave
         ' Each hazard is saved as "risk|hazard|flag|controls~"; flag 1 marks it significant.
@@ -1078,11 +1132,7 @@ Partial Public Class frmOEEvents
             If grdRisks.Cell(i, 1).Text <> "" Then s = s & grdRisks.Cell(i, 1).Text & "|"
         Next
         sEDetails(60) = s
-        If lEventrec > 0 Then
-            Dim oDB As New WDABase
-            oDB.save_event(lEventrec, "[Risks]")
-            oDB.Dispose()
-        End If
+        store_event("[Risks]")
     End Sub
 
     Private Sub grdCompetencies_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCompetencies.Leave
@@ -1093,11 +1143,7 @@ Partial Public Class frmOEEvents
             If grdCompetencies.Cell(i, 1).Text <> "" Then sEDetails(64) = sEDetails(64) & grdCompetencies.Cell(i, 1).Text & "|"
             If grdCompetencies.Cell(i, 2).Text <> "" Then sEDetails(65) = sEDetails(65) & grdCompetencies.Cell(i, 2).Text & "|"
         Next
-        If lEventrec > 0 Then
-            Dim oDB As New WDABase
-            oDB.save_event(lEventrec, "[Competencies],[Attributes]")
-            oDB.Dispose()
-        End If
+        store_event("[Competencies],[Attributes]")
     End Sub
 
     Private Sub grdItems_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdItems.Leave
@@ -1108,11 +1154,7 @@ Partial Public Class frmOEEvents
             s = s & grdItems.Cell(i, 1).Text & "|" & grdItems.Cell(i, 2).Text & "~"
         Next
         sEDetails(56) = s
-        If lEventrec > 0 Then
-            Dim oDB As New WDABase
-            oDB.save_event(lEventrec, "[Items]")
-            oDB.Dispose()
-        End If
+        store_event("[Items]")
     End Sub
 #End Region
 

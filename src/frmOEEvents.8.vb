@@ -478,7 +478,7 @@ Partial Public Class frmOEEvents
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         sDocument = "1.0"
-        print_a_document(cpd1, lEventrec, 0, sDocument, 1, iWho, 0, 200, 60)
+        OEPrints.print_approval_in_principle(cpd1, lEventrec, sDocument, 1)
         cpd1.Print(True)
         sDocument = "1.1"
         print_a_document(cpd1, lEventrec, 0, sDocument, 1, iWho, 0, 200, 60)

@@ -66,4 +66,27 @@ Public Class EventDocumentsTests
             Assert.Contains("Mt Ruapehu", sPrinted)
         End Using
     End Sub
+
+    ' Print ALL previews 1.0, the Approval in Principle form of the event, then 1.1 and 2.0.
+    <Fact>
+    Public Sub PrintAllStartsWithTheApprovalInPrinciple()
+        Using f As frmOEEvents = OpenEvent()
+            Dim sPreviews As New List(Of String)
+            Dim preview As Action(Of Form) = Nothing
+            preview = Sub(d)
+                          sPreviews.Add(RenderedText(f.cpd1))
+                          If sPreviews.Count < 3 Then Answer("Form", preview)
+                          d.Close()
+                      End Sub
+            Answer("Form", preview)
+            Raise(f.Button4, "OnClick", EventArgs.Empty)
+            Assert.Equal(3, sPreviews.Count)
+            Assert.Contains("Approval in Principle", sPreviews(0))
+            For Each sDatum As String In New String() {"Tongariro Camp", "Mt Ruapehu", "Ropata, Wiremu"}
+                Assert.Contains(sDatum, sPreviews(0))
+            Next
+            Assert.StartsWith("1.1", sPreviews(1))
+            Assert.StartsWith("2.0", sPreviews(2))
+        End Using
+    End Sub
 End Class

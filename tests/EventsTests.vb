@@ -376,4 +376,25 @@ Public Class EventsTests
             Assert.Equal("Rest stops", Ctl(f, "grdPeopleselected").Cell(1, 2).Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub GoalsTypedAreKeptWithTheirEvent()
+        TestDb.NewDatabase()
+        Using f As frmOEEvents = OpenWithEvent()
+            Dim grids() As Object = {Ctl(f, "grdIndividual"), Ctl(f, "grdWithin"), Ctl(f, "grdWithout")}
+            For k As Integer = 0 To 2
+                grids(k).Cell(1, 1).Text = "Goal " & k
+                grids(k).Cell(1, 3).Text = "Step " & k
+                Raise(grids(k), "OnLeave")
+            Next
+            Assert.Equal("Goal 0|Step 0|~" & Chr(241) & "Goal 1|Step 1|~" & Chr(241) & "Goal 2|Step 2|~", EventField("[Goals]"))
+            ' A second event, "Ski", shows none; back on "Camp", its goals show again.
+            Raise(Ctl(f, "cmdAdd"), "OnClick")
+            Ctl(f, "txtTitle").Text = "Ski"
+            Raise(Ctl(f, "cmdAdd"), "OnClick")
+            Assert.Equal("", grids(0).Cell(1, 1).Text)
+            Raise(Ctl(f, "cmdBack"), "OnClick")
+            Assert.Equal("Goal 2|Step 2", grids(2).Cell(1, 1).Text & "|" & grids(2).Cell(1, 2).Text)
+        End Using
+    End Sub
 End Class

@@ -102,6 +102,7 @@ Public Class Grid
         AddHandler vBar.Scroll, Sub(s, e) ScrollTo(e.NewValue, firstCol)
         AddHandler hBar.Scroll, Sub(s, e) ScrollTo(firstRow, e.NewValue)
         AddHandler editor.KeyDown, AddressOf EditorKeyDown
+        AddHandler editor.KeyPress, AddressOf EditorKeyPress
         AddHandler editor.LostFocus, AddressOf EditorLostFocus
         Controls.Add(vBar)
         Controls.Add(hBar)
@@ -770,6 +771,12 @@ Public Class Grid
     End Sub
 
     Private Sub EditorKeyDown(sender As Object, e As KeyEventArgs)
+        ' Under Mono the hidden editor keeps the focus that Focus() gives back to the grid: its
+        ' keys are the grid's.
+        If editRow < 0 Then
+            OnKeyDown(e)
+            Return
+        End If
         Select Case e.KeyCode
             Case Keys.Enter, Keys.Escape, Keys.Up, Keys.Down
                 e.Handled = True
@@ -779,6 +786,12 @@ Public Class Grid
                 Focus()
                 If e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down Then OnKeyDown(New KeyEventArgs(e.KeyCode))
         End Select
+    End Sub
+
+    Private Sub EditorKeyPress(sender As Object, e As KeyPressEventArgs)
+        If editRow >= 0 Then Return
+        e.Handled = True
+        OnKeyPress(e)
     End Sub
 
     ''' <summary>Focus left the editor for another control: keep the text, and tell the screen the
