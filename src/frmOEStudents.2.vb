@@ -240,6 +240,7 @@ Partial Public Class frmOEStudents
             cmdSensitive.Enabled = True
         End If
         Dim sFstr, sFolderpath As String
+        PicPhotograph.Image = Nothing
         sPhotograph = sDetails(92)
         ' A stored path always wins. If it is set but the file is gone, nothing is shown and no
         ' search by format is made.
@@ -338,6 +339,7 @@ Partial Public Class frmOEStudents
             End If
         End If
         ' Same lookup as the photograph, using SigDir, SigFormat and column 93.
+        picSignature.Image = Nothing
         sSignature = sDetails(93)
         If sSignature <> "" Then
             If Dir(sSignature) <> "" Then
@@ -421,6 +423,7 @@ Partial Public Class frmOEStudents
             End If
         End If
         ' Same lookup again, using FootDir, FootFormat and column 94.
+        picFootprint.Image = Nothing
         sFootprint = sDetails(94)
         If sFootprint <> "" Then
             If Dir(sFootprint) <> "" Then

@@ -221,20 +221,32 @@ Public Class StudentsTests
         End Using
     End Sub
 
-    ' The photograph is found in the photo folder by the student's SMS number and shown.
+    ' The photograph, signature and footprint are found in their folders by the student's SMS
+    ' number and shown; a student without them shows none, and picking the first again shows his.
     <Fact>
-    Public Sub PhotographIsShown()
+    Public Sub PicturesAreShownForTheirStudent()
         test_structure(NewDatabase())
         Dim sDir As String = sDbasepath & "\photos"
         IO.Directory.CreateDirectory(Replace(sDir, "\", "/"))
         Using b As New Drawing.Bitmap(4, 4)
             b.Save(Replace(sDir, "\", "/") & "/200.jpg", Drawing.Imaging.ImageFormat.Jpeg)
         End Using
-        save_default("PhotoDir", sDir)
-        save_default("PhotoFormat", "School SMS ID.jpg  e.g.  13579.jpg")
-        Using f As frmOEStudents = OpenWith(AddStudent("Tane", "Mere", "200"))
-            Assert.NotNull(f.PicPhotograph.Image)
+        For Each sKind As String In New String() {"Photo", "Sig", "Foot"}
+            save_default(sKind & "Dir", sDir)
+            save_default(sKind & "Format", "School SMS ID.jpg  e.g.  13579.jpg")
+        Next
+        Dim lMere As Long = AddStudent("Tane", "Mere", "200")
+        Dim lJo As Long = AddStudent("Adams", "Jo", "100")
+        Using f As frmOEStudents = OpenWith(lMere)
+            Dim boxes() As PictureBox = {f.PicPhotograph, f.picSignature, f.picFootprint}
+            Assert.True(Array.TrueForAll(boxes, Function(p) p.Image IsNot Nothing))
             Assert.Equal(sDir & "\200.jpg", Students("[Photograph]").Rows(0)(0))
+            For Each lRec As Long In New Long() {lJo, lMere}
+                For r As Integer = 1 To f.vsfStudents.Rows - 1
+                    If Val(f.vsfStudents.Cell(r, 0).Text) = lRec Then ClickRow(f.vsfStudents, r)
+                Next
+                Assert.True(Array.TrueForAll(boxes, Function(p) (p.Image Is Nothing) = (lRec = lJo)))
+            Next
         End Using
     End Sub
 
