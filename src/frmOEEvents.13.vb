@@ -708,11 +708,7 @@ Partial Public Class frmOEEvents
             If g.Cell(i, 1).Text <> "" Then s = s & g.Cell(i, 1).Text & "|" & g.Cell(i, 2).Text & "~"
         Next
         sEDetails(slots(iCat)) = s
-        If lEventrec > 0 Then
-            Dim oDB As New WDABase
-            oDB.save_event(lEventrec, sFields(iCat))
-            oDB.Dispose()
-        End If
+        store_event(sFields(iCat))
     End Sub
 
     ''' <summary>
@@ -915,9 +911,7 @@ Partial Public Class frmOEEvents
             Case Else : iSlot = 71 : sField = "[Timing]"
         End Select
         sEDetails(iSlot) = sender.Text
-        Dim oDB As New WDABase
-        oDB.save_event(lEventrec, sField)
-        oDB.Dispose()
+        store_event(sField)
         If iSlot = 1 Then
             ' The list of events and the heading show the new title.
             sEventname = sender.Text
@@ -937,9 +931,7 @@ Partial Public Class frmOEEvents
             Case Else : iSlot = 39 : sField = "[Principal Approval]"
         End Select
         If sender.Checked Then sEDetails(iSlot) = "-1" Else sEDetails(iSlot) = "0"
-        Dim oDB As New WDABase
-        oDB.save_event(lEventrec, sField)
-        oDB.Dispose()
+        store_event(sField)
     End Sub
 
     Private Sub chkRisk_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkRisk1.CheckStateChanged, chkRisk2.CheckStateChanged, chkRisk3.CheckStateChanged, chkRisk4.CheckStateChanged, chkRisk5.CheckStateChanged, chkRisk6.CheckStateChanged, chkRisk7.CheckStateChanged, chkRisk8.CheckStateChanged, chkRisk9.CheckStateChanged, chkRisk10.CheckStateChanged
@@ -951,9 +943,7 @@ Partial Public Class frmOEEvents
             If c.Checked Then s = s & "1" Else s = s & "0"
         Next
         sEDetails(61) = s
-        Dim oDB As New WDABase
-        oDB.save_event(lEventrec, "[Criticals]")
-        oDB.Dispose()
+        store_event("[Criticals]")
     End Sub
 
     ''' <summary>
@@ -976,9 +966,7 @@ Partial Public Class frmOEEvents
             End If
         Next
         sEDetails(slots(k)) = s
-        Dim oDB As New WDABase
-        oDB.save_event(lEventrec, sFields(k))
-        oDB.Dispose()
+        store_event(sFields(k))
     End Sub
 
     ''' <summary>
