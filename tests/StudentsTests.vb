@@ -23,11 +23,16 @@ Public Class StudentsTests
     Friend Shared Function OpenWith(ByVal lRec As Long) As frmOEStudents
         Dim f As New frmOEStudents
         f.Show()
+        Pick(f, lRec)
+        Return f
+    End Function
+
+    ' Picks the student of record lRec in the list.
+    Private Shared Sub Pick(ByVal f As frmOEStudents, ByVal lRec As Long)
         For r As Integer = 1 To f.vsfStudents.Rows - 1
             If Val(f.vsfStudents.Cell(r, 0).Text) = lRec Then ClickRow(f.vsfStudents, r)
         Next
-        Return f
-    End Function
+    End Sub
 
     ' A new year database with the student Mere Tane (SMS number 200), shown on the screen.
     Private Shared Function OpenNew(ByRef lRec As Long) As frmOEStudents
@@ -242,9 +247,7 @@ Public Class StudentsTests
             Assert.True(Array.TrueForAll(boxes, Function(p) p.Image IsNot Nothing))
             Assert.Equal(sDir & "\200.jpg", Students("[Photograph]").Rows(0)(0))
             For Each lRec As Long In New Long() {lJo, lMere}
-                For r As Integer = 1 To f.vsfStudents.Rows - 1
-                    If Val(f.vsfStudents.Cell(r, 0).Text) = lRec Then ClickRow(f.vsfStudents, r)
-                Next
+                Pick(f, lRec)
                 Assert.True(Array.TrueForAll(boxes, Function(p) (p.Image Is Nothing) = (lRec = lJo)))
             Next
         End Using
