@@ -354,6 +354,8 @@ Partial Module OEPrints
                 cpd.RenderBlock(rt)
             End If
         End If
+        dt.Dispose()
+        db.Dispose()
 
         cpd.RenderBlockText(vbCr)
 
