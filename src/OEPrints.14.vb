@@ -245,10 +245,10 @@ Partial Module OEPrints
                         cpd.NewPage()
                         cpd.PageSettings.Landscape = True
 
-                    Case "Spec.table(203)", "Spec.table(502)" 'participants 3
+                    Case "Spec.table(203)" 'participants 3
                         y = cpd.LastRenderedInfo.RenderedArea.Bottom
                         render_participants_1(cpd, leventrec, y, iWho)
-                    Case "Spec.table(204)", "Spec.table(502)" 'participants 4
+                    Case "Spec.table(204)" 'participants 4
                         y = cpd.LastRenderedInfo.RenderedArea.Bottom
                         render_participants_2(cpd, leventrec, y, iWho)
 
