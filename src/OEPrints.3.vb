@@ -341,7 +341,7 @@ Partial Module OEPrints
         textsig = New Font(fname, fontsize, FontStyle.Regular, GraphicsUnit.Pixel)
         textB = New Font(fname, fontsize, FontStyle.Bold, GraphicsUnit.Pixel)
         fontsize = 16
-        textBUl = New Font(fname, fontsize, FontStyle.Bold, GraphicsUnit.Pixel)
+        textBUl = New Font(fname, fontsize, FontStyle.Bold Or FontStyle.Underline, GraphicsUnit.Pixel)
 
         ' styles
         Dim docstyle As C1DocStyle = New C1DocStyle(cpd)
