@@ -113,6 +113,8 @@ Partial Module OEPrints
             rsins.InitialiseDataAdapter()
             tbl = New DataTable
             rsins.FillDataTable(tbl)
+            rsins.CloseConnection()
+            rsins.Dispose()
         End If
 
         render_logo(cpd)
