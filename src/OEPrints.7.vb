@@ -61,6 +61,7 @@ Partial Module OEPrints
         Next
 
         cpd.RenderBlock(rt)
+        rt.Dispose()
 
         ' The trailing blank line separates the table from whatever is rendered next.
         cpd.RenderBlockText(" " & vbCr)
