@@ -205,6 +205,7 @@ Partial Module OEPrints
         Next i
 
         cpd.RenderBlock(rtable)
+        rtable.Dispose()
         cpd.RenderBlockText(" " & vbCr)
 
     End Sub 'End render staff skills
@@ -334,6 +335,7 @@ Partial Module OEPrints
         End If
 
         cpd.RenderBlock(rtable)
+        rtable.Dispose()
         cpd.RenderBlockText(" " & vbCr)
 
     End Sub 'End render staff others
