@@ -285,7 +285,7 @@ Partial Module OEPrints
             tbl.Columns(6).WidthStr = "6.0cm"
             tbl.StyleTableCell.BackColor = Color.White
             tbl.Body.Rows.AddSome(1)
-            Dim iRec As Integer = CInt(Val(sHoldem(0, p)))
+            Dim iRec As Integer = p
             tbl.Body.Cell(0, 0).RenderText.Text = "" & sHoldem(2, iRec)
             tbl.Body.Cell(0, 1).RenderText.Text = "" & sHoldem(3, iRec)
             tbl.Body.Cell(0, 2).RenderText.Text = "" & sHoldem(4, iRec)
