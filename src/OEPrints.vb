@@ -100,25 +100,28 @@ Partial Module OEPrints
         cpd.RenderDirectRectangle(250, 240, 650, 275, styleTitle)
 
         oData = New WDABase()
-        oData.OpenConnection()
-        oData.SQL = "Select [ID],[Title],[Startdate],[Starttime],[Enddate],[Endtime],[TIC],[Adults] from [Events] where [ID] = " & CStr(lEventrec)
-        oData.InitialiseCommand()
-        oData.InitialiseDataAdapter()
-        dt = New DataTable()
-        oData.FillDataTable(dt)
-        ' When no event has this ID, the leader and title boxes stay blank and the rest of the
-        ' form still prints.
-        If dt.Rows.Count > 0 Then
-            ' Columns are read by position, so 6 is [TIC] and 1 is [Title] in the SELECT order
-            ' above. Reordering that column list changes which values print. Prefixing "" turns a
-            ' null field into empty text.
-            cpd.RenderDirectText(260, 175, "" & dt.Rows(0)(6), 800, 300, styleNormal)
-            cpd.RenderDirectText(260, 210, "" & dt.Rows(0)(1), 800, 300, styleNormal)
-        End If
-        ' The table is only needed for the two values above, so it and the connection are released
-        ' before the rest of the layout.
-        dt.Dispose()
-        oData.Dispose()
+        Try
+            oData.OpenConnection()
+            oData.SQL = "Select [ID],[Title],[Startdate],[Starttime],[Enddate],[Endtime],[TIC],[Adults] from [Events] where [ID] = " & CStr(lEventrec)
+            oData.InitialiseCommand()
+            oData.InitialiseDataAdapter()
+            dt = New DataTable()
+            oData.FillDataTable(dt)
+            ' When no event has this ID, the leader and title boxes stay blank and the rest of the
+            ' form still prints.
+            If dt.Rows.Count > 0 Then
+                ' Columns are read by position, so 6 is [TIC] and 1 is [Title] in the SELECT order
+                ' above. Reordering that column list changes which values print. Prefixing "" turns a
+                ' null field into empty text.
+                cpd.RenderDirectText(260, 175, "" & dt.Rows(0)(6), 800, 300, styleNormal)
+                cpd.RenderDirectText(260, 210, "" & dt.Rows(0)(1), 800, 300, styleNormal)
+            End If
+            ' The table is only needed for the two values above, so it and the connection are released
+            ' before the rest of the layout.
+            dt.Dispose()
+        Finally
+            oData.Dispose()
+        End Try
 
         ' These are 30-unit tick boxes, one beside each statement that follows.
         cpd.RenderDirectRectangle(60, 300, 90, 330, styleTitle)
