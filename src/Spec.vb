@@ -317,7 +317,7 @@ Public Class Spec
                         End If
                     Else
                         'get info
-                        tLName = ""
+                        tLName = "" & tdata.Rows(0)(lCol - 100)
                         ' All other event fields print event column (field - 100) as text. Empty
                         ' values then get a blank to fill in, sized by field group: one long line,
                         ' a three-line block, or a short line.
@@ -405,10 +405,13 @@ Public Class Spec
                             '"Age"
                             tLName = "" & tdata.Rows(0)(9)
                             ' DateDiff by year counts year boundaries crossed, not birthdays, so
-                            ' someone born in December counts a year older on 1 January. A value
-                            ' that is not a date prints "0".
+                            ' one year is taken off while this year's birthday is still to come. A
+                            ' value that is not a date prints "0".
                             If IsDate(tLName) Then
                                 j = DateDiff(DateInterval.Year, CDate(tLName), Today())
+                                If DateAdd(DateInterval.Year, j, CDate(tLName)) > Today() Then
+                                    j = j - 1
+                                End If
                             Else
                                 j = 0
                             End If
@@ -678,7 +681,7 @@ Public Class Spec
                 trs.Dispose()
                 ' Staff participant fields get a fill-in blank only when the column is empty.
                 If tFName = "" Then
-                    Select Case lCol - 100
+                    Select Case lCol - 500
                         'underline 0
                         Case 1, 2, 3, 4, 28, 36
                             If tFName = "" Then
