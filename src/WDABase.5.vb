@@ -16,15 +16,21 @@ Partial Public Class WDABase
     Public Sub delete_staff(ByVal lRec As Long)
 
         OpenConnection()
+        Try
 
-        ' delete a record from the master table (employee details)
-        SQL = "DELETE * FROM [Staff]" & " WHERE [ID] = " & lRec.ToString
+            ' delete a record from the master table (employee details)
+            SQL = "DELETE * FROM [Staff]" & " WHERE [ID] = " & lRec.ToString
 
-        InitialiseCommand()
-        ' Gives the number of rows removed; an ID with no matching row gives zero, not an error.
-        Dim iRet As Long = Command.ExecuteNonQuery
-        Command.Dispose()
-        CloseConnection()
+            InitialiseCommand()
+            Try
+                ' Gives the number of rows removed; an ID with no matching row gives zero, not an error.
+                Dim iRet As Long = Command.ExecuteNonQuery
+            Finally
+                Command.Dispose()
+            End Try
+        Finally
+            CloseConnection()
+        End Try
 
     End Sub
 
