@@ -101,6 +101,7 @@ Partial Public Class WDABase
                 If Trim("" & sEDetails(69)) <> "" Then sFieldsin += ",[Userdocs]"
                 If Trim("" & sEDetails(70)) <> "" Then sFieldsin += ",[Signposts]"
                 If Trim("" & sEDetails(71)) <> "" Then sFieldsin += ",[Timing]"
+                If sLeft(sFieldsin, 1) = "," Then sFieldsin = sRight(sFieldsin, Len(sFieldsin) - 1)
             End If
             selectedfield = sFieldsin
 
@@ -578,8 +579,11 @@ Partial Public Class WDABase
         OpenConnection()
         ' This gives the affected-row count. A count of 0 here does not stop the read-back for an
         ' insert.
-        i = Command.ExecuteNonQuery
-        CloseConnection()
+        Try
+            i = Command.ExecuteNonQuery
+        Finally
+            CloseConnection()
+        End Try
 
 
         If bInsert Then
@@ -591,14 +595,13 @@ Partial Public Class WDABase
             ' Prefixing '' with & makes a Null column compare as an empty string, so events saved
             ' without a Title or Startdate can still match blank values. The two values are placed
             ' into the text rather than passed as parameters.
-            WDAEventsBase.SQL = "Select [ID] from [Events] where '' & [Title] = '" & twinapostrophes(sEDetails(1)) & "' and '' & [Startdate] = '" & twinapostrophes(sEDetails(7)) & "'"
+            WDAEventsBase.SQL = "Select [ID] from [Events] where '' & [Title] = '" & twinapostrophes(choppit("" & sEDetails(1), 60)) & "' and '' & [Startdate] = '" & twinapostrophes(choppit("" & sEDetails(7), 10)) & "' order by [ID] desc"
             WDAEventsBase.InitialiseCommand()
             WDAEventsBase.InitialiseDataAdapter()
             ldt = New DataTable
             WDAEventsBase.FillDataTable(ldt)
             ' If no row matches, lRecid stays -999 and sEDetails(0) is unchanged. If several
-            ' events share the same Title and Startdate, the first row returned is taken, and it
-            ' need not be the one just inserted.
+            ' events share the same Title and Startdate, the row with the highest ID is taken.
             If ldt.Rows.Count > 0 Then
                 lRecid = Val(ldt.Rows(0).Item(0))
                 ' Storing the new ID in slot 0 lets a later save of the same event go through the
