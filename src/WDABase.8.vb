@@ -117,33 +117,39 @@ Partial Public Class WDABase
         End If
 
 		OpenConnection()
-		iFeeAdjusted = Command.ExecuteNonQuery()
-		CloseConnection()
+		Try
+			iFeeAdjusted = Command.ExecuteNonQuery()
+		Finally
+			CloseConnection()
+		End Try
 
 		If bNewAppointment Then
 
             ' A second instance does the lookup on its own connection and command, so this
             ' object's SQL and Command are left as they were.
             oDB = New WDABase
-            oDB.OpenConnection()
-            oDB.SQL = "Select [ID] from [Appointments] where [Student_ID] = ? and [Appointment_date] = ? and [Appointment_time] = ?"
-            oDB.InitialiseCommand()
-            oDB.Command.Parameters.AddWithValue("[Student_ID]", "" & sAppDetails(4))
-            oDB.Command.Parameters.AddWithValue("[Appointment_date]", "" & sAppDetails(1))
-            oDB.Command.Parameters.AddWithValue("[Appointment_time]", "" & sAppDetails(2))
-            oDB.InitialiseDataAdapter()
-            dt = New DataTable
-            oDB.FillDataTable(dt)
+            Try
+                oDB.OpenConnection()
+                oDB.SQL = "Select [ID] from [Appointments] where [Student_ID] = ? and [Appointment_date] = ? and [Appointment_time] = ?"
+                oDB.InitialiseCommand()
+                oDB.Command.Parameters.AddWithValue("[Student_ID]", "" & sAppDetails(4))
+                oDB.Command.Parameters.AddWithValue("[Appointment_date]", "" & sAppDetails(1))
+                oDB.Command.Parameters.AddWithValue("[Appointment_time]", "" & sAppDetails(2))
+                oDB.InitialiseDataAdapter()
+                dt = New DataTable
+                oDB.FillDataTable(dt)
 
-            ' If no row matches, lRecid stays 0. If several match, the first row returned is used.
-            If dt.Rows.Count > 0 Then
+                ' If no row matches, lRecid stays 0. If several match, the first row returned is used.
+                If dt.Rows.Count > 0 Then
 
-                lRecid = Val(dt.Rows(0).Item(0))
+                    lRecid = Val(dt.Rows(0).Item(0))
 
-            End If
+                End If
 
-            oDB.CloseConnection()
-            oDB.Dispose()
+            Finally
+                oDB.CloseConnection()
+                oDB.Dispose()
+            End Try
 
         End If
 
