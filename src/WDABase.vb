@@ -203,11 +203,15 @@ Partial Public Class WDABase
         InitialiseCommand()
         ' ExecuteNonQuery needs an open connection, unlike Fill, so the connection is opened
         ' explicitly here.
-        OpenConnection()
-
         Dim i As Long
-        i = Command.ExecuteNonQuery
-        CloseConnection()
+        Try
+            OpenConnection()
+            i = Command.ExecuteNonQuery
+        Finally
+            CloseConnection()
+            Command.Dispose()
+            Command = Nothing
+        End Try
     End Sub
 
     Function retrieve_student_data(ByVal lRec As Long, ByVal iField As Integer) As String
@@ -218,7 +222,12 @@ Partial Public Class WDABase
 
         OpenConnection()
         dt = New DataTable
-        FillDataTable(dt)
+        Try
+            FillDataTable(dt)
+        Catch
+            CloseConnection()
+            Throw
+        End Try
 
         If dt.Rows.Count > 0 Then
             ' iField is a column position in the Select * result, so it depends on the table's
@@ -239,7 +248,12 @@ Partial Public Class WDABase
 
         OpenConnection()
         dt = New DataTable
-        FillDataTable(dt)
+        Try
+            FillDataTable(dt)
+        Catch
+            CloseConnection()
+            Throw
+        End Try
 
         If dt.Rows.Count > 0 Then
             sData = sData & dt.Rows(0).Item(iField).ToString
@@ -265,11 +279,16 @@ Partial Public Class WDABase
         ' Nothing value is stored as an empty string.
         Command.Parameters.AddWithValue("@Text", If(sText, ""))
 
-        OpenConnection()
+        Try
+            OpenConnection()
 
-        iRecords = Command.ExecuteNonQuery
+            iRecords = Command.ExecuteNonQuery
 
-        CloseConnection()
+        Finally
+            CloseConnection()
+            Command.Dispose()
+            Command = Nothing
+        End Try
     End Sub
 
 End Class
