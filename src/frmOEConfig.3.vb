@@ -131,7 +131,7 @@ Partial Public Class frmOEConfig
                 Next
                 save_strategies()
             End If
-            txtFactor.Text = ""
+            txtStrategy.Text = ""
             Label11.Visible = False
             cmdUp.Visible = False
             cmdDown.Visible = False
