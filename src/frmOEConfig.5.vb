@@ -25,7 +25,7 @@ Partial Public Class frmOEConfig
         If y > -1 And x > -1 Then           '1 = view, 2 = print
             ' Only a click in column 1 opens a form; a click in any other column does nothing
             ' here.
-            If grdDocsattached.Cell(x, 1).Text = "View" And x = 1 Then
+            If grdDocsattached.Cell(y, 1).Text = "View" And x = 1 Then
                 ' The first four characters of the row's label are the form code, e.g. "05.1
                 ' Blanket Consent" gives "05.1". A code not listed below leaves iNum and sName as
                 ' they were set by the last form opened.
@@ -242,7 +242,7 @@ Partial Public Class frmOEConfig
         y = grdUserdocs.MouseRow
         ' A right click asks before removing the row under the mouse. A "Yes" answer removes the
         ' row and rewrites the saved list.
-        If e.Button = MouseButtons.Right Then
+        If e.Button = MouseButtons.Right AndAlso y > 0 Then
             answer = MsgBox("Remove the document : " + grdUserdocs.Cell(y, 1).Text + "?", MsgBoxStyle.YesNo)
             If answer = MsgBoxResult.Yes Then
                 grdUserdocs.RemoveItem(y)
@@ -277,7 +277,7 @@ Partial Public Class frmOEConfig
         Dim i, j, y As Integer
 
         y = grdSignposts.MouseRow
-        If e.Button = MouseButtons.Right Then
+        If e.Button = MouseButtons.Right AndAlso y > 0 Then
             ' Yes inserts a blank row at the clicked position and No removes the clicked row.
             ' Cancel leaves the grid unchanged.
             i = MsgBox("Insert a new signpost (Yes) or remove the clicked signpost (No)", MsgBoxStyle.YesNoCancel)
