@@ -396,7 +396,7 @@ Partial Public Class frmOEEvents
         lblTop.Text = "RAMS and SAP for " & sEventname
         Call load_hazards()
         Call load_saps()
-        TabControl6.SelectedIndex = 3
+        TabControl6.SelectedTab = TabPage34
     End Sub
 
     Private Sub cmdOutcomes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOutcomes.Click, cmdEvaluation.Click
