@@ -175,7 +175,7 @@ Partial Public Class frmOEEvents
 
             If txtAdults.Text <> "" Then
                 sSubject = txtAdults.Text
-                ' A line becomes a Staff row only once a CR follows it.
+                ' Each line becomes a Staff row, including a last line with no CR after it.
                 iLoc = InStr(sSubject, vbCr)
                 Do While iLoc > 0
                     .Rows = .Rows + 1
@@ -187,6 +187,11 @@ Partial Public Class frmOEEvents
                     sSubject = sRight(sSubject, Len(sSubject) - iLoc - 1)
                     iLoc = InStr(sSubject, vbCr)
                 Loop
+                If sSubject <> "" Then
+                    .Rows = .Rows + 1
+                    .Cell(.Rows - 1, 1).Text = sSubject
+                    .Cell(.Rows - 1, 2).Text = "Staff"
+                End If
             End If
 
             For iCount = 1 To grdStudents.Rows - 1
@@ -491,7 +496,7 @@ Partial Public Class frmOEEvents
                     grdStudents.Cell(iFirst, 2).Text = grdSelect.Cell(irow, 2).Text
                     grdStudents.Cell(iFirst, 3).Text = "" & grdSelect.Cell(irow, 4).Text 'Record
                     ' The special ed row is added only on this add path. The removal branch below
-                    ' does not touch grdSpecEd.
+                    ' removes it again.
                     If grdSelect.Cell(irow, 5).Text <> "" Then ' Add to special ed list
 
                         grdSpecEd.Rows = grdSpecEd.Rows + 1
@@ -502,6 +507,11 @@ Partial Public Class frmOEEvents
                     End If
                 Else
                     grdStudents.RemoveItem(iloc)
+                    For iCount = grdSpecEd.Rows - 1 To 1 Step -1
+                        If grdSpecEd.Cell(iCount, 1).Text = "" & grdSelect.Cell(irow, 1).Text Then
+                            grdSpecEd.RemoveItem(iCount)
+                        End If
+                    Next
                 End If
 
             End If
