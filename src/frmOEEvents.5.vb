@@ -75,6 +75,7 @@ Partial Public Class frmOEEvents
             ' -999 marks that no incident record exists, and every handler tests lIrec > 0.
             ' save_new_incident shows lIrec as the new incident number once save_incident returns.
             lIrec = -999
+            sIDetails(2) = txtILocation.Text
             save_new_incident()
             sIDetails(0) = lIrec.ToString
             lblINumber.Text = "Incident No. : " & lIrec.ToString
@@ -89,7 +90,7 @@ Partial Public Class frmOEEvents
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down Then
             txtITime.Focus() : e.SuppressKeyPress = True
         ElseIf e.KeyCode = Keys.Up Then
-            txtLocation.Focus() : e.SuppressKeyPress = True
+            txtILocation.Focus() : e.SuppressKeyPress = True
         End If
     End Sub
 
