@@ -511,7 +511,7 @@ Partial Public Class frmOEEvents
         Dim DB15 As WDABase
         With grdStudents
             iGridRow = .MouseRow
-            If e.Button = Windows.Forms.MouseButtons.Right Then
+            If e.Button = Windows.Forms.MouseButtons.Right AndAlso iGridRow > 0 AndAlso iGridRow < .Rows Then
                 ' Only a right click removes a row, and only after the user confirms.
                 iResult = MsgBox("Remove " & .Cell(iGridRow, 1).Text & " from the list?", vbYesNo)
                 If iResult = vbYes Then
@@ -539,7 +539,7 @@ Partial Public Class frmOEEvents
         Dim DB15 As WDABase
         With grdHelpers
             iGridRow = .MouseRow
-            If e.Button = Windows.Forms.MouseButtons.Right Then
+            If e.Button = Windows.Forms.MouseButtons.Right AndAlso iGridRow > 0 AndAlso iGridRow < .Rows Then
                 iResult = MsgBox("Remove " & .Cell(iGridRow, 1).Text & " from the list?", vbYesNo)
                 If iResult = vbYes Then
                     DB15 = New WDABase
