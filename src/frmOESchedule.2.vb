@@ -243,11 +243,12 @@ Partial Public Class frmOESchedule
                     Next k
                 Next i
             End If
-            oRAMSdb.Dispose()
         Catch myerror As OleDb.OleDbException
             ' OleDb errors are rethrown as a plain Exception carrying the message and inner
-            ' exception. Dispose is not reached on this path.
+            ' exception. Dispose still runs in the Finally block.
             Throw New Exception(myerror.Message, myerror.InnerException)
+        Finally
+            oRAMSdb.Dispose()
         End Try
 
         lblCount.Text = "" & j.ToString & " interviews listed"
