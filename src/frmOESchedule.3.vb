@@ -536,6 +536,11 @@ Partial Public Class frmOESchedule
                     .Column(ic).Width = ic2
                 End If
             Next
+            If chkWeekend.Checked Then
+                For ic = 10 To 13
+                    .Column(ic).Width = 0
+                Next
+            End If
         End With
 
     End Sub
@@ -568,6 +573,7 @@ Partial Public Class frmOESchedule
             End If
         Next
         setup_vsfweek()
+        display_week()
     End Sub
 
     Private Sub cmdNextWeek_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdNextWeek.Click
