@@ -133,6 +133,7 @@ Partial Public Class frmOESchedule
             wdt.Dispose()
         Catch
             wdt.Dispose()
+            MsgBox("An error occured in attempting to display this week's meetings")
         End Try
 
 
@@ -376,6 +377,7 @@ Partial Public Class frmOESchedule
             wdt.Dispose()
         Catch
             wdt.Dispose()
+            MsgBox("An error occured in attempting to display this month's meetings")
         End Try
 
         Label15.Text = "" & iMeetingcount & " meetings"
@@ -419,11 +421,10 @@ Partial Public Class frmOESchedule
 
 
             ' The "0" or "x" prefix is added only in lstApps and stripped again when items are
-            ' copied to lstApps2. Because "2." is caught by the first test, it gets "0", not "x".
+            ' copied to lstApps2. An afternoon time such as "2.30" gets "x".
             ' For example, "9.30 Smith" becomes "09.30 Smith" here and "9.30 Smith" in lstApps2.
             If sLeft(sApp, 1) = "8" Or _
-                sLeft(sApp, 1) = "9" Or _
-                sLeft(sApp, 2) = "2." Then
+                sLeft(sApp, 1) = "9" Then
                 sApp = "0" & sApp
             ElseIf sLeft(sApp, 2) = "1." Or _
                 sLeft(sApp, 2) = "2." Or _
@@ -721,6 +722,7 @@ Partial Public Class frmOESchedule
                     vsfDay.Enabled = False
                     vsfDay.Enabled = True
                 Catch
+                    wdt.Dispose()
                     MsgBox("An error occured in attempting to delete this meeting")
                 End Try
             End If
