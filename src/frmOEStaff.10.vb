@@ -559,12 +559,14 @@ Partial Public Class frmOEStaff
                 sPhotodir = get_default("Photodir")
                 If sPhotodir <> "" Then ofd1.InitialDirectory = sPhotodir
             End If
-            ofd1.ShowDialog()
+            If ofd1.ShowDialog() <> DialogResult.OK Then Exit Sub
             ' Dir returns "" for a path that does not exist, so only a file that is really there
             ' is loaded and saved.
             If ofd1.FileName <> "" AndAlso Dir(ofd1.FileName) <> "" Then
                 ' Image.FromFile keeps the file open while the image is in use.
+                Dim oldImage As Image = PictureBox3.Image
                 PictureBox3.Image = Image.FromFile(ofd1.FileName)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 sPhotograph = ofd1.FileName
 
                 ' Slot 104 holds the photo path, saved under the Photograph field.
@@ -578,7 +580,9 @@ Partial Public Class frmOEStaff
             If nChoice = vbYes Then
                 ' Removing a photo saves an empty path to slot 104 as well as clearing the box.
                 sPhotograph = ""
+                Dim oldImage As Image = PictureBox3.Image
                 PictureBox3.Image = Nothing
+                If oldImage IsNot Nothing Then oldImage.Dispose()
 
                 sSDetails(104) = sPhotograph
                 Dim myWDA As New WDABase
