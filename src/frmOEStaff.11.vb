@@ -189,6 +189,7 @@ Partial Public Class frmOEStaff
 
                 dt = New DataTable()
                 da.Fill(dt)
+                j = grdAll.Rows
                 If dt.Rows.Count > 0 Then
                     With grdAll
                         For i = 0 To dt.Rows.Count - 1
