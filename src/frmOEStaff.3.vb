@@ -28,6 +28,7 @@ Partial Public Class frmOEStaff
 
         'Open the database
         WDABase.OpenConnection()
+        Try
 
 
         sSQLcmd = "Select * from [Staff] WHERE [ID] = " & lStaffrec
@@ -92,12 +93,14 @@ Partial Public Class frmOEStaff
             txtFirstnames.Text = "" & dtStaff.Rows(0)(2).ToString
 
             sCategory = "" & dtStaff.Rows(0)(3).ToString
-            ' Organisation and Contractor go to the organisation combo. Any other category goes to
-            ' the staff combo, so only one of the two is filled.
+            ' Organisation and Contractor go to the organisation combo and clear the staff combo. Any
+            ' other category goes to the staff combo and clears the organisation combo.
             If (sCategory = "Organisation") Or (sCategory = "Contractor") Then
                 cmbOrgCategory.Text = sCategory
+                cmbCategory.Text = ""
             Else
                 cmbCategory.Text = sCategory
+                cmbOrgCategory.Text = ""
             End If
 
             ' The MUSAC button is shown only for "Staff member". It reads the staff combo, which
@@ -120,11 +123,14 @@ Partial Public Class frmOEStaff
             txtCode.Text = "" & dtStaff.Rows(0)(4).ToString
 
             sCategory = "" & dtStaff.Rows(0)(5).ToString
-            ' Any other stored gender leaves both options untouched.
+            ' Any other stored gender clears both options.
             If sCategory = "Male" Then
                 optMale.Checked = True
             ElseIf sCategory = "Female" Then
                 optFemale.Checked = True
+            Else
+                optMale.Checked = False
+                optFemale.Checked = False
             End If
 
             txtDOB.Text = "" & dtStaff.Rows(0)(6).ToString
@@ -180,8 +186,8 @@ Partial Public Class frmOEStaff
 
             txtTetdate.Text = "" & dtStaff.Rows(0)(35).ToString
 
-            ' Panadol and the three swimming boxes are cleared before being set. The later
-            ' qualification and safety boxes are only ever set here.
+            ' Panadol and the three swimming boxes are cleared before being set, as are the later
+            ' qualification and safety boxes.
             chkPanadol.Checked = False
             If sSDetails(37) = "-1" Then
                 chkPanadol.Checked = True
@@ -249,6 +255,23 @@ Partial Public Class frmOEStaff
             txtCrit2.Text = sSDetails(77)
             txtCrit4.Text = sSDetails(78)
             txtTransport.Text = sSDetails(88)
+
+            chkCrit1.Checked = False
+            chkCrit2.Checked = False
+            chkCrit3.Checked = False
+            chkCrit4.Checked = False
+            chkQuals1.Checked = False
+            chkQuals2.Checked = False
+            chkQuals3.Checked = False
+            chkSafety1.Checked = False
+            chkSafety2.Checked = False
+            chkSafety3.Checked = False
+            chkSafety4.Checked = False
+            chkSafety5.Checked = False
+            chkFirstAid.Checked = False
+            chkFACurrent.Checked = False
+            chkTRCurrent.Checked = False
+            chkLSCurrent.Checked = False
 
             If sSDetails(72) = "-1" Then
                 chkCrit1.Checked = True
@@ -337,6 +360,13 @@ Partial Public Class frmOEStaff
                 TabControl1.SelectedIndex = 0
             End If
 
+            ' Drop the previous photo so this record starts with an empty picture.
+            If PictureBox3.Image IsNot Nothing Then
+                Dim oldImage As Image = PictureBox3.Image
+                PictureBox3.Image = Nothing
+                oldImage.Dispose()
+            End If
+
             'Try and pick up photo
             sPhotograph = sSDetails(104)
             ' A stored photo path is used only when Dir finds the file. A missing file leaves the
@@ -410,7 +440,8 @@ Partial Public Class frmOEStaff
 
             End If
 
-            If sSDetails(105) Then
+            chkVetted.Checked = False
+            If sSDetails(105) <> "" AndAlso CBool(sSDetails(105)) Then
                 chkVetted.Checked = True
             End If
 
@@ -420,8 +451,10 @@ Partial Public Class frmOEStaff
 
         End If
 
-        'Close recordset and drop database
-        WDABase.Dispose()
+        Finally
+            'Close recordset and drop database
+            WDABase.Dispose()
+        End Try
 
         ' bLoading is cleared even when no row was found. In that case the controls keep whatever
         ' they held.
@@ -525,7 +558,7 @@ Partial Public Class frmOEStaff
             WDABase.save_staff(lStaffrec, "[First names]")
             WDABase.Dispose()
 
-            If txtFamilyname.Text <> sDatain Then
+            If txtFirstnames.Text <> sDatain Then
                 load_existing_staff(0)
                 lblTop.Text = "Basic Details for " & txtFirstnames.Text & " " & txtFamilyname.Text
             End If
