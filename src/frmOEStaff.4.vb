@@ -45,7 +45,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtAddress1_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAddress1.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtAddress1.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtAddress1.Text) <> sDatain Then
             sSDetails(8) = txtAddress1.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Address1]")
