@@ -24,7 +24,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtGeneral_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGeneral.GotFocus
-        sDatain = txtTetdate.Text
+        sDatain = txtGeneral.Text
     End Sub
 
     Private Sub txtGeneral_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtGeneral.KeyDown
@@ -165,7 +165,7 @@ Partial Public Class frmOEStaff
         End If
         Dim irow As Integer = grdmedical.MouseRow
         Dim icol As Integer = grdmedical.MouseCol
-        If grdmedical.Cell(irow, 0).Text <> "" Then
+        If irow > 0 AndAlso grdmedical.Cell(irow, 0).Text <> "" Then
             If icol = 1 Then
                 ' When Has reads ticked as the click is handled, severity and medication are
                 ' blanked.
@@ -309,7 +309,6 @@ Partial Public Class frmOEStaff
                 If icol = 1 Then
                     If Val("" & grdAllergies.Cell(irow, 1).Text) = "1" Then
                         grdAllergies.Cell(irow, 2).Text = ""
-                        grdAllergies.Cell(irow, 3).Text = ""
                     End If
                 End If
             End If
