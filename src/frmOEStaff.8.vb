@@ -74,6 +74,9 @@ Partial Public Class frmOEStaff
         Dim checkFile As String = Dir(sMainfile)
         If checkFile = "" Then
             MsgBox("Unable to identify the MUSAC staff database : " & sMainfile)
+            Cursor.Current = Cursors.Arrow
+            load_existing_staff(0)
+            cmdImport.Visible = True
             Exit Sub
         End If
 
@@ -434,6 +437,7 @@ Partial Public Class frmOEStaff
                     Application.DoEvents()
                 End If
             Loop
+            FileClose(iFile)
         End If
         lstUpdate.Visible = False
         Cursor.Current = Cursors.Arrow
@@ -597,12 +601,12 @@ Partial Public Class frmOEStaff
             sSDetails(106) = Dt.Rows(0).Item(21).ToString & ""
             sSDetails(107) = Dt.Rows(0).Item(22).ToString & ""
             sSDetails(108) = Dt.Rows(0).Item(23).ToString & ""
-            Dt.Dispose()
-            dbada.Dispose()
-            dbcmd.Dispose()
-            dbcon.Close()
-            dbcon.Dispose()
         End If
+        Dt.Dispose()
+        dbada.Dispose()
+        dbcmd.Dispose()
+        dbcon.Close()
+        dbcon.Dispose()
     End Sub
 
 
