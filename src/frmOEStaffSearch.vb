@@ -80,7 +80,7 @@ Public Class frmOEStaffSearch
         Dim sSearch As String
         Dim iCount, iLoop, iLen As Integer
         Dim dt As DataTable
-        Dim KWrapper As WDABase
+        Dim KWrapper As WDABase = Nothing
         Dim ex As OleDb.OleDbException
 
         sSearch = UCase(txtlook.Text)
@@ -121,10 +121,11 @@ Public Class frmOEStaffSearch
                     End If
                 Next
             End If
-            KWrapper.Dispose()
 
         Catch ex
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If KWrapper IsNot Nothing Then KWrapper.Dispose()
         End Try
 
 
