@@ -98,7 +98,7 @@ Partial Public Class frmOEStudents
             sOut = sOut & sSensitive(1, i) & "|" & sSensitive(2, i) & "~"
         Next
         sDetails(40) = sOut
-        If sOut <> sdatain Then
+        If txtSensitive.Text <> sdatain Then
             ' Trimmed here, so a family name of only spaces counts as missing. The other handlers
             ' test the untrimmed text.
             If Trim(txtFamilyname.Text) <> "" Then
@@ -484,7 +484,7 @@ Partial Public Class frmOEStudents
         'Now enter the roles that have been ticked
         sin = "" & sSEvents(12)
         If Len(sin) < (grdRoles.Rows - 1) Then sin = sLeft(sin & Space(grdRoles.Rows - 1), grdRoles.Rows - 1)
-        For i = 1 To Len(sin)
+        For i = 1 To Math.Min(Len(sin), grdRoles.Rows - 1)
             sval2 = sLeft(grdRoles.Cell(i, 1).Text, 2)
             ' Heading rows get no image, but they still take a place in the flag string.
             If sval2 = " -" AndAlso i <= (grdRoles.Rows - 1) Then
