@@ -22,9 +22,11 @@ Partial Public Class frmOEStudents
         work = ""
         benchmark = ""
         setup_grdgoals()
-        ' Exiting here also leaves the two notes boxes untouched, since they are only filled after
-        ' parsing.
+        ' Exiting here still fills the two notes boxes first, since they are otherwise only filled
+        ' after parsing.
         If teststr = "" Then
+            txtNegatives.Text = sDetails(90)
+            txtTcomment.Text = sDetails(91)
             Exit Sub
         End If
         ' The stored text holds three lists in the order Individual, Within, Without, separated by
@@ -304,7 +306,7 @@ Partial Public Class frmOEStudents
                             ' After this removal, currentrow points at the row that followed the
                             ' goal.
                             grdIndividual.RemoveItem(currentrow)
-                            While Not bGo
+                            While Not bGo AndAlso currentrow < grdIndividual.Rows
                                 ' bGo is set when currentrow is the last row, so that row is
                                 ' checked once more and the loop then stops.
                                 If currentrow = grdIndividual.Rows - 1 Then
@@ -417,7 +419,7 @@ Partial Public Class frmOEStudents
                         Else
                             bGo = False
                             grdWithin.RemoveItem(currentrow)
-                            While Not bGo
+                            While Not bGo AndAlso currentrow < grdWithin.Rows
                                 If currentrow = grdWithin.Rows - 1 Then
                                     bGo = True
                                 End If
@@ -520,7 +522,7 @@ Partial Public Class frmOEStudents
                         Else
                             bGo = False
                             grdWithout.RemoveItem(currentrow)
-                            While Not bGo
+                            While Not bGo AndAlso currentrow < grdWithout.Rows
                                 If currentrow = grdWithout.Rows - 1 Then
                                     bGo = True
                                 End If
