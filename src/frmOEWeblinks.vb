@@ -18,58 +18,65 @@ Public Class frmOEWeblinks
         cmdWeb1.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb1.ForeColor = Color.White
 
-        ' Buttons 1 to 8 navigate without an empty check, so sLinks(1) to sLinks(8) must hold an
-        ' absolute address here; System.Uri throws on an empty or relative string.
-        WebBrowser1.Url = New System.Uri(sLinks(1))
+        ' Buttons 1 to 8 navigate only when sLinks(1) to sLinks(8) hold an absolute address; an
+        ' empty or relative string leaves the browser on the page it already shows.
+        show_link(sLinks(1))
     End Sub
 
     Private Sub cmdWeb2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWeb2.Click
         clear_buttons()
         cmdWeb2.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb2.ForeColor = Color.White
-        WebBrowser1.Url = New System.Uri(sLinks(2))
+        show_link(sLinks(2))
     End Sub
 
     Private Sub cmdWeb3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWeb3.Click
         clear_buttons()
         cmdWeb3.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb3.ForeColor = Color.White
-        WebBrowser1.Url = New System.Uri(sLinks(3))
+        show_link(sLinks(3))
     End Sub
 
     Private Sub cmdWeb4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWeb4.Click
         clear_buttons()
         cmdWeb4.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb4.ForeColor = Color.White
-        WebBrowser1.Url = New System.Uri(sLinks(4))
+        show_link(sLinks(4))
     End Sub
 
     Private Sub cmdWeb5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWeb5.Click
         clear_buttons()
         cmdWeb5.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb5.ForeColor = Color.White
-        WebBrowser1.Url = New System.Uri(sLinks(5))
+        show_link(sLinks(5))
     End Sub
 
     Private Sub cmdWeb6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWeb6.Click
         clear_buttons()
         cmdWeb6.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb6.ForeColor = Color.White
-        WebBrowser1.Url = New System.Uri(sLinks(6))
+        show_link(sLinks(6))
     End Sub
 
     Private Sub cmdWeb7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWeb7.Click
         clear_buttons()
         cmdWeb7.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb7.ForeColor = Color.White
-        WebBrowser1.Url = New System.Uri(sLinks(7))
+        show_link(sLinks(7))
     End Sub
 
     Private Sub cmdWeb8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWeb8.Click
         clear_buttons()
         cmdWeb8.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb8.ForeColor = Color.White
-        WebBrowser1.Url = New System.Uri(sLinks(8))
+        show_link(sLinks(8))
+    End Sub
+
+    Private Sub show_link(ByVal sLink As String)
+        Dim uLink As System.Uri = Nothing
+        If System.Uri.TryCreate(sLink, UriKind.Absolute, uLink) Then
+            WebBrowser1.Url = uLink
+        End If
     End Sub
 
     Private Sub cmdWeb9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWeb9.Click
@@ -79,7 +86,7 @@ Public Class frmOEWeblinks
         ' The empty check lets a placeholder button 9 to 14 be highlighted without navigating; the
         ' browser keeps whatever page it already shows.
         If sLinks(9) <> "" Then
-            WebBrowser1.Url = New System.Uri(sLinks(9))
+            show_link(sLinks(9))
         End If
     End Sub
 
@@ -88,7 +95,7 @@ Public Class frmOEWeblinks
         cmdWeb10.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb10.ForeColor = Color.White
         If sLinks(10) <> "" Then
-            WebBrowser1.Url = New System.Uri(sLinks(10))
+            show_link(sLinks(10))
         End If
     End Sub
 
@@ -97,7 +104,7 @@ Public Class frmOEWeblinks
         cmdWeb11.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb11.ForeColor = Color.White
         If sLinks(11) <> "" Then
-            WebBrowser1.Url = New System.Uri(sLinks(11))
+            show_link(sLinks(11))
         End If
     End Sub
 
@@ -106,7 +113,7 @@ Public Class frmOEWeblinks
         cmdWeb12.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb12.ForeColor = Color.White
         If sLinks(12) <> "" Then
-            WebBrowser1.Url = New System.Uri(sLinks(12))
+            show_link(sLinks(12))
         End If
     End Sub
 
@@ -115,7 +122,7 @@ Public Class frmOEWeblinks
         cmdWeb13.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb13.ForeColor = Color.White
         If sLinks(13) <> "" Then
-            WebBrowser1.Url = New System.Uri(sLinks(13))
+            show_link(sLinks(13))
         End If
     End Sub
 
@@ -124,7 +131,7 @@ Public Class frmOEWeblinks
         cmdWeb14.BackColor = Color.FromArgb(255, 0, 105, 255)
         cmdWeb14.ForeColor = Color.White
         If sLinks(14) <> "" Then
-            WebBrowser1.Url = New System.Uri(sLinks(14))
+            show_link(sLinks(14))
         End If
     End Sub
     ''' <summary>
@@ -415,7 +422,7 @@ Public Class frmOEWeblinks
                         Else
                             cmdWeb14.Text = "Your button"
                             sLinks(14) = ""
-                            cmdWeb14.Visible = False
+                            cmdWeb14.Visible = True
                         End If
 
                 End Select
