@@ -194,7 +194,7 @@ Partial Public Class WDABase
                     Case "[Community Services card]"
                         Command.Parameters.AddWithValue(sj, choppit("" & sDetails(47), 30))
                         c = c + 1
-                    Case "[General_Notes]"
+                    Case "[General_Notes]", "[General comments]"
                         Command.Parameters.AddWithValue(sj, "" & sDetails(49))
                     Case "[Swim 50]"
                         ' On insert, swim and consent fields are passed as the raw sDetails
@@ -645,8 +645,11 @@ Partial Public Class WDABase
         ' A single connection open and close covers either statement. Command was built by
         ' whichever branch ran above.
         OpenConnection()
-        iret = Command.ExecuteNonQuery()
-        CloseConnection()
+        Try
+            iret = Command.ExecuteNonQuery()
+        Finally
+            CloseConnection()
+        End Try
 
         ' The insert does not return the new ID, so it is read back by [SMS Number]. That column
         ' must be unique for the ID found to belong to the row just inserted.
