@@ -345,7 +345,7 @@ Partial Public Class frmOEStaff
 
     Private Sub txtFAValidDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFAValidDate.LostFocus
         ' Leaving the field with the same text skips both check_date and the save.
-        If txtFamilyname.Text <> "" And txtFAValidDate.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtFAValidDate.Text <> sDatain Then
             ' check_date's result is written back into the box, so the text shown is exactly what
             ' goes into slot 91.
             txtFAValidDate.Text = check_date(txtFAValidDate.Text)
@@ -364,7 +364,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtFALapsedDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFALapsedDate.LostFocus
-        If txtFamilyname.Text <> "" And txtFALapsedDate.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtFALapsedDate.Text <> sDatain Then
             ' Slot 92 holds FALapsedDate. As with the valid date, the box is overwritten first so
             ' display and saved value match.
             txtFALapsedDate.Text = check_date(txtFALapsedDate.Text)
@@ -383,7 +383,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtLSValidDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLSValidDate.LostFocus
-        If txtFamilyname.Text <> "" And txtLSValidDate.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtLSValidDate.Text <> sDatain Then
             ' Slot 98 holds LSValidDate. Slot 99, below, holds LSLapsedDate.
             txtLSValidDate.Text = check_date(txtLSValidDate.Text)
             sSDetails(98) = txtLSValidDate.Text
@@ -401,7 +401,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtLSLapsedDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLSLapsedDate.LostFocus
-        If txtFamilyname.Text <> "" And txtLSLapsedDate.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtLSLapsedDate.Text <> sDatain Then
             txtLSLapsedDate.Text = check_date(txtLSLapsedDate.Text)
             sSDetails(99) = txtLSLapsedDate.Text
             Dim myWDA As New WDABase
@@ -418,7 +418,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtFAComment_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFAComment.LostFocus
-        If txtFamilyname.Text <> "" And txtFAComment.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtFAComment.Text <> sDatain Then
             ' Slot 93 holds the first aid comment. Slots 95 and 100 hold the training and
             ' life-saving comments.
             sSDetails(93) = txtFAComment.Text
@@ -436,7 +436,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtTRComment_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTRComment.LostFocus
-        If txtFamilyname.Text <> "" And txtTRComment.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtTRComment.Text <> sDatain Then
             sSDetails(95) = txtTRComment.Text
             Dim myWDA As New WDABase
             myWDA.save_staff(lStaffrec, "[TRComment]")
@@ -452,7 +452,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtLSComment_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLSComment.LostFocus
-        If txtFamilyname.Text <> "" And txtLSComment.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtLSComment.Text <> sDatain Then
             sSDetails(100) = txtLSComment.Text
             Dim myWDA As New WDABase
             myWDA.save_staff(lStaffrec, "[LSComment]")

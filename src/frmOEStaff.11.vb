@@ -6,7 +6,7 @@ Partial Public Class frmOEStaff
     ''' name instead clears the entry and warns, so no date is stored without a name.
     ''' </summary>
     Private Sub txtApplication_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplication.LostFocus
-        If txtFamilyname.Text <> "" And txtApplication.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtApplication.Text <> sDatain Then
             ' check_date's result is written back to the box, so what is shown is what gets saved.
             txtApplication.Text = check_date(txtApplication.Text)
             ' Slot 106 goes with the [Application date] field named in the save call below. Keep
@@ -32,7 +32,7 @@ Partial Public Class frmOEStaff
         sDatain = txtApproval.Text
     End Sub
     Private Sub txtApproval_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApproval.LostFocus
-        If txtFamilyname.Text <> "" And txtApproval.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtApproval.Text <> sDatain Then
             txtApproval.Text = check_date(txtApproval.Text)
             ' Slot 107 is paired with [Approval date] in the save call.
             sSDetails(107) = txtApproval.Text
@@ -51,7 +51,7 @@ Partial Public Class frmOEStaff
         sDatain = txtExpiry.Text
     End Sub
     Private Sub txtExpiry_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtExpiry.LostFocus
-        If txtFamilyname.Text <> "" And txtExpiry.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtExpiry.Text <> sDatain Then
             txtExpiry.Text = check_date(txtExpiry.Text)
             ' Slot 108 is paired with [Expiry date] in the save call.
             sSDetails(108) = txtExpiry.Text

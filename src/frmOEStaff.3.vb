@@ -650,7 +650,7 @@ Partial Public Class frmOEStaff
 
         ' A blank code is never saved. With no family name, the message appears and the entered
         ' code is discarded.
-        If txtFamilyname.Text <> "" And Trim(txtCode.Text) <> "" And txtCode.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtCode.Text) <> "" And txtCode.Text <> sDatain Then
 
             sSDetails(4) = txtCode.Text
             Dim WDABase As New WDABase
@@ -739,7 +739,7 @@ Partial Public Class frmOEStaff
 
         ' There is no blank test here, so clearing the date is saved. The trimmed text is compared
         ' with sDatain, and check_date reformats the date before it is cached and stored.
-        If txtFamilyname.Text <> "" And Trim(txtDOB.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtDOB.Text) <> sDatain Then
 
             txtDOB.Text = check_date(txtDOB.Text)
 

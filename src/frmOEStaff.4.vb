@@ -74,7 +74,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtAddress2_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAddress2.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtAddress2.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtAddress2.Text) <> sDatain Then
             sSDetails(9) = txtAddress2.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Address2]")
@@ -101,7 +101,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtAddress3_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAddress3.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtAddress3.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtAddress3.Text) <> sDatain Then
             sSDetails(10) = txtAddress3.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Address3]")
@@ -128,7 +128,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtAddress4_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAddress4.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtAddress4.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtAddress4.Text) <> sDatain Then
             sSDetails(11) = txtAddress4.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Address4]")
@@ -155,7 +155,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtHphone_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtHphone.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtHphone.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtHphone.Text) <> sDatain Then
             sSDetails(12) = txtHphone.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Home phone]")
@@ -183,7 +183,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtCphone_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtCphone.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtCphone.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtCphone.Text) <> sDatain Then
             sSDetails(13) = txtCphone.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Cell phone]")
@@ -213,7 +213,7 @@ Partial Public Class frmOEStaff
     ''' School email is saved but, unlike home email, is copied to no organisation field.
     ''' </summary>
     Private Sub txtSchoolemail_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSchoolemail.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtSchoolemail.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtSchoolemail.Text) <> sDatain Then
             sSDetails(14) = txtSchoolemail.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[School email]")
@@ -239,7 +239,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtHomeemail_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtHomeemail.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtHomeemail.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtHomeemail.Text) <> sDatain Then
             sSDetails(15) = txtHomeemail.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Home email]")
@@ -363,7 +363,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtDepartments_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDepartments.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtDepartments.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtDepartments.Text) <> sDatain Then
             ' Uses the same slot 60 and column "[Departments]" as
             ' cmbDepartments_SelectedIndexChanged. Keep the two in step or typed and picked lists
             ' will go to different places.
@@ -392,7 +392,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtlicenseNo_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLicenseNo.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtLicenseNo.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtLicenseNo.Text) <> sDatain Then
             sSDetails(46) = txtLicenseNo.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[License No]")
@@ -418,7 +418,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtlicenseissuedate_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLicenseissuedate.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtLicenseissuedate.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtLicenseissuedate.Text) <> sDatain Then
             ' check_date's result replaces the box text before it is stored, so the form shows
             ' exactly what was saved. The check runs only when the text changed and a family name
             ' exists.
@@ -450,7 +450,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtlicenseexpirydate_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLicenseexpirydate.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtLicenseexpirydate.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtLicenseexpirydate.Text) <> sDatain Then
             ' Same order as the issue date: check_date first, then the slot, then the save.
             txtLicenseexpirydate.Text = check_date(txtLicenseexpirydate.Text)
             sSDetails(49) = txtLicenseexpirydate.Text
@@ -501,7 +501,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtLicenseareas_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLicenseareas.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtLicenseareas.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtLicenseareas.Text) <> sDatain Then
             ' Same slot 47 and column "[License Areas]" as cmbAreas_SelectedIndexChanged, so the
             ' two must change together.
             sSDetails(47) = txtLicenseareas.Text
@@ -529,7 +529,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtVeh1Make_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtVeh1Make.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtVeh1Make.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtVeh1Make.Text) <> sDatain Then
             sSDetails(50) = txtVeh1Make.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Veh1Make]")
@@ -555,7 +555,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtVeh1Model_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtVeh1Model.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtVeh1Model.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtVeh1Model.Text) <> sDatain Then
             sSDetails(51) = txtVeh1Model.Text
             Dim WDA As New WDABase
             WDA.save_staff(lStaffrec, "[Veh1Model]")

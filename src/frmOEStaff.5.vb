@@ -15,7 +15,7 @@ Partial Public Class frmOEStaff
     Private Sub txtVeh1Colour_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVeh1Colour.LostFocus
         ' sDatain holds this field's text as it was when focus arrived. A save happens only when
         ' the trimmed text differs from it, so tabbing through without edits writes nothing.
-        If txtFamilyname.Text <> "" And Trim(txtVeh1Colour.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtVeh1Colour.Text) <> sDatain Then
             ' Each vehicle field pairs one sSDetails slot (52 to 57) with one bracketed column
             ' name. Keep the index and the name in step when editing.
             sSDetails(52) = txtVeh1Colour.Text
@@ -44,7 +44,7 @@ Partial Public Class frmOEStaff
         End If
     End Sub
     Private Sub txtVeh1Reg_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVeh1Reg.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtVeh1Reg.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtVeh1Reg.Text) <> sDatain Then
             sSDetails(53) = txtVeh1Reg.Text
             Dim w As New WDABase
             w.save_staff(lStaffrec, "[Veh1Reg]")
@@ -67,7 +67,7 @@ Partial Public Class frmOEStaff
         End If
     End Sub
     Private Sub txtVeh2Make_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVeh2Make.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtVeh2Make.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtVeh2Make.Text) <> sDatain Then
             sSDetails(54) = txtVeh2Make.Text
             Dim w As New WDABase
             w.save_staff(lStaffrec, "[Veh2Make]")
@@ -91,7 +91,7 @@ Partial Public Class frmOEStaff
 
     End Sub
     Private Sub txtVeh2Model_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVeh2Model.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtVeh2Model.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtVeh2Model.Text) <> sDatain Then
             sSDetails(55) = txtVeh2Model.Text
             Dim w As New WDABase
             w.save_staff(lStaffrec, "[Veh2Model]")
@@ -114,7 +114,7 @@ Partial Public Class frmOEStaff
         End If
     End Sub
     Private Sub txtVeh2Colour_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVeh2Colour.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtVeh2Colour.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtVeh2Colour.Text) <> sDatain Then
             sSDetails(56) = txtVeh2Colour.Text
             Dim w As New WDABase
             w.save_staff(lStaffrec, "[Veh2Colour]")
@@ -135,7 +135,7 @@ Partial Public Class frmOEStaff
         End If
     End Sub
     Private Sub txtVeh2Reg_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVeh2Reg.LostFocus
-        If txtFamilyname.Text <> "" And Trim(txtVeh2Reg.Text) <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtVeh2Reg.Text) <> sDatain Then
             sSDetails(57) = txtVeh2Reg.Text
             Dim w As New WDABase
             w.save_staff(lStaffrec, "[Veh2Reg]")

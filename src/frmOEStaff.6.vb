@@ -79,7 +79,7 @@ Partial Public Class frmOEStaff
         ' The name and address fields also need first names. If the family name is set but first
         ' names are blank, neither branch runs: the edit stays on screen unsaved and no message
         ' appears.
-        If txtFamilyname.Text <> "" And Trim(txtFirstnames.Text) <> "" And txtEM1Name.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtFirstnames.Text) <> "" And txtEM1Name.Text <> sDatain Then
             ' Index 16 in sSDetails pairs with the [EM1Name] column; each field below pairs one
             ' index with one column name.
             sSDetails(16) = txtEM1Name.Text
@@ -111,7 +111,7 @@ Partial Public Class frmOEStaff
     Private Sub txtEM1Address_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEM1Address.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And Trim(txtFirstnames.Text) <> "" And txtEM1Address.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtFirstnames.Text) <> "" And txtEM1Address.Text <> sDatain Then
             sSDetails(17) = txtEM1Address.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[EM1Address]")
@@ -176,7 +176,7 @@ Partial Public Class frmOEStaff
     Private Sub txtEM1Dphone_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEM1Dphone.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtEM1Dphone.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtEM1Dphone.Text <> sDatain Then
             ' Phone fields need only a family name, not first names.
             sSDetails(19) = txtEM1Dphone.Text
             WDAS = New WDABase
@@ -206,7 +206,7 @@ Partial Public Class frmOEStaff
     Private Sub txtEM1Ephone_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEM1Ephone.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtEM1Ephone.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtEM1Ephone.Text <> sDatain Then
             sSDetails(20) = txtEM1Ephone.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[EM1Evphone]")
@@ -235,7 +235,7 @@ Partial Public Class frmOEStaff
     Private Sub txtEM1Cphone_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEM1Cphone.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtEM1Cphone.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtEM1Cphone.Text <> sDatain Then
             sSDetails(21) = txtEM1Cphone.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[EM1Cellphone]")
@@ -266,7 +266,7 @@ Partial Public Class frmOEStaff
 
         ' As for the first contact, the second contact's name and address need both names before
         ' they are saved.
-        If txtFamilyname.Text <> "" And Trim(txtFirstnames.Text) <> "" And txtEM2Name.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtFirstnames.Text) <> "" And txtEM2Name.Text <> sDatain Then
             sSDetails(22) = txtEM2Name.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[EM2Name]")
@@ -296,7 +296,7 @@ Partial Public Class frmOEStaff
     Private Sub txtEM2Address_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEM2Address.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And Trim(txtFirstnames.Text) <> "" And txtEM2Address.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And Trim(txtFirstnames.Text) <> "" And txtEM2Address.Text <> sDatain Then
             sSDetails(23) = txtEM2Address.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[EM2Address]")
@@ -361,7 +361,7 @@ Partial Public Class frmOEStaff
     Private Sub txtEM2Dphone_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEM2Dphone.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtEM2Dphone.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtEM2Dphone.Text <> sDatain Then
             sSDetails(25) = txtEM2Dphone.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[EM2Dayphone]")
@@ -390,7 +390,7 @@ Partial Public Class frmOEStaff
     Private Sub txtEM2Ephone_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEM2Ephone.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtEM2Ephone.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtEM2Ephone.Text <> sDatain Then
             sSDetails(26) = txtEM2Ephone.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[EM2Evphone]")
@@ -421,7 +421,7 @@ Partial Public Class frmOEStaff
     Private Sub txtEM2Cphone_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEM2Cphone.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtEM2Cphone.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtEM2Cphone.Text <> sDatain Then
             sSDetails(27) = txtEM2Cphone.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[EM2Cellphone]")
@@ -441,7 +441,7 @@ Partial Public Class frmOEStaff
         display_doctor()
         ' There is no sDatain or bLoading check here, so every change of selection writes
         ' [Doctor], including one made in code.
-        If txtFamilyname.Text <> "" Then
+        If Trim(txtFamilyname.Text) <> "" Then
             sSDetails(28) = cmbDoctors.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[Doctor]")
@@ -508,7 +508,7 @@ Partial Public Class frmOEStaff
     Private Sub txtComcard_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtComCard.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtComCard.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtComCard.Text <> sDatain Then
             sSDetails(29) = txtComCard.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[CommunityCard]")
@@ -538,7 +538,7 @@ Partial Public Class frmOEStaff
     Private Sub txtMedicalert_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMedicalert.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtMedicalert.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtMedicalert.Text <> sDatain Then
             sSDetails(30) = txtMedicalert.Text
             WDAS = New WDABase
             WDAS.save_staff(lStaffrec, "[Medic Alert]")
@@ -569,7 +569,7 @@ Partial Public Class frmOEStaff
 
         Dim sDate As String
         ' The change test compares the raw typed text with sDatain, before check_date runs.
-        If txtFamilyname.Text <> "" And txtTetdate.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtTetdate.Text <> sDatain Then
             ' The date is normalised by check_date and written back to the box before being
             ' stored, so the box and sSDetails(35) hold the same text.
             sDate = check_date(txtTetdate.Text)
@@ -623,7 +623,7 @@ Partial Public Class frmOEStaff
     Private Sub txtMedications_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMedications.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtMedications.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtMedications.Text <> sDatain Then
             ' Medications use index 102, outside the 16 to 37 run used by the other fields on this
             ' screen.
             sSDetails(102) = txtMedications.Text
@@ -654,7 +654,7 @@ Partial Public Class frmOEStaff
     Private Sub txtInjuries_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInjuries.LostFocus
         Dim WDAS As WDABase
 
-        If txtFamilyname.Text <> "" And txtInjuries.Text <> sDatain Then
+        If Trim(txtFamilyname.Text) <> "" And txtInjuries.Text <> sDatain Then
             ' Injuries use index 33, with the column name [Majorinjuries].
             sSDetails(33) = txtInjuries.Text
             WDAS = New WDABase

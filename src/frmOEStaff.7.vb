@@ -7,7 +7,7 @@ Partial Public Class frmOEStaff
     Private Sub txtDiet_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDiet.LostFocus
         ' This saves only when a family name is present and the text differs from sDatain, so
         ' leaving an unchanged box does not write.
-        If (txtFamilyname.Text <> "") And (txtDiet.Text <> sDatain) Then
+        If (Trim(txtFamilyname.Text) <> "") And (txtDiet.Text <> sDatain) Then
             ' Each sSDetails slot is paired with the field name passed to save_staff: 36 with
             ' [Diet requirements], 32 with [Medical notes], and 31, 34, 45 and 61 with the grid
             ' fields. Keep each pair together.
@@ -40,7 +40,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtGeneral_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGeneral.LostFocus
-        If (txtFamilyname.Text <> "") And (txtGeneral.Text <> sDatain) Then
+        If (Trim(txtFamilyname.Text) <> "") And (txtGeneral.Text <> sDatain) Then
             sSDetails(32) = txtGeneral.Text
             Dim wdb As New WDABase
             wdb.save_staff(lStaffrec, "[Medical notes]")
