@@ -442,10 +442,11 @@ Partial Public Class frmOEEvents
             ' A birth date that does not parse leaves the age unset, and it is stored as "0"
             ' below.
             If IsDate(sEname) Then
-                ' DateDiff with DateInterval.Year counts calendar-year boundaries crossed, not
-                ' birthdays passed. A birth date in December of one year, checked in January forty
-                ' years later, gives 40 although the person is still 39.
+                ' One year is taken off while this year's birthday is still to come.
                 iAge = DateDiff(DateInterval.Year, CDate(sEname), Today())
+                If DateAdd(DateInterval.Year, iAge, CDate(sEname)) > Today() Then
+                    iAge = iAge - 1
+                End If
                 sIDetails(17) = iAge.ToString
                 txtTICAge.Text = sIDetails(17)
             End If
