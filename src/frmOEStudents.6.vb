@@ -185,7 +185,7 @@ Partial Public Class frmOEStudents
                 Dim sDir As String = get_default("Photodir")
                 If sDir <> "" Then ofd1.InitialDirectory = sDir
             End If
-            ofd1.ShowDialog()
+            If ofd1.ShowDialog() <> DialogResult.OK Then Exit Sub
             If ofd1.FileName <> "" Then
                 ' Dir returns "" for a missing file, so only an existing file is loaded and saved.
                 If Dir(ofd1.FileName) <> "" Then
@@ -226,7 +226,7 @@ Partial Public Class frmOEStudents
                 Dim sDir As String = get_default("Sigdir")
                 If sDir <> "" Then ofd1.InitialDirectory = sDir
             End If
-            ofd1.ShowDialog()
+            If ofd1.ShowDialog() <> DialogResult.OK Then Exit Sub
             If ofd1.FileName <> "" Then
                 If Dir(ofd1.FileName) <> "" Then
                     picSignature.Image = Image.FromFile(Replace(ofd1.FileName, "\", "/"))
@@ -261,7 +261,7 @@ Partial Public Class frmOEStudents
                 Dim sDir As String = get_default("Footdir")
                 If sDir <> "" Then ofd1.InitialDirectory = sDir
             End If
-            ofd1.ShowDialog()
+            If ofd1.ShowDialog() <> DialogResult.OK Then Exit Sub
             If ofd1.FileName <> "" Then
                 If Dir(ofd1.FileName) <> "" Then
                     picFootprint.Image = Image.FromFile(Replace(ofd1.FileName, "\", "/"))
