@@ -473,6 +473,8 @@ Partial Public Class frmOEEvents
 		
 		i = grdSignposts.MouseRow
 		X = grdSignposts.MouseCol
+		' The header row and the space below the rows are neither marked nor removed.
+		If i < 1 Then Exit Sub
 		
 		If e.Button = System.Windows.Forms.MouseButtons.Left Then
 			If X = 3 Then
