@@ -523,7 +523,7 @@ Partial Public Class frmOEEvents
             Else
                 ' Answering No starts a blank incident for the same event instead of a copy.
                 clear_incident()
-                txtLocation.Focus()
+                txtILocation.Focus()
                 save_new_incident()
             End If
         Else
