@@ -71,9 +71,10 @@ Public Class PrintTests
     <InlineData("Dear parents of {Spec.col(101)}, welcome", "Tongariro crossing, welcome")>
     <InlineData("Dear parents of {Spec.col(101)}, welcome {Spec.col(105)}", "Tongariro crossing, welcome")>
     <InlineData("Trip {Spec.col(101)} from {Spec.col(105)}" & vbLf & "Led by {Spec.col(104)} today", "Smith, Jo today")>
+    <InlineData("Planner {Spec.col(125)} Solvelix {Spec.col(126)} end", "Yes Solvelix  No end")>
     Public Sub TemplatePrintedForAnEventMergesItsFieldsOnce(ByVal sText As String, ByVal sMerged As String)
         NewDatabase()
-        run_sql("Insert Into [Events] ([Title],[Location],[TIC]) Values (?,?,?)", "Tongariro crossing", "Mangatepopo", "Smith, Jo")
+        run_sql("Insert Into [Events] ([Title],[Location],[TIC],[Event Planner],[SOLVELIX]) Values (?,?,?,?,?)", "Tongariro crossing", "Mangatepopo", "Smith, Jo", True, False)
         add_template("Camp letter", sText)
         Dim sPrinted As String = print_for("Camp letter", 2)
         Assert.Equal(2, Split(sPrinted, sMerged).Length)
@@ -99,6 +100,19 @@ Public Class PrintTests
         Assert.Contains("Ngata", sPrinted)
         Assert.Contains("Brown", sPrinted)
         Assert.DoesNotContain("Absent", sPrinted)
+    End Sub
+
+    ' The participants table lists the event's students in name order, not in the order they joined.
+    <Fact>
+    Public Sub ParticipantsTableListsTheStudentsInNameOrder()
+        NewDatabase()
+        run_sql("Insert Into [Events] ([Title]) Values (?)", "Tongariro crossing")
+        For Each sName As String In {"Ngata", "Brown", "Adams"}
+            run_sql("Insert Into [Students] ([Family name],[SMS Number]) Values (?,?)", sName, sName)
+            run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID]) Values (?,?)", sName, 1)
+        Next
+        add_template("Participants", "Participants {Spec.table(203)} listed")
+        Assert.Matches("Adams[\s\S]*Brown[\s\S]*Ngata", print_for("Participants", 2))
     End Sub
 
     ' The body chart is a picture beside the program (a blank placeholder).
