@@ -49,6 +49,15 @@ Public Class DatabaseTests
         Assert.Equal(12.5D, CDec(r(13)))
         Assert.Equal("Bring a raincoat", r(70))
         Assert.Equal(True, r(39))
+        ' A title past the 60 characters stored still finds its new row, and of two events with
+        ' the same title and date the later insert gets the newer ID.
+        Dim lLong As Long = -999, lTwin As Long = -999
+        sEDetails(1) = New String("x"c, 70)
+        Call New WDABase().save_event(lLong, "")
+        Assert.True(lLong > 0)
+        sEDetails(1) = "Camp"
+        Call New WDABase().save_event(lTwin, "")
+        Assert.True(lTwin > lRec)
     End Sub
 
     <Fact>

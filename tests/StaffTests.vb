@@ -38,6 +38,24 @@ Public Class StaffTests
         Return f
     End Function
 
+    ' The search dialog is modal: once it shows, type the start of the name and press Enter.
+    Private Shared Sub Search(ByVal f As Form, ByVal sLook As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each s As Form In Application.OpenForms
+                                   If s.Name = "frmOEStaffSearch" AndAlso s.Visible Then
+                                       t.Stop()
+                                       Ctl(s, "txtlook").Text = sLook
+                                       Raise(Ctl(s, "txtlook"), "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        CType(Ctl(f, "cmdSearch"), Button).PerformClick()
+        t.Dispose()
+    End Sub
+
     <Fact>
     Public Sub StaffMemberIsAddedFoundAndShownAgain()
         Using f As Form = OpenStaff()
@@ -48,25 +66,30 @@ Public Class StaffTests
 
             CType(Ctl(f, "cmdAdd"), Button).PerformClick()
             Assert.Equal("", Ctl(f, "txtFamilyname").Text)
-            ' The search dialog is modal: once it shows, type the start of the name and press Enter.
-            Dim t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each s As Form In Application.OpenForms
-                                       If s.Name = "frmOEStaffSearch" AndAlso s.Visible Then
-                                           t.Stop()
-                                           Ctl(s, "txtlook").Text = "ta"
-                                           Raise(Ctl(s, "txtlook"), "OnKeyPress", New KeyPressEventArgs(Chr(13)))
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-            t.Start()
-            CType(Ctl(f, "cmdSearch"), Button).PerformClick()
-            t.Dispose()
+            Search(f, "ta")
             Assert.Equal("Tane", Ctl(f, "txtFamilyname").Text)
             Assert.Equal("Mere", Ctl(f, "txtFirstnames").Text)
             Assert.Equal("Teacher", Ctl(f, "cmbCategory").Text)
             Assert.Equal(0, CType(Ctl(f, "TabControl1"), TabControl).SelectedIndex)
+        End Using
+    End Sub
+
+    ' Found after a male member with ticks, a member with none shows no gender and no ticks.
+    <Fact>
+    Public Sub NextStaffMemberFoundKeepsNoneOfThePreviousTicks()
+        NewDatabase()
+        run_sql("INSERT INTO [Staff] ([Family name],[Gender],[FACurrent],[Police vetted]) VALUES ('Adams','Male',True,True)")
+        run_sql("INSERT INTO [Staff] ([Family name],[Gender],[FACurrent],[Police vetted]) VALUES ('Brown','',False,False)")
+        lMainsizex = 1200 : lMainsizey = 800
+        Using f As Form = New frmOEStaff()
+            f.Show()
+            Search(f, "ad")
+            Assert.True(CType(Ctl(f, "chkVetted"), CheckBox).Checked)
+            Search(f, "br")
+            Assert.Equal("Brown", Ctl(f, "txtFamilyname").Text)
+            For Each sBox As String In New String() {"optMale", "chkFACurrent", "chkVetted"}
+                Assert.False(CBool(CObj(Ctl(f, sBox)).Checked), sBox)
+            Next
         End Using
     End Sub
 
