@@ -176,7 +176,7 @@ Public Class EventsTests
         run_sql("Insert Into [Students] ([Family name],[First names],[Preferred name],[SMS Number]) Values (?,?,?,?)", "Ngata", "Aroha", "Aroha", "1001")
         run_sql("Insert Into [Staff] ([Family name],[First names]) Values (?,?)", "Goldsmith", "Jo")
         OpenWithEvent().Dispose()
-        run_sql("Update [Events] Set [TIC] = ?", "Goldsmith, Jo")
+        run_sql("Update [Events] Set [TIC] = ?, [Location] = ?", "Goldsmith, Jo", "Mt Ruapehu")
         run_sql("Insert Into [Student Events] ([Student SMS Number],[Event ID],[Helper]) Values (?,?,?)", "1001", 1, False)
         Using f As New frmOEEvents()
             f.Show()
@@ -201,6 +201,10 @@ Public Class EventsTests
             Assert.True(f.chkEnded.Checked)
             Assert.Equal("Jo Goldsmith", f.grdInvolved.Cell(1, 1).Text)
             Assert.Equal("Aroha Ngata", f.grdInvolved.Cell(3, 1).Text)
+            ' With no incident shown, leaving its location box makes one with the location typed.
+            Raise(f.cmdIncidents, "OnClick")
+            TypeInto(f.txtILocation, "Whakapapa")
+            Assert.Equal("Whakapapa", read_sql("Select [Location] from [Incidents] order by [ID] desc").Rows(0)(0))
         End Using
     End Sub
 

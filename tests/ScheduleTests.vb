@@ -110,9 +110,14 @@ Public Class ScheduleTests
         Dim sSQL As String = "Insert Into [Appointments] ([Appointment_date],[Appointment_time],[Student],[Before],[Before_complete],[After_complete],[User]) Values (?,?,?,?,True,True,'Jo Teacher')"
         run_sql(sSQL, Format(dMonday, "dd/MM/yyyy"), "9.00am", "Ngata, Aroha", "Bring the consent form")
         run_sql(sSQL, Format(dMonday.AddDays(6), "dd/MM/yyyy"), "9.30am", "Brown, Sam", "")
+        save_default("Hide weekend", "True")
         Using f As New frmOESchedule
             f.Show()
             f.TabControl1.SelectedTab = f.TabPage2
+            ' The weekend hidden has no width; shown again, it has Sunday's meeting.
+            Assert.Equal(0, f.vsfWeek.Column(11).Width)
+            f.chkWeekend.Checked = False
+            Assert.Equal("9.30am|Brown, Sam", f.vsfWeek.Cell(2, 12).Text & "|" & f.vsfWeek.Cell(2, 13).Text)
             Dim sWeek As String = printed(f.cmdPrintweek)
             Assert.Contains("9.00am    Ngata, Aroha", sWeek)
             Assert.Contains("9.30am    Brown, Sam", sWeek)
@@ -124,8 +129,11 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
-    Public Sub MonthViewShowsItsDayPictures()
-        NewDatabase()
+    Public Sub MonthViewShowsItsDayPicturesAndADaysMeetingsInTimeOrder()
+        new_schedule()
+        Dim sSQL As String = "Insert Into [Appointments] ([Appointment_date],[Appointment_time],[Student],[Before_complete],[After_complete],[User]) Values (?,?,?,True,True,'Jo Teacher')"
+        run_sql(sSQL, Format(Today, "dd/MM/yyyy"), "2.30pm", "Ngata, Aroha")
+        run_sql(sSQL, Format(Today, "dd/MM/yyyy"), "9.00am", "Brown, Sam")
         sApppath = IO.Path.GetDirectoryName(New Uri(GetType(WDABase).Assembly.CodeBase).LocalPath)
         Using f As New frmOESchedule
             f.Show()
@@ -133,6 +141,10 @@ Public Class ScheduleTests
             ' The first week's Sunday is always one of the month's days.
             Dim oFind As Reflection.MethodInfo = GetType(FlexCell.GridImages).GetMethod("Find", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Assert.NotNull(oFind.Invoke(f.vsfmonth.Images, New Object() {f.vsfmonth.Cell(1, 7).ImageKey}))
+            ' A click on today lists its meetings, the morning's first.
+            Dim iCell As Integer = (New Date(Today.Year, Today.Month, 1).DayOfWeek + 6) Mod 7 + Today.Day - 1
+            ClickCell(f.vsfmonth, (iCell \ 7 Mod 5) * 2 + 2, iCell Mod 7 + 1)
+            Assert.Equal("9.00am Brown, Sam|2.30pm Ngata, Aroha", String.Join("|", f.lstApps2.Items.Cast(Of String)))
         End Using
     End Sub
 
