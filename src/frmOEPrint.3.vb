@@ -51,7 +51,7 @@ Partial Public Class frmOEPrint
             .Cell(7, 1).Text = "Class"
             .Cell(7, 0).Text = "307"
             .Cell(8, 1).Text = "Form Teacher"
-            .Cell(8, 0).Text = "309"
+            .Cell(8, 0).Text = "377"
             .Cell(9, 1).Text = "Gender"
             .Cell(9, 0).Text = "308"
             .Cell(10, 1).Text = "Date of Birth"
@@ -140,7 +140,7 @@ Partial Public Class frmOEPrint
             .Cell(50, 0).Text = "348"
 
             .Cell(51, 1).Text = "Medical notes"
-            .Cell(51, 0).Text = "348"
+            .Cell(51, 0).Text = "344"
             .Cell(52, 1).Text = "Diet requirements"
             .Cell(52, 0).Text = "381"
             .Cell(53, 1).Text = "Medications approved"
