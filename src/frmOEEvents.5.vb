@@ -75,6 +75,7 @@ Partial Public Class frmOEEvents
             ' -999 marks that no incident record exists, and every handler tests lIrec > 0.
             ' save_new_incident shows lIrec as the new incident number once save_incident returns.
             lIrec = -999
+            sIDetails(2) = txtILocation.Text
             save_new_incident()
             sIDetails(0) = lIrec.ToString
             lblINumber.Text = "Incident No. : " & lIrec.ToString
@@ -89,7 +90,7 @@ Partial Public Class frmOEEvents
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down Then
             txtITime.Focus() : e.SuppressKeyPress = True
         ElseIf e.KeyCode = Keys.Up Then
-            txtLocation.Focus() : e.SuppressKeyPress = True
+            txtILocation.Focus() : e.SuppressKeyPress = True
         End If
     End Sub
 
@@ -441,10 +442,11 @@ Partial Public Class frmOEEvents
             ' A birth date that does not parse leaves the age unset, and it is stored as "0"
             ' below.
             If IsDate(sEname) Then
-                ' DateDiff with DateInterval.Year counts calendar-year boundaries crossed, not
-                ' birthdays passed. A birth date in December of one year, checked in January forty
-                ' years later, gives 40 although the person is still 39.
+                ' One year is taken off while this year's birthday is still to come.
                 iAge = DateDiff(DateInterval.Year, CDate(sEname), Today())
+                If DateAdd(DateInterval.Year, iAge, CDate(sEname)) > Today() Then
+                    iAge = iAge - 1
+                End If
                 sIDetails(17) = iAge.ToString
                 txtTICAge.Text = sIDetails(17)
             End If
@@ -521,7 +523,7 @@ Partial Public Class frmOEEvents
             Else
                 ' Answering No starts a blank incident for the same event instead of a copy.
                 clear_incident()
-                txtLocation.Focus()
+                txtILocation.Focus()
                 save_new_incident()
             End If
         Else

@@ -7,7 +7,7 @@ Partial Public Class frmOEStaff
     Private Sub txtDiet_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDiet.LostFocus
         ' This saves only when a family name is present and the text differs from sDatain, so
         ' leaving an unchanged box does not write.
-        If (txtFamilyname.Text <> "") And (txtDiet.Text <> sDatain) Then
+        If (Trim(txtFamilyname.Text) <> "") And (txtDiet.Text <> sDatain) Then
             ' Each sSDetails slot is paired with the field name passed to save_staff: 36 with
             ' [Diet requirements], 32 with [Medical notes], and 31, 34, 45 and 61 with the grid
             ' fields. Keep each pair together.
@@ -24,7 +24,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtGeneral_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGeneral.GotFocus
-        sDatain = txtTetdate.Text
+        sDatain = txtGeneral.Text
     End Sub
 
     Private Sub txtGeneral_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtGeneral.KeyDown
@@ -40,7 +40,7 @@ Partial Public Class frmOEStaff
     End Sub
 
     Private Sub txtGeneral_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGeneral.LostFocus
-        If (txtFamilyname.Text <> "") And (txtGeneral.Text <> sDatain) Then
+        If (Trim(txtFamilyname.Text) <> "") And (txtGeneral.Text <> sDatain) Then
             sSDetails(32) = txtGeneral.Text
             Dim wdb As New WDABase
             wdb.save_staff(lStaffrec, "[Medical notes]")
@@ -165,7 +165,7 @@ Partial Public Class frmOEStaff
         End If
         Dim irow As Integer = grdmedical.MouseRow
         Dim icol As Integer = grdmedical.MouseCol
-        If grdmedical.Cell(irow, 0).Text <> "" Then
+        If irow > 0 AndAlso grdmedical.Cell(irow, 0).Text <> "" Then
             If icol = 1 Then
                 ' When Has reads ticked as the click is handled, severity and medication are
                 ' blanked.
@@ -309,7 +309,6 @@ Partial Public Class frmOEStaff
                 If icol = 1 Then
                     If Val("" & grdAllergies.Cell(irow, 1).Text) = "1" Then
                         grdAllergies.Cell(irow, 2).Text = ""
-                        grdAllergies.Cell(irow, 3).Text = ""
                     End If
                 End If
             End If
