@@ -404,14 +404,9 @@ Public Class Spec
                         Case 91
                             '"Age"
                             tLName = "" & tdata.Rows(0)(9)
-                            ' DateDiff by year counts year boundaries crossed, not birthdays, so
-                            ' one year is taken off while this year's birthday is still to come. A
-                            ' value that is not a date prints "0".
+                            ' The age is in full years. A value that is not a date prints "0".
                             If IsDate(tLName) Then
-                                j = DateDiff(DateInterval.Year, CDate(tLName), Today())
-                                If DateAdd(DateInterval.Year, j, CDate(tLName)) > Today() Then
-                                    j = j - 1
-                                End If
+                                j = age_from(CDate(tLName))
                             Else
                                 j = 0
                             End If

@@ -346,11 +346,7 @@ Partial Public Class frmOEEvents
                     ' If the birth date isn't a valid date, the raw text stays and the gender is
                     ' appended to it.
                     If IsDate(sTemp1) Then
-                        ' One year is taken off while this year's birthday is still to come.
-                        iAge = DateDiff(DateInterval.Year, CDate(sTemp1), Today())
-                        If DateAdd(DateInterval.Year, iAge, CDate(sTemp1)) > Today() Then
-                            iAge = iAge - 1
-                        End If
+                        iAge = age_from(CDate(sTemp1))
                         sTemp1 = "Age : " & iAge.ToString
                     End If
                     sTemp1 = sTemp1 & "  Gender : " & oTab1.Rows(0)(5)
@@ -403,10 +399,7 @@ Partial Public Class frmOEEvents
 
                     sTemp1 = "" & oTab2.Rows(0)(9)
                     If IsDate(sTemp1) Then
-                        iAge = DateDiff(DateInterval.Year, CDate(sTemp1), Today())
-                        If DateAdd(DateInterval.Year, iAge, CDate(sTemp1)) > Today() Then
-                            iAge = iAge - 1
-                        End If
+                        iAge = age_from(CDate(sTemp1))
                         sTemp1 = "Age : " & iAge.ToString
                     End If
                     sTemp1 = sTemp1 & "  Gender : " & oTab2.Rows(0)(8)

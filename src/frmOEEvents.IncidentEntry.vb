@@ -442,11 +442,7 @@ Partial Public Class frmOEEvents
             ' A birth date that does not parse leaves the age unset, and it is stored as "0"
             ' below.
             If IsDate(sEname) Then
-                ' One year is taken off while this year's birthday is still to come.
-                iAge = DateDiff(DateInterval.Year, CDate(sEname), Today())
-                If DateAdd(DateInterval.Year, iAge, CDate(sEname)) > Today() Then
-                    iAge = iAge - 1
-                End If
+                iAge = age_from(CDate(sEname))
                 sIDetails(17) = iAge.ToString
                 txtTICAge.Text = sIDetails(17)
             End If

@@ -1512,6 +1512,14 @@ Module modOE
         Loop
         sTidy = sTest
     End Function
+    ''' <summary>
+    ''' The age in full years today of someone born on dBirth: DateDiff counts the year
+    ''' boundaries crossed, so one is taken off while this year's birthday is still to come.
+    ''' </summary>
+    Public Function age_from(ByVal dBirth As Date) As Integer
+        age_from = DateDiff(DateInterval.Year, dBirth, Today())
+        If DateAdd(DateInterval.Year, age_from, dBirth) > Today() Then age_from = age_from - 1
+    End Function
     Public Function check_date(ByVal sText As String) As String
         Dim sOput As String
         sOput = ""
