@@ -345,50 +345,52 @@ Partial Module OEPrints
 			hdba.FillDataTable(hold_table)
 			If hold_table.Rows.Count > 0 Then
 				If "" & hold_table.Rows(0).Item(3) = "Contractor" Or "" & hold_table.Rows(0).Item(3) = "Organisation" Then
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					' Page two's nine answers, columns 79 to 87 (OrgQuals1 to 3, OrgSafety1 to 5 and
+					' OrgFirstAid), mark its questions top to bottom, as on page one.
+					If "" & hold_table.Rows(0).Item(79).ToString = "True" Then
+						cpd.RenderDirectText(585, 20, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 20, "N", 80, 30, hBodyDoc)
 					End If
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					If "" & hold_table.Rows(0).Item(80).ToString = "True" Then
+						cpd.RenderDirectText(585, 62, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 62, "N", 80, 30, hBodyDoc)
 					End If
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					If "" & hold_table.Rows(0).Item(81).ToString = "True" Then
+						cpd.RenderDirectText(585, 95, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 95, "N", 80, 30, hBodyDoc)
 					End If
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					If "" & hold_table.Rows(0).Item(82).ToString = "True" Then
+						cpd.RenderDirectText(585, 175, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 175, "N", 80, 30, hBodyDoc)
 					End If
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					If "" & hold_table.Rows(0).Item(83).ToString = "True" Then
+						cpd.RenderDirectText(585, 215, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 215, "N", 80, 30, hBodyDoc)
 					End If
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					If "" & hold_table.Rows(0).Item(84).ToString = "True" Then
+						cpd.RenderDirectText(585, 255, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 255, "N", 80, 30, hBodyDoc)
 					End If
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					If "" & hold_table.Rows(0).Item(85).ToString = "True" Then
+						cpd.RenderDirectText(585, 320, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 320, "N", 80, 30, hBodyDoc)
 					End If
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					If "" & hold_table.Rows(0).Item(86).ToString = "True" Then
+						cpd.RenderDirectText(585, 380, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 380, "N", 80, 30, hBodyDoc)
 					End If
-					If "" & hold_table.Rows(0).Item(72).ToString = "True" Then
-						cpd.RenderDirectText(585, 485, "Y", 80, 30, hBodyDoc)
+					If "" & hold_table.Rows(0).Item(87).ToString = "True" Then
+						cpd.RenderDirectText(585, 440, "Y", 80, 30, hBodyDoc)
 					Else
-						cpd.RenderDirectText(625, 485, "N", 80, 30, hBodyDoc)
+						cpd.RenderDirectText(625, 440, "N", 80, 30, hBodyDoc)
 					End If
 
 					cpd.RenderDirectText(210, 190, sFullName, 800, 300, hBodyDoc)

@@ -207,6 +207,21 @@ Public Class PrintTests
         Assert.Contains(lImages, Function(b) b.Width = 35 AndAlso b.GetPixel(1, 1).ToArgb = Drawing.Color.Red.ToArgb)
     End Sub
 
+    ' The contracting checklist filled in from its contractor's staff record ticks each of the
+    ' nine questions on page two by its own answer.
+    <Fact>
+    Public Sub ContractingChecklistAnswersThePageTwoQuestions()
+        NewDatabase()
+        run_sql("Insert Into [Events] ([Title],[Contractor1]) Values (?,?)", "Tongariro crossing", "Ropata, Wiremu")
+        run_sql("Insert Into [Staff] ([Family name],[First names],[Category],[OrgQuals1],[OrgQuals2],[OrgQuals3],[OrgSafety1],[OrgSafety2]," &
+                "[OrgSafety3],[OrgSafety4],[OrgSafety5],[OrgFirstAid]) Values (?,?,?,?,?,?,?,?,?,?,?,?)", "Ropata", "Wiremu", "Contractor",
+                True, True, True, True, True, True, True, True, True)
+        Using cpd As New C1.C1PrintDocument.C1PrintDocument
+            print_10Contracting(cpd, 1, "14.0", 1)
+            Assert.Equal(9, Rendered(Of String)(cpd).FindAll(Function(s) s = "Y").Count)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CalendarListsTheChosenMonthsEventsInDateOrderWithTheirStaff()
         NewDatabase()
