@@ -373,18 +373,22 @@ Partial Module OEPrints
         ypos = cpd.LastRenderedInfo.RenderedArea.Bottom
         cpd.RenderDirectText(10, ypos, "I have received sufficient information about the event and agree", 460, 30, lDocStyle5)
         cpd.RenderDirectText(10, ypos + 16, "to my child taking part in the activities.", 460, 30, lDocStyle5)
-        render_boxes(cpd, lrec, ypos, "Swim 50", 2, 450, iWho)
+        ' Only the emergency treatment consent is kept on the student ([Emergency]); the other two
+        ' statements get empty Yes and No boxes for the caregiver to tick.
+        render_tickbox(cpd, lrec, ypos, 450)
+        render_tickbox(cpd, lrec, ypos, 540)
 
         cpd.RenderBlockText(" " & vbCr & vbCr & vbCr)
         ypos = cpd.LastRenderedInfo.RenderedArea.Bottom
         cpd.RenderDirectText(10, ypos, "I consent to any emergency treatment required by my child", 460, 30, lDocstyle5)
         cpd.RenderDirectText(10, ypos + 16, "during the course of the event.", 460, 30, lDocstyle5)
-        render_boxes(cpd, lrec, ypos, "Swim pool", 2, 450, iWho)
+        render_boxes(cpd, lrec, ypos, "Emergency", 2, 450, iWho)
 
         cpd.RenderBlockText(" " & vbCr & vbCr & vbCr)
         ypos = cpd.LastRenderedInfo.RenderedArea.Bottom
         cpd.RenderDirectText(10, ypos, "I confirm that my child is in good health and I consider him/her", 460, 30, lDocStyle5)
         cpd.RenderDirectText(10, ypos + 16, "fit to participate", 460, 30, lDocStyle5)
-        render_boxes(cpd, lrec, ypos, "Swim deep", 2, 450, iWho)
+        render_tickbox(cpd, lrec, ypos, 450)
+        render_tickbox(cpd, lrec, ypos, 540)
     End Sub
 End Module
