@@ -58,6 +58,11 @@ Public Class PrintTests
             ClickCell(f.grdDocs, 1, 1)
             Assert.Equal("Camp letter", f.txtTitle.Text)
             Assert.Equal("Dear parents of {Spec.col(101)}, welcome", f.rtbDoc.Text.TrimEnd())
+            ' A click on the header row leaves the document chosen; its title is renamed, not the header.
+            ClickCell(f.grdDocs, 0, 1)
+            TypeInto(f.txtTitle, "Camp notes")
+            Assert.Equal("Title", f.grdDocs.Cell(0, 1).Text)
+            Assert.Equal("Camp notes", f.grdDocs.Cell(1, 1).Text)
             f.cmdDeldoc.PerformClick()
             Assert.Equal(1, f.grdDocs.Rows)
         End Using
