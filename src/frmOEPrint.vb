@@ -144,7 +144,7 @@ Partial Public Class frmOEPrint
 
     Private Sub rtbDoc_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If iDocrow > -1 Then
-            grdDocs.Cell(iDocrow, 4).Text = rtbDoc.Rtf
+            grdDocs.Cell(iDocrow, 3).Text = rtbDoc.Rtf
         End If
     End Sub
     Private Sub optStudent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optStudent.Click
