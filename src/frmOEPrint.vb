@@ -567,7 +567,7 @@ Partial Public Class frmOEPrint
     Private Sub Button4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button4.MouseUp
         bHright = False
         Label4.Text = Format$(iLogowidth, "###")
-        grdDocs.Cell(iDocrow, 5).Text = iLogowidth.ToString
+        grdDocs.Cell(iDocrow, 6).Text = iLogowidth.ToString
         load_docdetails()
         Dim oWDA As WDABase = New WDABase
         oWDA.save_document(lDocrec, "[Width]")

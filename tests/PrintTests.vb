@@ -205,6 +205,12 @@ Public Class PrintTests
                                      CType(GetType(FileDialog).GetField("openSaveButton", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.ofd1), Button).PerformClick()
                                  End Sub)
             Raise(f.txtLogo, "OnClick", EventArgs.Empty)
+            ' Widening the logo keeps it on the left when the document is chosen again.
+            Dim m As New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)
+            Raise(f.Button4, "OnMouseDown", m)
+            Raise(f.Button4, "OnMouseUp", m)
+            ClickCell(f.grdDocs, 1, 1)
+            Assert.True(f.optLogoleft.Checked)
         End Using
         Assert.Equal("crest.png", read_sql("Select [Logo] from [Documents] where [Official] = False").Rows(0)(0).ToString)
         Dim lImages As New List(Of Drawing.Bitmap)
