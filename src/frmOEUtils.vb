@@ -338,10 +338,12 @@ Public Class frmOEUtils
         ' load up the permissions grid with all the data 
         ' necessary to set up the permissions for the entire cohort
 
+        ' Once the students are in the grid, it is kept as it is.
+        If bLoaded Then Exit Sub
         ' define the grid structure
         With grdPermissions
 
-            ' The header and button rows are rebuilt on every call.
+            ' The header and button rows are built on the first call, before the students.
             .Range(0, 0, .Rows - 1, .Cols - 1).ClearAll()
             .Cols = 10
 
@@ -592,7 +594,8 @@ Public Class frmOEUtils
                 Next
             End With
 
-            ' Replaces the trailing comma, so "(12,40," becomes "(12,40)".
+            ' Replaces the trailing comma, so "(12,40," becomes "(12,40)". With no row shown it
+            ' becomes ")", and nothing is stored.
             Mid(s, Len(s), 1) = ")"
 
             oWda = New WDABase
@@ -607,7 +610,7 @@ Public Class frmOEUtils
                 Case 9 : oWda.SQL = "Update [Students] set [Publicity] = true where [ID] in " & s
             End Select
             oWda.InitialiseCommand()
-            oWda.Command.ExecuteNonQuery()
+            If s <> ")" Then oWda.Command.ExecuteNonQuery()
             oWda.Dispose()
 
             Cursor.Current = Cursors.Arrow
@@ -650,7 +653,7 @@ Public Class frmOEUtils
                 Case 9 : oWda1.SQL = "Update [Students] set [Publicity] = False where [ID] in " & s
             End Select
             oWda1.InitialiseCommand()
-            oWda1.Command.ExecuteNonQuery()
+            If s <> ")" Then oWda1.Command.ExecuteNonQuery()
             oWda1.Dispose()
 
             Cursor.Current = Cursors.Arrow

@@ -110,4 +110,29 @@ Public Class StartTests
         Assert.Contains("backup of solvelix" & Year(Today) & ".mdb to", sPrinted)
         Assert.Contains("is in the directory : " & sDbasepath, sPrinted)
     End Sub
+
+    ' Global permissions: the students are listed on each visit to the tab, and Tick all stores
+    ' a tick for the rows shown; with no row shown, Tick all and Untick all store nothing.
+    <Fact>
+    Public Sub PermissionsListTheStudentsOnEachVisitAndTickAllStoresTheRowsShown()
+        NewDatabase()
+        run_sql("Insert Into [Students] ([Family name],[First names],[Yearlevel]) Values (?,?,?)", "Ngata", "Aroha", "9")
+        run_sql("Insert Into [Students] ([Family name],[First names],[Yearlevel]) Values (?,?,?)", "Brown", "Sam", "10")
+        Using f As New frmOEUtils
+            f.Show()
+            f.cmdPermissions.PerformClick()
+            f.cmdSent.PerformClick()
+            f.cmdPermissions.PerformClick()
+            Assert.Equal("Brown, Sam", f.grdPermissions.Cell(3, 1).Text)
+            Assert.Equal("Ngata, Aroha", f.grdPermissions.Cell(4, 1).Text)
+            ' the Year heading is no student's year
+            ClickCell(f.grdPermissions, 0, 2)
+            ClickCell(f.grdPermissions, 1, 4)
+            ClickCell(f.grdPermissions, 2, 4)
+            Assert.Equal(0, read_sql("Select [ID] from [Students] where [Panadol] = True").Rows.Count)
+            f.cmdDisplayall.PerformClick()
+            ClickCell(f.grdPermissions, 1, 4)
+            Assert.Equal(2, read_sql("Select [ID] from [Students] where [Panadol] = True").Rows.Count)
+        End Using
+    End Sub
 End Class
