@@ -1875,7 +1875,7 @@ Module modOE
         Join = s1 & s2
     End Function
 
-    Public Function TableToArray(ByVal Src As String, ByVal n As Integer, ByVal Arr() As String) As Long
+    Public Function TableToArray(ByVal Src As String, ByRef n As Integer, ByRef Arr() As String) As Long
         Static f As Integer
         Static g As Integer
         f = InStr(Src, "\f" & CStr(n + 1))

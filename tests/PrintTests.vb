@@ -77,9 +77,12 @@ Public Class PrintTests
     <InlineData("Dear parents of {Spec.col(101)}, welcome {Spec.col(105)}", "Tongariro crossing, welcome")>
     <InlineData("Trip {Spec.col(101)} from {Spec.col(105)}" & vbLf & "Led by {Spec.col(104)} today", "Smith, Jo today")>
     <InlineData("Planner {Spec.col(125)} Solvelix {Spec.col(126)} end", "Yes Solvelix  No end")>
+    <InlineData("Purpose {Spec.col(143)} end", "Lots of water")>
     Public Sub TemplatePrintedForAnEventMergesItsFieldsOnce(ByVal sText As String, ByVal sMerged As String)
         NewDatabase()
-        run_sql("Insert Into [Events] ([Title],[Location],[TIC],[Event Planner],[SOLVELIX]) Values (?,?,?,?,?)", "Tongariro crossing", "Mangatepopo", "Smith, Jo", True, False)
+        ' the purpose is kept as rich text, with a font table of its own
+        run_sql("Insert Into [Events] ([Title],[Location],[TIC],[Event Planner],[SOLVELIX],[Purpose]) Values (?,?,?,?,?,?)", "Tongariro crossing", "Mangatepopo", "Smith, Jo", True, False,
+                "{\rtf1\ansi\deff0{\fonttbl{\f0\fswiss Arial;}}\f0 Lots of water\par}")
         add_template("Camp letter", sText)
         Dim sPrinted As String = print_for("Camp letter", 2)
         Assert.Equal(2, Split(sPrinted, sMerged).Length)
