@@ -503,8 +503,10 @@ Module modOE
                 cn = New WDABase()
 
                 cn.OpenConnection()
-                cn.SQL = "Delete * from [" & sTablename & "] where [" & sFieldname & "] = '" & twinapostrophes(sFieldentry) & "'"
+                cn.SQL = "Insert Into [" & sTablename & "] ([" & sTestfield & "], [" & sFieldname & "]) Values (?, ?)"
                 cn.InitialiseCommand()
+                cn.Command.Parameters.AddWithValue("?", sTestvalue)
+                cn.Command.Parameters.AddWithValue("?", sFieldentry)
                 iResult = cn.Command.ExecuteNonQuery()
                 cn.Dispose()
 

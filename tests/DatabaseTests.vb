@@ -106,6 +106,10 @@ Public Class DatabaseTests
         save_default("Principal", "Mr Rangi")
         Assert.Equal("Mr Rangi", get_default("Principal"))
         Assert.Equal(1, read_sql("Select * from [Defaults]").Rows.Count)
+        ' save_field adds the row it finds missing, and leaves the row with the same value
+        save_field("Defaults", "Description", "Deputy", "Value", "Mr Rangi")
+        Assert.Equal("Mr Rangi", get_default("Deputy"))
+        Assert.Equal("Mr Rangi", get_default("Principal"))
     End Sub
 
     <Fact>
