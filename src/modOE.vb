@@ -1500,17 +1500,19 @@ Module modOE
             If i > 0 Then
                 j = InStr(i + 1, sTest, """")
                 k = InStr(i + 1, sTest, ",")
-                If k < j Then
+                If k > 0 And k < j Then
 
                     ' comma between the q's - change it to a space
                     Mid(sTest, k, 1) = " "
                     ' delete the q's
                     sTest = sLeft(sTest, i - 1) & sRight(sTest, Len(sTest) - i)
-                    i = InStr(sTest, """")
+                    i = InStr(i, sTest, """")
                     sTest = sLeft(sTest, i - 1) & sRight(sTest, Len(sTest) - i)
+                    j = i - 1
                 End If
             End If
-            i = InStr(sTest, """")
+            ' q's with no comma between them, or a lone q, are left as they are and passed
+            If j > 0 Then i = InStr(j + 1, sTest, """") Else i = 0
         Loop
         sTidy = sTest
     End Function

@@ -133,4 +133,14 @@ Public Class DatabaseTests
         Assert.Equal("2", read_sql("Select [SMS Number] from [Students]").Rows(0)(0))
     End Sub
 
+    ' A quoted part of a line loses its quotes and the comma in it; a quoted part with no comma,
+    ' and a quote with no partner, are left, and the line is still tidied to its end.
+    <Fact>
+    Public Sub QuotedCommasAreTidiedAndOtherQuotesLeft()
+        Dim s As String = ""
+        Assert.Equal("Smith  John,5,a b,c", sTidy("""Smith, John"",5,""a,b,c"""))
+        Assert.True(Threading.Tasks.Task.Run(Sub() s = sTidy("""Ngata"",9,""Te Awa, Hamilton"",""7")).Wait(5000))
+        Assert.Equal("""Ngata"",9,Te Awa  Hamilton,""7", s)
+    End Sub
+
 End Class
