@@ -975,7 +975,7 @@ Module modOE
 
     End Sub
 
-    Public Sub delete_student(ByVal lrecid As Long, ByVal sFromdbase As String, ByVal bSuccess As Boolean)
+    Public Sub delete_student(ByVal lrecid As Long, ByVal sFromdbase As String, ByRef bSuccess As Boolean)
         Dim bresult As Boolean
         Dim iResult As Integer
 
@@ -1019,7 +1019,7 @@ Module modOE
 
     End Sub
 
-    Public Sub save_total_student(ByRef lrecid As Long, ByVal sTodbase As String, ByVal bSuccess As Boolean)
+    Public Sub save_total_student(ByRef lrecid As Long, ByVal sTodbase As String, ByRef bSuccess As Boolean)
         Dim bresult As Boolean
         Dim iResult As Integer
         Dim sFields As String
@@ -1101,7 +1101,7 @@ Module modOE
 
         sFields = ""
         svalues = "("
-        For i = 1 To 182
+        For i = 1 To iStudentfields
             If sDetails(i) <> "" Then
                 sFields = sFields & "[" & sStudentfields(i) & "],"
                 Select Case i
@@ -1118,7 +1118,7 @@ Module modOE
     Private Sub build_updates(ByRef sUpdates As String)
         Dim i As Integer
 
-        For i = 1 To 182
+        For i = 1 To iStudentfields
             If sDetails(i) <> "" Then
                 Select Case i
                     Case 94

@@ -133,6 +133,27 @@ Public Class DatabaseTests
         Assert.Equal("2", read_sql("Select [SMS Number] from [Students]").Rows(0)(0))
     End Sub
 
+    ' A student moved to another year's database stays where they were while the save there fails,
+    ' and the details a save takes are written there.
+    <Fact>
+    Public Sub StudentMovedToAnotherDatabaseIsKeptUntilSavedThere()
+        Dim bSaved As Boolean
+        Dim sFrom As String = IO.Path.GetFileName(NewDatabase())
+        create_database(sDbasepath & "\next.mdb")
+        run_sql("Insert Into [Students] ([Family name],[SMS Number]) Values (?,?)", "Tane", "200")
+        Dim lRec As Long = CLng(read_sql("Select [ID] from [Students]").Rows(0)(0))
+        Answer("MessageBoxForm", Sub(d) d.DialogResult = DialogResult.OK)
+        transfer_student_twixt_two(lRec, sFrom, "next.mdb")
+        Assert.Equal(1, read_sql("Select [ID] from [Students]").Rows.Count)
+        load_fieldnames()
+        ReDim sDetails(100)
+        sDetails(1) = "Tane" : sDetails(4) = "200"
+        save_total_student(lRec, "next.mdb", bSaved)
+        Assert.True(bSaved)
+        dbname = sDbasepath & "\next.mdb"
+        Assert.Equal("Tane", read_sql("Select [Family name] from [Students] where [SMS Number] = '200'").Rows(0)(0))
+    End Sub
+
     ' A quoted part of a line loses its quotes and the comma in it; a quoted part with no comma,
     ' and a quote with no partner, are left, and the line is still tidied to its end.
     <Fact>
