@@ -382,7 +382,8 @@ Partial Public Class frmOEEvents
 
                 If iPosition > 0 Then
                     q = q + 1
-                    ' Rows are filled from 1 upward, and nothing here adds rows to the grid.
+                    ' Rows are filled from 1 upward, and a row is added when the grid has none left.
+                    If q = grdSignposts.Rows Then grdSignposts.Rows = q + 1
                     grdSignposts.Cell(q, 1).Text = sLeft(sTemp, iPosition - 1)
                     'Calculate the date due according to the formula (- from Start / + from End)
                     sTemp = sRight(sTemp, Len(sTemp) - iPosition)
@@ -497,9 +498,10 @@ Partial Public Class frmOEEvents
 				'Rightclick to insert a new row above or delete this row entirely
 				iChoice = MsgBox("Insert a new row above (Yes) or delete this row (No)", MsgBoxStyle.YesNoCancel)
 				If iChoice = MsgBoxResult.Yes Then
-					' Every row from the second-to-last up to row i is shifted down one place and
-					' no row is added. With 5 rows (0 to 4), inserting at row 2 copies row 3 into
-					' 4 and then 2 into 3, so whatever was in row 4 is overwritten.
+					' A row is added at the end, then every row from the old last one up to row i is
+					' shifted down one place. With 5 rows (0 to 4), inserting at row 2 makes row 5
+					' and copies row 4 into 5, 3 into 4 and then 2 into 3.
+					grdSignposts.Rows = grdSignposts.Rows + 1
 					For q = grdSignposts.Rows - 2 To i Step -1
 						grdSignposts.Cell(q + 1, 1).Text = grdSignposts.Cell(q, 1).Text
 						grdSignposts.Cell(q + 1, 2).Text = grdSignposts.Cell(q, 2).Text

@@ -105,6 +105,27 @@ Public Class EventsTests
         End Using
     End Sub
 
+    ' Yes to a right click on a signpost puts a new row above it: the signposts below move down,
+    ' the last one too, and all of them are shown when the event is opened again.
+    <Fact>
+    Public Sub SignpostRowsInsertedKeepTheSignpostsBelow()
+        test_structure(NewDatabase())
+        Using f As frmOEEvents = OpenWithEvent()
+            Dim r As Drawing.Rectangle = CType(GetType(FlexCell.Grid).GetMethod("CellRectangle", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.grdSignposts, New Object() {1, 1}), Drawing.Rectangle)
+            For Each sTitle As String In New String() {"Bus booked", "Staff confirmed"}
+                Answer("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
+                ScreenDriver.Raise(f.grdSignposts, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, r.X + 2, r.Y + 2, 0))
+                f.grdSignposts.Cell(1, 1).Text = sTitle
+                Raise(f.grdSignposts, "OnLeave")
+            Next
+            Assert.EndsWith("Review of trip^17/03/2027^No|", EventField("[Signposts]"))
+        End Using
+        Using f As frmOEEvents = Reopen()
+            Assert.Equal("Staff confirmed", f.grdSignposts.Cell(1, 1).Text)
+            Assert.Equal("Review of trip", f.grdSignposts.Cell(10, 1).Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RamsFactorsAndHazardsAreSavedAndReadBack()
         TestDb.NewDatabase()
