@@ -282,9 +282,9 @@ Partial Public Class frmOEConfig
             ' Cancel leaves the grid unchanged.
             i = MsgBox("Insert a new signpost (Yes) or remove the clicked signpost (No)", MsgBoxStyle.YesNoCancel)
             If i = MsgBoxResult.Yes Then
-                ' Rows are shifted down one place, working from the bottom up so that no text is
-                ' overwritten before it has been copied. The row count does not change, so the
-                ' text in the last row is overwritten and lost.
+                ' A row is added at the end, then rows are shifted down one place, working from the
+                ' bottom up so that no text is overwritten before it has been copied.
+                grdSignposts.Rows = grdSignposts.Rows + 1
                 For j = grdSignposts.Rows - 2 To y Step -1
                     grdSignposts.Cell(j + 1, 1).Text = grdSignposts.Cell(j, 1).Text
                     grdSignposts.Cell(j + 1, 2).Text = grdSignposts.Cell(j, 2).Text

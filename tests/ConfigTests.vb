@@ -187,6 +187,25 @@ Public Class ConfigTests
         f.Dispose()
     End Sub
 
+    ' With the signpost list filled to its last row, Yes to a right double click on a signpost puts
+    ' a new row above it and the last signpost is kept.
+    <Fact>
+    Public Sub SignpostInsertedKeepsTheLastSignpost()
+        NewDatabase()
+        save_default("Signposts", "Letter sent home^-18|")
+        Dim f = Opened()
+        Click(f.cmdOthers)
+        For i As Integer = 2 To f.grdSignposts.Rows - 1
+            f.grdSignposts.Cell(i, 1).Text = "Step " & i
+        Next
+        Dim m As New MouseEventArgs(MouseButtons.Right, 2, 40, 30, 0)
+        Raise(f.grdSignposts, "MouseMove", m)
+        Answer("MessageBoxForm", Sub(d) d.DialogResult = DialogResult.Yes)
+        Raise(f.grdSignposts, "MouseDoubleClick", m)
+        f.Dispose()
+        Assert.Equal("Letter sent home^-18|Step 2^|Step 3^|Step 4^|Step 5^|Step 6^|", get_default("Signposts"))
+    End Sub
+
     <Fact>
     Public Sub KamarButtonTellsTheFileAndFolderTheImportReads()
         NewDatabase()
