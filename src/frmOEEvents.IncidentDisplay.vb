@@ -236,7 +236,7 @@ Partial Public Class frmOEEvents
             If InStr(sTemp, "Work p") > 0 Then
                 CheckBox49.Checked = True
             End If
-            If InStr(sTemp, "Other") > 0 Then
+            If InStr(sTemp, "Other|") > 0 Then
                 CheckBox55.Checked = True
             End If
             txtOtheractivity.Text = sIDetails(15)
@@ -315,7 +315,7 @@ Partial Public Class frmOEEvents
                 oTab1 = New DataTable
                 oAdp.FillDataTable(oTab1)
                 If oTab1.Rows.Count > 0 Then
-                    If oTab1.Rows(0)(2) <> "" Then
+                    If "" & oTab1.Rows(0)(2) <> "" Then
                         grdInvolved.Cell(i, 1).Text = oTab1.Rows(0)(2) & " " & oTab1.Rows(0)(1)
                     Else
                         grdInvolved.Cell(i, 1).Text = oTab1.Rows(0)(1)
@@ -374,7 +374,7 @@ Partial Public Class frmOEEvents
                 oAdp.FillDataTable(oTab2)
 
                 If oTab2.Rows.Count > 0 Then
-                    If oTab2.Rows(0)(2) <> "" Then
+                    If "" & oTab2.Rows(0)(2) <> "" Then
                         grdInvolved.Cell(i, 1).Text = oTab2.Rows(0)(2) & " " & oTab2.Rows(0)(1)
                     Else
                         grdInvolved.Cell(i, 1).Text = oTab2.Rows(0)(1)

@@ -222,6 +222,15 @@ Public Class EventsTests
             Assert.True(f.chkEnded.Checked)
             Assert.Equal("Jo Goldsmith", f.grdInvolved.Cell(1, 1).Text)
             Assert.Equal("Aroha Ngata", f.grdInvolved.Cell(3, 1).Text)
+            ' Other school ticked alone is shown alone, and people without first names by their
+            ' family names.
+            Raise(f.CheckBox50, "OnClick")
+            run_sql("Update [Staff] Set [First names] = NULL")
+            run_sql("Update [Students] Set [First names] = NULL")
+            ScreenDriver.Raise(f.lstIncidents, "OnClick", EventArgs.Empty)
+            Assert.True(f.CheckBox50.Checked And Not f.CheckBox55.Checked)
+            Assert.Equal("Goldsmith", f.grdInvolved.Cell(1, 1).Text)
+            Assert.Equal("Ngata", f.grdInvolved.Cell(3, 1).Text)
             ' With no incident shown, leaving its location box makes one with the location typed.
             Raise(f.cmdIncidents, "OnClick")
             TypeInto(f.txtILocation, "Whakapapa")
