@@ -197,7 +197,7 @@ Partial Public Class WDABase
             'update lirec with the record number of the incident just appended
             Dim oDR As WDABase = New WDABase()
             oDR.OpenConnection()
-            oDR.SQL = "Select [ID] from [Incidents] where '' & [Location] = '" & twinapostrophes(sIDetails(2)) & "' order by ID DESC"
+            oDR.SQL = "Select [ID] from [Incidents] where '' & [Location] = '" & twinapostrophes(choppit("" & sIDetails(2), 30)) & "' order by ID DESC"
             oDR.InitialiseCommand()
             oDR.InitialiseDataAdapter()
             Dim tblID As DataTable = New DataTable
@@ -377,7 +377,7 @@ Partial Public Class WDABase
             'update lirec with the record number of the document just appended
             Dim oDR As WDABase = New WDABase()
             oDR.OpenConnection()
-            oDR.SQL = "Select [ID] from [Documents] where '' & [Title] = '" & twinapostrophes(sDocDetails(1)) & "' order by ID DESC"
+            oDR.SQL = "Select [ID] from [Documents] where '' & [Title] = '" & twinapostrophes(choppit("" & sDocDetails(1), 50)) & "' order by ID DESC"
             oDR.InitialiseCommand()
             oDR.InitialiseDataAdapter()
             Dim tblID As DataTable = New DataTable

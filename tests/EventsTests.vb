@@ -235,6 +235,10 @@ Public Class EventsTests
             Raise(f.cmdIncidents, "OnClick")
             TypeInto(f.txtILocation, "Whakapapa")
             Assert.Equal("Whakapapa", read_sql("Select [Location] from [Incidents] order by [ID] desc").Rows(0)(0))
+            ' A location past the 30 characters stored still gives the new incident its number.
+            Raise(f.cmdIncidents, "OnClick")
+            TypeInto(f.txtILocation, "Whakapapa Village, Mount Ruapehu")
+            Assert.Equal("Incident No. : 3", f.lblINumber.Text)
         End Using
     End Sub
 

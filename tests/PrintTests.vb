@@ -67,6 +67,11 @@ Public Class PrintTests
             Assert.Equal(1, f.grdDocs.Rows)
         End Using
         Assert.Equal(0, read_sql("Select [ID] from [Documents] where [Official] = False").Rows.Count)
+        ' A new document whose title passes the 50 characters stored still gets its record number.
+        Dim lDoc As Long = -999
+        sDocDetails(1) = New String("x"c, 60)
+        Call New WDABase().save_document(lDoc, "[Title]")
+        Assert.True(lDoc > 0)
     End Sub
 
     ' Each template prints once, its fields merged, though Mono's rich text box leaves some closing
