@@ -237,7 +237,7 @@ Partial Public Class frmOEStudents
     End Sub
 
     Private Sub txtHCPFrom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHCPFrom.LostFocus
-        ' An empty box is neither stored nor saved, so clearing a plan field leaves the record as
+        ' An empty box is neither stored nor saved, so clearing this box leaves the record as
         ' it was.
         If txtHCPFrom.Text <> "" Then
             ' check_date rewrites the text before it is stored and compared. The comparison is
@@ -272,7 +272,7 @@ Partial Public Class frmOEStudents
     End Sub
 
     Private Sub txtHCPTo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHCPTo.LostFocus
-        If txtHCPFrom.Text <> "" Then
+        If txtHCPTo.Text <> "" Or sdatain <> "" Then
             txtHCPTo.Text = check_date(txtHCPTo.Text)
             sDetails(59) = txtHCPTo.Text
             If txtHCPTo.Text <> sdatain Then

@@ -73,9 +73,9 @@ Partial Public Class frmOEStudents
         End If
     End Sub
     Private Sub txtDiet_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDiet.LostFocus
-        If txtDiet.Text <> "" Then
+        If txtDiet.Text <> "" Or sdatain <> "" Then
             ' Saves only when the text differs from what GotFocus captured in sdatain, so tabbing
-            ' through a box writes nothing. An emptied box is skipped entirely.
+            ' through a box writes nothing. A box emptied of a note saves it empty.
             If Trim(txtFamilyname.Text) <> "" And txtDiet.Text <> sdatain Then ' update original
                 sDetails(81) = txtDiet.Text ' add to details array
                 Dim w As WDABase = New WDABase
@@ -107,7 +107,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
     Private Sub txtMedsapproved_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedsapproved.LostFocus
-        If txtMedsapproved.Text <> "" Then
+        If txtMedsapproved.Text <> "" Or sdatain <> "" Then
             If Trim(txtFamilyname.Text) <> "" And txtMedsapproved.Text <> sdatain Then ' update original
                 sDetails(82) = txtMedsapproved.Text ' add to details array
                 Dim w As WDABase = New WDABase
@@ -132,7 +132,7 @@ Partial Public Class frmOEStudents
         End If
     End Sub
     Private Sub txtSafety_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSafety.LostFocus
-        If txtSafety.Text <> "" Then
+        If txtSafety.Text <> "" Or sdatain <> "" Then
             If Trim(txtFamilyname.Text) <> "" And txtSafety.Text <> sdatain Then ' update original
                 sDetails(83) = txtSafety.Text ' add to details array
                 Dim w As WDABase = New WDABase

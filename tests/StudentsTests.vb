@@ -189,6 +189,12 @@ Public Class StudentsTests
         TypeInto(f.txtTetdate, "not a date")
         Assert.Equal("05/03/2024", f.txtTetdate.Text)
         Assert.Equal("05/03/2024", read_sql("Select [Tetanus date] from [Students] where [ID] = " & lRec).Rows(0)(0).ToString)
+        ' A diet note cleared is stored cleared, and a health care plan's end date is kept though
+        ' its start date is empty.
+        TypeInto(f.txtDiet, "No nuts")
+        TypeInto(f.txtDiet, "")
+        TypeInto(f.txtHCPTo, "5 March 2024")
+        Assert.Equal(New Object() {"", "05/03/2024"}, read_sql("Select [Diet],[HCPTo] from [Students] where [ID] = " & lRec).Rows(0).ItemArray)
         f.Dispose()
     End Sub
 
