@@ -140,6 +140,7 @@ Partial Public Class frmOEPrint
         Dim oWDA As New WDABase
         oWDA.save_document(lDocrec, "")
         oWDA.Dispose()
+        grdDocs.Cell(iDocrow, 0).Text = lDocrec.ToString
     End Sub
 
     Private Sub rtbDoc_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -241,7 +242,7 @@ Partial Public Class frmOEPrint
         optOrg.Checked = False
         iDocrow = -1
         ' -999 marks a record with no database id yet. Column 0 of the new row carries the same
-        ' value.
+        ' value until save_new_doc puts the new record's id there.
         lDocrec = -999
         iLogopos = 0
         rtbDoc.Text = ""

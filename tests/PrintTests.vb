@@ -42,7 +42,11 @@ Public Class PrintTests
             new_template(f, "Camp letter")
             f.rtbDoc.Text = "Dear parents of {Spec.col(101)}, welcome"
             Raise(f.rtbDoc, "OnLeave", EventArgs.Empty)
+            ' chosen again, the new document is saved under its own record, not added a second time
+            ClickCell(f.grdDocs, f.grdDocs.Rows - 1, 1)
+            Raise(f.rtbDoc, "OnLeave", EventArgs.Empty)
         End Using
+        Assert.Equal(1, read_sql("Select [ID] from [Documents] where [Contents] like '%welcome%'").Rows.Count)
         Dim dt As DataTable = read_sql("Select [Title],[Type],[Contents],[Official] from [Documents] where [Official] = False")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal("Camp letter", dt.Rows(0)(0).ToString)
