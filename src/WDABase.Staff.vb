@@ -15,6 +15,7 @@ Partial Public Class WDABase
         Dim Changed As Boolean
         Dim db As WDABase
         Dim MM As DataTable
+        Dim lValues As New List(Of String)
 
         If lRecid = -999 Then 'add
             Changed = True
@@ -201,113 +202,113 @@ Partial Public Class WDABase
                 sField = sLeft(sFieldsin, a - 1)
                 sFieldsin = sRight(sFieldsin, Len(sFieldsin) - a)
                 Select Case sField
-                    Case "[Family name]" : data = data & sField & " = """ & choppit(sSDetails(1), 60) & ""","
-                    Case "[First names]" : data = data & sField & " = """ & choppit(sSDetails(2), 60) & ""","
-                    Case "[Category]" : data = data & sField & " = """ & choppit(sSDetails(3), 30) & ""","
-                    Case "[Code]" : data = data & sField & " = """ & choppit(sSDetails(4), 8) & ""","
-                    Case "[Gender]" : data = data & sField & " = """ & choppit(sSDetails(5), 10) & ""","
-                    Case "[Date of Birth]" : data = data & sField & " = """ & choppit(sSDetails(6), 10) & ""","
-                    Case "[House]" : data = data & sField & " = """ & choppit(sSDetails(7), 20) & ""","
-                    Case "[Address1]" : data = data & sField & " = """ & choppit(sSDetails(8), 60) & ""","
-                    Case "[Address2]" : data = data & sField & " = """ & choppit(sSDetails(9), 60) & ""","
-                    Case "[Address3]" : data = data & sField & " = """ & choppit(sSDetails(10), 60) & ""","
-                    Case "[Address4]" : data = data & sField & " = """ & choppit(sSDetails(11), 60) & ""","
-                    Case "[Home phone]" : data = data & sField & " = """ & choppit(sSDetails(12), 30) & ""","
-                    Case "[Cell phone]" : data = data & sField & " = """ & choppit(sSDetails(13), 30) & ""","
-                    Case "[School email]" : data = data & sField & " = """ & choppit(sSDetails(14), 50) & ""","
-                    Case "[Home email]" : data = data & sField & " = """ & choppit(sSDetails(15), 50) & ""","
-                    Case "[EM1Name]" : data = data & sField & " = """ & choppit(sSDetails(16), 60) & ""","
-                    Case "[EM1Address]" : data = data & sField & " = """ & choppit(sSDetails(17), 80) & ""","
-                    Case "[EM1Relationship]" : data = data & sField & " = """ & choppit(sSDetails(18), 30) & ""","
-                    Case "[EM1Dayphone]" : data = data & sField & " = """ & choppit(sSDetails(19), 30) & ""","
-                    Case "[EM1Evphone]" : data = data & sField & " = """ & choppit(sSDetails(20), 30) & ""","
-                    Case "[EM1Cellphone]" : data = data & sField & " = """ & choppit(sSDetails(21), 30) & ""","
-                    Case "[EM2Name]" : data = data & sField & " = """ & choppit(sSDetails(22), 60) & ""","
-                    Case "[EM2Address]" : data = data & sField & " = """ & choppit(sSDetails(23), 80) & ""","
-                    Case "[EM2Relationship]" : data = data & sField & " = """ & choppit(sSDetails(24), 30) & ""","
-                    Case "[EM2Dayphone]" : data = data & sField & " = """ & choppit(sSDetails(25), 30) & ""","
-                    Case "[EM2Evphone]" : data = data & sField & " = """ & choppit(sSDetails(26), 30) & ""","
-                    Case "[EM2Cellphone]" : data = data & sField & " = """ & choppit(sSDetails(27), 30) & ""","
-                    Case "[Doctor]" : data = data & sField & " = """ & choppit(sSDetails(28), 30) & ""","
-                    Case "[CommunityCard]" : data = data & sField & " = """ & choppit(sSDetails(29), 20) & ""","
-                    Case "[Medic Alert]" : data = data & sField & " = """ & sSDetails(30) & ""","
-                    Case "[Medical conditions]" : data = data & sField & " = """ & sSDetails(31) & ""","
-                    Case "[Medical notes]" : data = data & sField & " = """ & sSDetails(32) & ""","
-                    Case "[Majorinjuries]" : data = data & sField & " = """ & sSDetails(33) & ""","
-                    Case "[Allergies]" : data = data & sField & " = """ & sSDetails(34) & ""","
-                    Case "[Tetanus date]" : data = data & sField & " = """ & choppit(sSDetails(35), 10) & ""","
-                    Case "[Diet requirements]" : data = data & sField & " = """ & sSDetails(36) & ""","
-                    Case "[Panadol]" : data = data & sField & " = " & sSDetails(37) & ","
-                    Case "[Swim200]" : data = data & sField & " = " & sSDetails(38) & ","
-                    Case "[Swimpool]" : data = data & sField & " = " & sSDetails(39) & ","
-                    Case "[Swimdeep]" : data = data & sField & " = " & sSDetails(40) & ","
-                    Case "[Swimtread]" : data = data & sField & " = " & sSDetails(41) & ","
-                    Case "[Swimfloat]" : data = data & sField & " = " & sSDetails(42) & ","
-                    Case "[Swimall]" : data = data & sField & " = " & sSDetails(43) & ","
-                    Case "[Swimsafety]" : data = data & sField & " = " & sSDetails(44) & ","
-                    Case "[Skills]" : data = data & sField & " = """ & sSDetails(45) & ""","
-                    Case "[License No]" : data = data & sField & " = """ & choppit(sSDetails(46), 10) & ""","
-                    Case "[License Areas]" : data = data & sField & " = """ & sSDetails(47) & ""","
-                    Case "[License Issue date]" : data = data & sField & " = """ & choppit(sSDetails(48), 10) & ""","
-                    Case "[License Expiry date]" : data = data & sField & " = """ & choppit(sSDetails(49), 10) & ""","
-                    Case "[Veh1Make]" : data = data & sField & " = """ & choppit(sSDetails(50), 10) & ""","
-                    Case "[Veh1Model]" : data = data & sField & " = """ & choppit(sSDetails(51), 10) & ""","
-                    Case "[Veh1Colour]" : data = data & sField & " = """ & choppit(sSDetails(52), 10) & ""","
-                    Case "[Veh1Reg]" : data = data & sField & " = """ & choppit(sSDetails(53), 6) & ""","
-                    Case "[Veh2Make]" : data = data & sField & " = """ & choppit(sSDetails(54), 40) & ""","
-                    Case "[Veh2Model]" : data = data & sField & " = """ & choppit(sSDetails(55), 40) & ""","
-                    Case "[Veh2Colour]" : data = data & sField & " = """ & choppit(sSDetails(56), 40) & ""","
-                    Case "[Veh2Reg]" : data = data & sField & " = """ & choppit(sSDetails(57), 6) & ""","
-                    Case "[Position]" : data = data & sField & " = """ & choppit(sSDetails(58), 40) & ""","
-                    Case "[Faculty]" : data = data & sField & " = """ & choppit(sSDetails(59), 40) & ""","
-                    Case "[Departments]" : data = data & sField & " = """ & sSDetails(60) & ""","
-                    Case "[Qualifications]" : data = data & sField & " = """ & sSDetails(61) & ""","
-                    Case "[OrgContact]" : data = data & sField & " = """ & choppit(sSDetails(63), 30) & ""","
-                    Case "[OrgFax]" : data = data & sField & " = """ & choppit(sSDetails(64), 20) & ""","
-                    Case "[OrgRef1Name]" : data = data & sField & " = """ & choppit(sSDetails(65), 50) & ""","
-                    Case "[OrgRef1Address]" : data = data & sField & " = """ & choppit(sSDetails(66), 80) & ""","
-                    Case "[OrgRef1Phone]" : data = data & sField & " = """ & choppit(sSDetails(67), 30) & ""","
-                    Case "[OrgRef2Name]" : data = data & sField & " = """ & choppit(sSDetails(68), 50) & ""","
-                    Case "[OrgRef2Address]" : data = data & sField & " = """ & choppit(sSDetails(69), 80) & ""","
-                    Case "[OrgRef2Phone]" : data = data & sField & " = """ & choppit(sSDetails(70), 30) & ""","
-                    Case "[OrgRecommended]" : data = data & sField & " = """ & choppit(sSDetails(71), 30) & ""","
-                    Case "[OrgCrit1]" : data = data & sField & " = " & sSDetails(72) & ","
-                    Case "[OrgCrit2]" : data = data & sField & " = " & sSDetails(73) & ","
-                    Case "[OrgCrit3]" : data = data & sField & " = " & sSDetails(74) & ","
-                    Case "[OrgCrit4]" : data = data & sField & " = " & sSDetails(75) & ","
-                    Case "[OrgCritText1]" : data = data & sField & " = """ & sSDetails(76) & ""","
-                    Case "[OrgCritText2]" : data = data & sField & " = """ & sSDetails(77) & ""","
-                    Case "[OrgCritText4]" : data = data & sField & " = """ & sSDetails(78) & ""","
-                    Case "[OrgQuals1]" : data = data & sField & " = " & sSDetails(79) & ","
-                    Case "[OrgQuals2]" : data = data & sField & " = " & sSDetails(80) & ","
-                    Case "[OrgQuals3]" : data = data & sField & " = " & sSDetails(81) & ","
-                    Case "[OrgSafety1]" : data = data & sField & " = " & sSDetails(82) & ","
-                    Case "[OrgSafety2]" : data = data & sField & " = " & sSDetails(83) & ","
-                    Case "[OrgSafety3]" : data = data & sField & " = " & sSDetails(84) & ","
-                    Case "[OrgSafety4]" : data = data & sField & " = " & sSDetails(85) & ","
-                    Case "[OrgSafety5]" : data = data & sField & " = " & sSDetails(86) & ","
-                    Case "[OrgFirstAid]" : data = data & sField & " = " & sSDetails(87) & ","
-                    Case "[OrgTransport]" : data = data & sField & " = """ & sSDetails(88) & ""","
-                    Case "[FACurrent]" : data = data & sField & " = " & sSDetails(89) & ","
-                    Case "[FAType]" : data = data & sField & " = """ & choppit(sSDetails(90), 25) & ""","
-                    Case "[FAValidDate]" : data = data & sField & " = """ & choppit(sSDetails(91), 10) & ""","
-                    Case "[FALapsedDate]" : data = data & sField & " = """ & choppit(sSDetails(92), 10) & ""","
-                    Case "[FAComment]" : data = data & sField & " = """ & sSDetails(93) & ""","
-                    Case "[TRCurrent]" : data = data & sField & " = " & sSDetails(94) & ","
-                    Case "[TRComment]" : data = data & sField & " = """ & sSDetails(95) & ""","
-                    Case "[LSCurrent]" : data = data & sField & " = " & sSDetails(96) & ","
-                    Case "[LSType]" : data = data & sField & " = """ & choppit(sSDetails(97), 25) & ""","
-                    Case "[LSValidDate]" : data = data & sField & " = """ & choppit(sSDetails(98), 10) & ""","
-                    Case "[LSLapsedDate]" : data = data & sField & " = """ & choppit(sSDetails(99), 10) & ""","
-                    Case "[LSComment]" : data = data & sField & " = """ & sSDetails(100) & ""","
-                    Case "[Role]" : data = data & sField & " = """ & sSDetails(101) & ""","
-                    Case "[Medications approved]" : data = data & sField & " = """ & sSDetails(102) & ""","
-                    Case "[Time]" : data = data & sField & " = """ & choppit(sSDetails(103), 15) & ""","
-                    Case "[Photograph]" : data = data & sField & " = """ & sSDetails(104) & ""","
-                    Case "[Police vetted]" : data = data & sField & " = " & sSDetails(105) & ","
-                    Case "[Application date]" : data = data & sField & " = """ & choppit(sSDetails(106), 10) & ""","
-                    Case "[Approval date]" : data = data & sField & " = """ & choppit(sSDetails(107), 10) & ""","
-                    Case "[Expiry date]" : data = data & sField & " = """ & choppit(sSDetails(108), 10) & ""","
+                    Case "[Family name]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(1), 60))
+                    Case "[First names]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(2), 60))
+                    Case "[Category]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(3), 30))
+                    Case "[Code]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(4), 8))
+                    Case "[Gender]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(5), 10))
+                    Case "[Date of Birth]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(6), 10))
+                    Case "[House]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(7), 20))
+                    Case "[Address1]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(8), 60))
+                    Case "[Address2]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(9), 60))
+                    Case "[Address3]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(10), 60))
+                    Case "[Address4]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(11), 60))
+                    Case "[Home phone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(12), 30))
+                    Case "[Cell phone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(13), 30))
+                    Case "[School email]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(14), 50))
+                    Case "[Home email]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(15), 50))
+                    Case "[EM1Name]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(16), 60))
+                    Case "[EM1Address]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(17), 80))
+                    Case "[EM1Relationship]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(18), 30))
+                    Case "[EM1Dayphone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(19), 30))
+                    Case "[EM1Evphone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(20), 30))
+                    Case "[EM1Cellphone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(21), 30))
+                    Case "[EM2Name]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(22), 60))
+                    Case "[EM2Address]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(23), 80))
+                    Case "[EM2Relationship]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(24), 30))
+                    Case "[EM2Dayphone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(25), 30))
+                    Case "[EM2Evphone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(26), 30))
+                    Case "[EM2Cellphone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(27), 30))
+                    Case "[Doctor]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(28), 30))
+                    Case "[CommunityCard]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(29), 20))
+                    Case "[Medic Alert]" : data = data & sField & " = ?," : lValues.Add(sSDetails(30))
+                    Case "[Medical conditions]" : data = data & sField & " = ?," : lValues.Add(sSDetails(31))
+                    Case "[Medical notes]" : data = data & sField & " = ?," : lValues.Add(sSDetails(32))
+                    Case "[Majorinjuries]" : data = data & sField & " = ?," : lValues.Add(sSDetails(33))
+                    Case "[Allergies]" : data = data & sField & " = ?," : lValues.Add(sSDetails(34))
+                    Case "[Tetanus date]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(35), 10))
+                    Case "[Diet requirements]" : data = data & sField & " = ?," : lValues.Add(sSDetails(36))
+                    Case "[Panadol]" : data = data & sField & " = ?," : lValues.Add(sSDetails(37))
+                    Case "[Swim200]" : data = data & sField & " = ?," : lValues.Add(sSDetails(38))
+                    Case "[Swimpool]" : data = data & sField & " = ?," : lValues.Add(sSDetails(39))
+                    Case "[Swimdeep]" : data = data & sField & " = ?," : lValues.Add(sSDetails(40))
+                    Case "[Swimtread]" : data = data & sField & " = ?," : lValues.Add(sSDetails(41))
+                    Case "[Swimfloat]" : data = data & sField & " = ?," : lValues.Add(sSDetails(42))
+                    Case "[Swimall]" : data = data & sField & " = ?," : lValues.Add(sSDetails(43))
+                    Case "[Swimsafety]" : data = data & sField & " = ?," : lValues.Add(sSDetails(44))
+                    Case "[Skills]" : data = data & sField & " = ?," : lValues.Add(sSDetails(45))
+                    Case "[License No]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(46), 10))
+                    Case "[License Areas]" : data = data & sField & " = ?," : lValues.Add(sSDetails(47))
+                    Case "[License Issue date]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(48), 10))
+                    Case "[License Expiry date]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(49), 10))
+                    Case "[Veh1Make]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(50), 10))
+                    Case "[Veh1Model]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(51), 10))
+                    Case "[Veh1Colour]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(52), 10))
+                    Case "[Veh1Reg]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(53), 6))
+                    Case "[Veh2Make]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(54), 40))
+                    Case "[Veh2Model]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(55), 40))
+                    Case "[Veh2Colour]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(56), 40))
+                    Case "[Veh2Reg]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(57), 6))
+                    Case "[Position]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(58), 40))
+                    Case "[Faculty]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(59), 40))
+                    Case "[Departments]" : data = data & sField & " = ?," : lValues.Add(sSDetails(60))
+                    Case "[Qualifications]" : data = data & sField & " = ?," : lValues.Add(sSDetails(61))
+                    Case "[OrgContact]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(63), 30))
+                    Case "[OrgFax]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(64), 20))
+                    Case "[OrgRef1Name]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(65), 50))
+                    Case "[OrgRef1Address]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(66), 80))
+                    Case "[OrgRef1Phone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(67), 30))
+                    Case "[OrgRef2Name]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(68), 50))
+                    Case "[OrgRef2Address]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(69), 80))
+                    Case "[OrgRef2Phone]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(70), 30))
+                    Case "[OrgRecommended]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(71), 30))
+                    Case "[OrgCrit1]" : data = data & sField & " = ?," : lValues.Add(sSDetails(72))
+                    Case "[OrgCrit2]" : data = data & sField & " = ?," : lValues.Add(sSDetails(73))
+                    Case "[OrgCrit3]" : data = data & sField & " = ?," : lValues.Add(sSDetails(74))
+                    Case "[OrgCrit4]" : data = data & sField & " = ?," : lValues.Add(sSDetails(75))
+                    Case "[OrgCritText1]" : data = data & sField & " = ?," : lValues.Add(sSDetails(76))
+                    Case "[OrgCritText2]" : data = data & sField & " = ?," : lValues.Add(sSDetails(77))
+                    Case "[OrgCritText4]" : data = data & sField & " = ?," : lValues.Add(sSDetails(78))
+                    Case "[OrgQuals1]" : data = data & sField & " = ?," : lValues.Add(sSDetails(79))
+                    Case "[OrgQuals2]" : data = data & sField & " = ?," : lValues.Add(sSDetails(80))
+                    Case "[OrgQuals3]" : data = data & sField & " = ?," : lValues.Add(sSDetails(81))
+                    Case "[OrgSafety1]" : data = data & sField & " = ?," : lValues.Add(sSDetails(82))
+                    Case "[OrgSafety2]" : data = data & sField & " = ?," : lValues.Add(sSDetails(83))
+                    Case "[OrgSafety3]" : data = data & sField & " = ?," : lValues.Add(sSDetails(84))
+                    Case "[OrgSafety4]" : data = data & sField & " = ?," : lValues.Add(sSDetails(85))
+                    Case "[OrgSafety5]" : data = data & sField & " = ?," : lValues.Add(sSDetails(86))
+                    Case "[OrgFirstAid]" : data = data & sField & " = ?," : lValues.Add(sSDetails(87))
+                    Case "[OrgTransport]" : data = data & sField & " = ?," : lValues.Add(sSDetails(88))
+                    Case "[FACurrent]" : data = data & sField & " = ?," : lValues.Add(sSDetails(89))
+                    Case "[FAType]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(90), 25))
+                    Case "[FAValidDate]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(91), 10))
+                    Case "[FALapsedDate]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(92), 10))
+                    Case "[FAComment]" : data = data & sField & " = ?," : lValues.Add(sSDetails(93))
+                    Case "[TRCurrent]" : data = data & sField & " = ?," : lValues.Add(sSDetails(94))
+                    Case "[TRComment]" : data = data & sField & " = ?," : lValues.Add(sSDetails(95))
+                    Case "[LSCurrent]" : data = data & sField & " = ?," : lValues.Add(sSDetails(96))
+                    Case "[LSType]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(97), 25))
+                    Case "[LSValidDate]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(98), 10))
+                    Case "[LSLapsedDate]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(99), 10))
+                    Case "[LSComment]" : data = data & sField & " = ?," : lValues.Add(sSDetails(100))
+                    Case "[Role]" : data = data & sField & " = ?," : lValues.Add(sSDetails(101))
+                    Case "[Medications approved]" : data = data & sField & " = ?," : lValues.Add(sSDetails(102))
+                    Case "[Time]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(103), 15))
+                    Case "[Photograph]" : data = data & sField & " = ?," : lValues.Add(sSDetails(104))
+                    Case "[Police vetted]" : data = data & sField & " = ?," : lValues.Add(sSDetails(105))
+                    Case "[Application date]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(106), 10))
+                    Case "[Approval date]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(107), 10))
+                    Case "[Expiry date]" : data = data & sField & " = ?," : lValues.Add(choppit(sSDetails(108), 10))
 
                 End Select
                 a = InStr(sFieldsin, ",")
@@ -315,6 +316,9 @@ Partial Public Class WDABase
             If sRight(data, 1) = "," Then data = sLeft(data, Len(data) - 1)
             SQL = "UPDATE [Staff] SET " & data & " WHERE [ID] = " & sSDetails(0) & ""
             InitialiseCommand()
+            For Each sValue As String In lValues
+                Command.Parameters.AddWithValue("?", "" & sValue)
+            Next
 
         End If
 

@@ -105,6 +105,7 @@ Public Class StaffTests
     <Theory>
     <InlineData("txtMedicalert", "Medic Alert", "MA1234")>
     <InlineData("txtFAComment", "FAComment", "Renewal booked for October")>
+    <InlineData("txtDiet", "Diet requirements", "No ""hot"" food")>
     Public Sub DetailTypedForAStoredMemberIsSaved(ByVal sBox As String, ByVal sField As String, ByVal sText As String)
         Using f As Form = OpenStaff()
             Enter(f, sBox, sText)
