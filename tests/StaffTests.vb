@@ -106,6 +106,7 @@ Public Class StaffTests
     <InlineData("txtMedicalert", "Medic Alert", "MA1234")>
     <InlineData("txtFAComment", "FAComment", "Renewal booked for October")>
     <InlineData("txtDiet", "Diet requirements", "No ""hot"" food")>
+    <InlineData("txtVeh1Make", "Veh1Make", "Mercedes-Benz V")>
     Public Sub DetailTypedForAStoredMemberIsSaved(ByVal sBox As String, ByVal sField As String, ByVal sText As String)
         Using f As Form = OpenStaff()
             Enter(f, sBox, sText)
