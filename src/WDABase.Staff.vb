@@ -71,7 +71,7 @@ Partial Public Class WDABase
                     Case "[Doctor]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(28) & "", 30)) : i = i + 1
                     Case "[CommunityCard]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(29) & "", 15)) : i = i + 1
                     Case "[Medic Alert]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(30) & "", 10)) : i = i + 1
-                    Case "[Conditions]" : Command.Parameters.AddWithValue(sField, sSDetails(31) & "") : i = i + 1
+                    Case "[Medical conditions]" : Command.Parameters.AddWithValue(sField, sSDetails(31) & "") : i = i + 1
                     Case "[Medical notes]" : Command.Parameters.AddWithValue(sField, sSDetails(32) & "") : i = i + 1
                     Case "[Majorinjuries]" : Command.Parameters.AddWithValue(sField, sSDetails(33) & "") : i = i + 1
                     Case "[Allergies]" : Command.Parameters.AddWithValue(sField, sSDetails(34) & "") : i = i + 1
@@ -140,10 +140,10 @@ Partial Public Class WDABase
                     Case "[Qualifications]" : Command.Parameters.AddWithValue(sField, sSDetails(61) & "")
                     Case "[OrgContact]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(63) & "", 30))
                     Case "[OrgFax]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(64) & "", 20))
-                    Case "[OrgRef1name]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(65) & "", 50))
+                    Case "[OrgRef1Name]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(65) & "", 50))
                     Case "[OrgRef1Address]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(66) & "", 80))
                     Case "[OrgRef1Phone]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(67) & "", 30))
-                    Case "[OrgRef1name]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(68) & "", 50))
+                    Case "[OrgRef2Name]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(68) & "", 50))
                     Case "[OrgRef2Address]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(69) & "", 80))
                     Case "[OrgRef2Phone]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(70) & "", 30))
                     Case "[OrgRecommended]" : Command.Parameters.AddWithValue(sField, choppit(sSDetails(71) & "", 30))
