@@ -276,8 +276,8 @@ Partial Module OEPrints
         Else
             j = 0
             x = InStr(sTemp, "|")
-            ' Each record is name~issuer~date gained~type~next due~last refresher~comment and must
-            ' end with "|". Text after the last "|" is never printed.
+            ' Each record is name~issuer~date gained~type~next due~last refresher~comment~has and
+            ' must end with "|". The Has tick is never printed, nor is text after the last "|".
             Do While x > 0
                 ' Seven tildes are appended so every field search below finds a delimiter even
                 ' when a record has fewer fields. For example, "Kayak~Club" becomes

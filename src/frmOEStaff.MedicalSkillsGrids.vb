@@ -529,8 +529,11 @@ Partial Public Class frmOEStaff
                         .Cell(itemp, 0).Text = sLeft(rowdata, icount - 1)
                         icount = InStr(rowdata, "~")
                         If icount > 0 Then
-                            If sLeft(rowdata, 1) = "1" Then
-                                .Cell(itemp, 1).Text = "1"
+                            ' An eighth field, after the notes, is the Has tick. It is taken off
+                            ' here, so a row stored without it shows unticked.
+                            If UBound(Split(rowdata, "~")) = 7 Then
+                                .Cell(itemp, 1).Text = sRight(rowdata, Len(rowdata) - InStrRev(rowdata, "~"))
+                                rowdata = sLeft(rowdata, InStrRev(rowdata, "~") - 1)
                             Else
                                 .Cell(itemp, 1).Text = "0"
                             End If
@@ -562,9 +565,9 @@ Partial Public Class frmOEStaff
         Dim spart As String = ""
         For itemp = 1 To grdQuals.Rows - 1
             ' Every row is written, ticked or not, as name~issued by~date gained~type~next
-            ' due~last refresher~notes|, for example "Resus~Club~~Level 1~~~renew|". The Has
-            ' column is not part of the string.
-            spart &= grdQuals.Cell(itemp, 0).Text & "~" & grdQuals.Cell(itemp, 2).Text & "~" & grdQuals.Cell(itemp, 3).Text & "~" & grdQuals.Cell(itemp, 4).Text & "~" & grdQuals.Cell(itemp, 5).Text & "~" & grdQuals.Cell(itemp, 6).Text & "~" & grdQuals.Cell(itemp, 7).Text & "|"
+            ' due~last refresher~notes~has|, for example "Resus~Club~~Level 1~~~renew~1|". The
+            ' Has tick comes last, so the printed list, which reads the first seven, is unchanged.
+            spart &= grdQuals.Cell(itemp, 0).Text & "~" & grdQuals.Cell(itemp, 2).Text & "~" & grdQuals.Cell(itemp, 3).Text & "~" & grdQuals.Cell(itemp, 4).Text & "~" & grdQuals.Cell(itemp, 5).Text & "~" & grdQuals.Cell(itemp, 6).Text & "~" & grdQuals.Cell(itemp, 7).Text & "~" & grdQuals.Cell(itemp, 1).Text & "|"
         Next
         sSDetails(61) = spart
         If txtFamilyname.Text <> "" Then

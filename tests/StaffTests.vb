@@ -71,6 +71,13 @@ Public Class StaffTests
             Assert.Equal("Mere", Ctl(f, "txtFirstnames").Text)
             Assert.Equal("Teacher", Ctl(f, "cmbCategory").Text)
             Assert.Equal(0, CType(Ctl(f, "TabControl1"), TabControl).SelectedIndex)
+
+            ' A qualification ticked as held is still ticked when the member is found again.
+            Pick(f, "cmbQuals", "RLSSNZ Resus")
+            ClickCell(CType(Ctl(f, "grdQuals"), FlexCell.Grid), 1, 1)
+            CType(Ctl(f, "cmdAdd"), Button).PerformClick()
+            Search(f, "ta")
+            Assert.Equal("1", CType(Ctl(f, "grdQuals"), FlexCell.Grid).Cell(1, 1).Text)
         End Using
     End Sub
 
