@@ -59,11 +59,10 @@ Partial Public Class frmOEPrint
     Private Sub grdDocs_Click(ByVal Sender As Object, ByVal e As System.EventArgs) Handles grdDocs.Click
         Dim iRow_Renamed As Integer
         iRow_Renamed = grdDocs.MouseRow
-        ' The header row and the space below the rows leave the chosen document as it was.
-        If iRow_Renamed < 1 Then Exit Sub
-        iDocrow = iRow_Renamed
-        ' MouseRow 0 is the header row, so clicks there select nothing.
+        ' MouseRow 0 is the header row, so clicks there, or below the rows, select nothing and
+        ' leave the chosen document as it was.
         If iRow_Renamed > 0 Then
+            iDocrow = iRow_Renamed
             bLoading = True
             txtTitle.Enabled = True
             rtbDoc.Enabled = True
